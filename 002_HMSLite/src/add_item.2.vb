@@ -1,0 +1,212 @@
+Imports System.IO
+Imports Microsoft.Office.Interop
+Imports DevExpress.XtraSplashScreen
+Partial Public Class add_item
+    Inherits MetroFramework.Forms.MetroForm
+
+    Private Sub add_item_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+        ' autoConvert True also accepts drop data that can be converted to the file-drop format.
+        ' The result is an array of full paths.
+        Dim a() As String = DirectCast(e.Data.GetData("FileDrop", True), String())
+
+        ' Only a single workbook is imported at a time.
+        If a.Length > 1 Then
+            MsgBox("System can't process multiple files", MsgBoxStyle.Exclamation, "")
+            Return
+        End If
+
+        Dim strFileExtension = System.IO.Path.GetExtension(a(0))
+        Select Case strFileExtension
+            Case "xlsx", "xls"
+                Return
+        End Select
+
+        ' GetExcelData opens the workbook at this path.
+        workbookfile = a(0)
+
+        Label4.Text = "Searching for items"
+        Label4.Show()
+        Label3.Text = ""
+        pblist.Value = 0
+        ' The counter and row list are reset so that a second drop does not add to the items from
+        ' the previous import.
+        counter = 0
+        MyExcelRowList.Clear() 'Clear previously Imported Items' List
+
+        ' The wait form is shown before the worker starts, so it is already on screen during the
+        ' import.
+        SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
+        SplashScreenManager.Default.SetWaitFormDescription("Searching for items")
+
+        BackgroundWorker1.RunWorkerAsync()
+    End Sub
+
+    Private Sub drag_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            ' Without the Copy effect, the drop is refused and DragDrop never fires.
+            e.Effect = DragDropEffects.Copy
+        End If
+    End Sub
+
+    Private Sub add_item_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' This closes the wait form in case the form is closed while an import is still showing
+        ' it.
+        SplashScreenManager.CloseForm(False)
+        ' The main inventory screen reloads its stores and products so it picks up the items added
+        ' here.
+        pharmacy_main.loadstores2_withoutsplash()
+        pharmacy_main.populateproduct()
+    End Sub
+
+    Private Sub add_item_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        Control.CheckForIllegalCrossThreadCalls = False
+        Me.WindowState = FormWindowState.Maximized
+        ' The value is twelve digits: day, month and two-digit year, then the hour on a 12-hour
+        ' clock, minutes and seconds.
+        MetroTextBox2.Text = DateTime.Now.ToString("ddMMyyhhmmss")
+        MetroTextBox4.Text = DateTime.Now.ToString("ddMMyyhhmmss")
+        ' The form needs AllowDrop set, or DragEnter and DragDrop are never raised.
+        Me.AllowDrop = True
+    End Sub
+
+    Private Function GetExcelData() As Boolean
+        Dim cancel As Boolean = False
+        Dim instance As Process() = Process.GetProcessesByName("EXCEL")
+        If instance.Length > 0 Then 'Check if Excel is already open. If yes then close it
+            For Each i As Process In instance
+                i.Kill()
+            Next
+        End If
+
+        'Open Excel and Get Application Object
+        Dim AppExcel As New Microsoft.Office.Interop.Excel.Application
+
+        AppExcel.Workbooks.Open(workbookfile)
+        ' The workbook must contain a sheet named "Sheet1". Row 1 is skipped as a header, and data
+        ' starts at A2.
+        AppExcel.Sheets("Sheet1").activate()  'Activate Sheet
+        AppExcel.Range("A2").Activate()
+
+        Dim rowdata As New MyExcelRows
+
+        ' The loop stops at the first row whose column A cell has neither a value nor any text, so
+        ' a blank item number in the middle of the sheet ends the import there.
+        While (AppExcel.ActiveCell.Value > Nothing Or AppExcel.ActiveCell.Text > Nothing) 'If cell is Valid
+
+            rowdata.Item_No = AppExcel.ActiveCell.Value 'Get item number
+            AppExcel.ActiveCell.Offset(0, 1).Activate() 'Select Next Cell
+            ' Both branches move one cell to the right, so a blank cell still keeps the later
+            ' fields lined up with their columns. This holds for every field below.
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.productname = AppExcel.ActiveCell.Value 'Save Name
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.productname = "n/a"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.genericname = AppExcel.ActiveCell.Value 'Save Name
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.genericname = "n/a"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.barcode = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.barcode = "n/a"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.UOM = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.UOM = "n/a"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            ' Blank quantity and price cells are stored as "0", and blank text fields as "n/a".
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.qty = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.qty = "0"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.costprice = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.costprice = "0"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.sellingprice = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.sellingprice = "0"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.expdate = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.expdate = "n/a"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            ' Blank stock cells fall back to 1 for the minimum, 5 for the maximum and 2 for the
+            ' reorder level.
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.Mini_Stock_Level = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.Mini_Stock_Level = "1"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.Maxi_Stock_Level = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.Maxi_Stock_Level = "5"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.Reorder_level = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.Reorder_level = "2"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            If Not String.IsNullOrWhiteSpace(AppExcel.ActiveCell.Value) Then
+                rowdata.drugcat = AppExcel.ActiveCell.Value
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            Else
+                rowdata.drugcat = "n/a"
+                AppExcel.ActiveCell.Offset(0, 1).Activate()    'Select next Cell
+            End If
+
+            MyExcelRowList.Add(rowdata)
+            ' Thirteen columns, A to M, are read per row, and each one moves the cursor right by
+            ' one, so it ends in column N. Offset(1, -13) therefore lands on column A of the next
+            ' row.
+            AppExcel.ActiveCell.Offset(1, -13).Activate() 'Next Row
+        End While
+        ' The function returns True whenever the loop finishes. No path in this method returns
+        ' False.
+        cancel = True
+        AppExcel.Workbooks.Close()
+        AppExcel = Nothing
+        Return cancel
+    End Function
+End Class

@@ -1,0 +1,49 @@
+Partial Class lab_screen
+    Inherits Syncfusion.WinForms.Controls.SfForm
+
+    Friend WithEvents ListView18 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader73 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader74 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader75 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TextBox80 As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents TextBox79 As System.Windows.Forms.TextBox
+    Friend WithEvents MetroTabPage5 As MetroFramework.Controls.MetroTabPage
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents UpdateClientDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UpdateTestResultsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearAllRecordsForThisEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteRecordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendNotificationOfTestResultsReadyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SMSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EMAILToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MarkAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PendingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CompletedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReceivedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents MetroTextBox3 As MetroFramework.Controls.MetroTextBox
+    Friend WithEvents MetroGrid3 As MetroFramework.Controls.MetroGrid
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CopyToToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HAEMATOLOGYToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SEROLOGYToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LIVERFUNCTIONTESTSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RENALFUNCTIONTESTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CARDIACENZYMESToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HORMONALASSAYToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveAndSendToToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+End Class
