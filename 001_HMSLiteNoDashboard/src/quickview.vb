@@ -27,7 +27,7 @@ Public Class quickview
     Private Sub quickview_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
     End Sub
-    Sub visit_details(ByVal notnot As String)
+    Sub visit_details(ByVal notnot As String, Optional ByVal alsoo As String = "")
         Dim selectcmd As New MySqlCommand
         Dim mysqlda As New MySqlDataAdapter
         Dim dtb As New DataTable
@@ -55,15 +55,16 @@ Public Class quickview
                     ' gives NULL and never matches.
                     sql = "select a.imageloc as imageloc,a.reg_no as reg_no,concat(a.surname,' ',a.othernames) as namee,a.gender as gender,a.age as age,a.dob as dob,a.dateadded as dateadded,'' as visitid,'' as startvisit,'' as endvisit,'Is my Birthday' as statuss from patient_reg a where date_format(str_to_date(a.dob,'%m/%d/%Y'),'%m/%d') = date_format(CURDATE(),'%m/%d')  order by namee"
                 Else
-                    sql = "select a.imageloc as imageloc,a.reg_no as reg_no,concat(a.surname,' ',a.othernames) as namee,a.gender as gender,a.age as age,a.dob as dob,a.dateadded as dateadded,b.visitid as visitid,b.startvisit as startvisit,b.endvisit as endvisit,b.statuss as statuss from patient_reg a,visit_details b where b.statuss = @searchquery and a.reg_no = b.reg_no order by namee"
+                    sql = "select a.imageloc as imageloc,a.reg_no as reg_no,concat(a.surname,' ',a.othernames) as namee,a.gender as gender,a.age as age,a.dob as dob,a.dateadded as dateadded,b.visitid as visitid,b.startvisit as startvisit,b.endvisit as endvisit,b.statuss as statuss from patient_reg a,visit_details b where (b.statuss = @searchquery or b.statuss = @alsoo) and a.reg_no = b.reg_no order by namee"
                 End If
             End If
 
             With selectcmd
                 .CommandText = sql
                 .Connection = mysqlconn
-                ' Only the stage query uses this parameter. The other two queries ignore it.
+                ' Only the stage query uses these parameters (a second status for stages the panel counts under two). The other two queries ignore them.
                 .Parameters.AddWithValue("@searchquery", notnot)
+                .Parameters.AddWithValue("@alsoo", alsoo)
             End With
 
             With mysqlda
@@ -80,7 +81,7 @@ Public Class quickview
                     ' Loading the photo through a memory stream and disposing the file image
                     ' releases the file handle, so the photo file is not held open while the grid
                     ' shows it.
-                    If System.IO.File.Exists(dtb.Rows(i).Item("imageloc")) Then
+                    If System.IO.File.Exists(dtb.Rows(i).Item("imageloc").ToString()) Then
                         Dim imgg = Image.FromFile(dtb.Rows(i).Item("imageloc"))
                         imgg.Save(ms, imgg.RawFormat)
                         img = Image.FromStream(ms)
@@ -88,7 +89,7 @@ Public Class quickview
                         ms.Close()
                     Else
                         ' Rows with no photo file show no_image.png from the application folder.
-                        Dim imgg = Image.FromFile(Application.StartupPath & "\no_image.png")
+                        Dim imgg = Image.FromFile(IO.Path.Combine(Application.StartupPath, "no_image.png"))
                         imgg.Save(ms, imgg.RawFormat)
                         img = Image.FromStream(ms)
                         imgg.Dispose()
@@ -148,16 +149,16 @@ Public Class quickview
                     visit_details("awaiting consultation")
                 Else
                     If whichtypee = "Waiting for Labs" Then
-                        visit_details("awaiting labs")
+                        visit_details("awaiting labs", "Lab Visit")
                     Else
                         If whichtypee = "To Pharmacy" Then
-                            visit_details("to pharmacy")
+                            visit_details("to pharmacy", "Pharmacy Visit")
                         Else
                             If whichtypee = "Total Admited" Then
                                 visit_details("patient admitted")
                             Else
                                 If whichtypee = "To Scan" Then
-                                    visit_details("awaiting scan")
+                                    visit_details("awaiting scan", "Scan Visit")
                                 Else
                                     If whichtypee = "Birthday Today" Then
                                         visit_details("Birthday Today")

@@ -36,11 +36,11 @@ Partial Public Class pharmacy_main
         ' column, reused for the item rows.
         Dim coln(Me.ITalk_Listview6.Columns.Count) As Integer
         Dim cWid(Me.ITalk_Listview6.Columns.Count) As Integer
-        Dim hft As Font = New Drawing.Font(fontreceiptA4, 12, FontStyle.Bold)
-        Dim hfsh As Font = New Drawing.Font(fontreceiptA4, 10, FontStyle.Bold)
+        Dim hft As Font = New System.Drawing.Font(fontreceiptA4, 12, FontStyle.Bold)
+        Dim hfsh As Font = New System.Drawing.Font(fontreceiptA4, 10, FontStyle.Bold)
         Dim heddd As Font = New Font(fontreceiptA4, 8, FontStyle.Regular)
-        Dim factr As Font = New Drawing.Font("Arial", 12, FontStyle.Regular)
-        Dim facto As Font = New Drawing.Font("Arial", 10, FontStyle.Bold)
+        Dim factr As Font = New System.Drawing.Font("Arial", 12, FontStyle.Regular)
+        Dim facto As Font = New System.Drawing.Font("Arial", 10, FontStyle.Bold)
         ' ps refers to the document's own page settings, so these edits change a4receiptnew
         ' itself.
         Dim ps As Printing.PageSettings = a4receiptnew.DefaultPageSettings
@@ -53,8 +53,8 @@ Partial Public Class pharmacy_main
         ps.PaperSize = a4PaperSize
         a4receiptnew.DefaultPageSettings.Landscape = False
         ps = Nothing
-        Dim head As Font = New Drawing.Font(fontreceiptA42, 12, FontStyle.Regular)
-        Dim heda As Font = New Drawing.Font(fontreceiptA42, 12, FontStyle.Bold)
+        Dim head As Font = New System.Drawing.Font(fontreceiptA42, 12, FontStyle.Regular)
+        Dim heda As Font = New System.Drawing.Font(fontreceiptA42, 12, FontStyle.Bold)
         Dim thickPen As Pen = New Pen(Color.Black, 4)
         Dim alf As Font
         Dim aligningg As Font

@@ -443,7 +443,7 @@ Public Class all_stock_changes
 
             'Start Excel and get Application object.
             Dim ExcelGuid As New Guid("00024500-0000-0000-C000-000000000046")
-            Dim oExcel As Excel.Application = System.Activator.CreateInstance(Type.GetTypeFromCLSID(ExcelGuid))
+            Dim oExcel As Excel.Application = System.Activator.CreateInstance(GetType(Excel.Application))
             Dim obook As Excel.Workbook
             Dim osheet As Excel.Worksheet
             'Get a new workbook.

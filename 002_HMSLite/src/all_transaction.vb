@@ -524,7 +524,7 @@ Public Class all_transaction
 
             ' Get the reference of this Excel Application
             Dim AppGuid As Guid = New Guid("00024500-0000-0000-C000-000000000046")
-            oXL = Activator.CreateInstance(Type.GetTypeFromCLSID(AppGuid))
+            oXL = Activator.CreateInstance(GetType(Microsoft.Office.Interop.Excel.Application))
             Dim misValue As Object = System.Reflection.Missing.Value
 
             If oXL Is Nothing Then

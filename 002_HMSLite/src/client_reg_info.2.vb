@@ -65,7 +65,7 @@ Partial Public Class client_reg_info
         Dim col = New AutoCompleteStringCollection
         ' Distinct keeps each district once in both the dropdown and the suggestion list, even
         ' when many rows share a district.
-        Dim fill = (From row In regiondisttable Select row("district").ToString()).Distinct()
+        Dim fill = (From row In regiondisttable Select district = row("district").ToString()).Distinct()
         For Each item In fill
             ComboBox1.Items.Add(item)
             col.Add(item)

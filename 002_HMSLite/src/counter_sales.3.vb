@@ -22,7 +22,7 @@ Partial Public Class counter_sales
         Dim top_yp As Integer
         Dim g As Graphics = e.Graphics
         Dim left_yp As Integer = 20
-        Dim drawFont As New Drawing.Font(fontreceipt, 9, FontStyle.Regular)
+        Dim drawFont As New System.Drawing.Font(fontreceipt, 9, FontStyle.Regular)
         Dim linecolor As Brush = System.Drawing.Brushes.Black
         Dim yp As Integer = 0
         Dim right_yp As Integer = 0

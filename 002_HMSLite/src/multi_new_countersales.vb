@@ -74,7 +74,7 @@ Public Class multi_new_countersales
         Dim fm As New multi_counter_sales
         ' MdiParent is set before Show so that activation adds the tab.
         fm.MdiParent = Me
-        AddHandler test_with_multi_instances.EVENTNAME, AddressOf FUNCTIONAME
+        AddHandler multi_popcounterchange.EVENTNAME, AddressOf FUNCTIONAME
 
 
         fm.ShowIcon = True

@@ -217,7 +217,7 @@ Partial Public Class pharmacy_main
 
         ' Excel is created from its COM class id instead of a compile-time New.
         Dim GUID As System.Guid = New System.Guid("00024500-0000-0000-C000-000000000046")
-        Dim t As System.Type = System.Type.GetTypeFromCLSID(GUID)
+        Dim t As System.Type = GetType(Microsoft.Office.Interop.Excel.Application)
         Dim missing As Object = System.Reflection.Missing.Value
 
         Dim xlApp As Microsoft.Office.Interop.Excel.Application
@@ -313,7 +313,7 @@ Partial Public Class pharmacy_main
             Dim i As Integer
             Dim file_fullname As String
             Dim GUID As System.Guid = New System.Guid("00024500-0000-0000-C000-000000000046")
-            Dim t As System.Type = System.Type.GetTypeFromCLSID(GUID)
+            Dim t As System.Type = GetType(Microsoft.Office.Interop.Excel.Application)
             Dim missing As Object = System.Reflection.Missing.Value
 
             Dim xlApp As Microsoft.Office.Interop.Excel.Application

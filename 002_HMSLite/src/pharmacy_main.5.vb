@@ -38,8 +38,7 @@ Partial Public Class pharmacy_main
             'insert the item values from database
             inventory_list.BeginUpdate()
             While reader.Read
-                ' inventory_list is not cleared in this method, so rows are added to any already
-                ' shown. cleartextbox empties it between loads.
+                ' ao emptied inventory_list above, so the list holds only the rows of this load.
                 it = inventory_list.Items.Add(reader("itemcode"))
                 it.SubItems.Add(reader("productname"))
                 it.SubItems.Add(reader("genericname"))
@@ -147,10 +146,18 @@ Partial Public Class pharmacy_main
         reader.Dispose()
         Dim bp3 As Integer = 0
         bp3 = inventory_list.Items.Count
-        ' This counts every row in inventory_list, including any rows left from an earlier load.
+        ' This counts the rows of this load, as ao emptied the list first.
         Me.MetroLabel3.Text = bp3
         SplashScreenManager.CloseForm(False)
         Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread at the start of loadstores2, so each load starts from an empty stock
+    ''' list.
+    ''' </summary>
+    Public Sub ao(ByVal param As Object)
+        inventory_list.Items.Clear()
     End Sub
 
     ''' <summary>

@@ -108,10 +108,16 @@ Partial Public Class pharmacy_main
         newsearchcmd.Dispose()
         myreader.Dispose()
 
-        ' The count is read from the list, so it includes any rows already in it before this
-        ' method ran.
+        ' prepareinventorysearch emptied the list first, so the count is the number of matches.
         countresult = inventory_list.Items.Count
         MetroLabel3.Text = countresult
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread before searchinventory reads, so the list shows only the matches.
+    ''' </summary>
+    Public Sub prepareinventorysearch(ByVal param As Object)
+        inventory_list.Items.Clear()
     End Sub
 
     Private Sub inventory_list_DoubleClick(sender As Object, e As EventArgs)
@@ -258,6 +264,14 @@ Partial Public Class pharmacy_main
 
         countresult = inventory_list.Items.Count
         MetroLabel3.Text = countresult
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread before loadstores2_withoutsplash reads, so the reload replaces the
+    ''' rows instead of adding to them.
+    ''' </summary>
+    Public Sub prepareinventoryload(ByVal param As Object)
+        inventory_list.Items.Clear()
     End Sub
 
     Public Sub populateproduct()

@@ -1,0 +1,117 @@
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+
+' The forms are driven one test at a time, on one thread's message loop at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Database and message-loop helpers shared by the tests.</summary>
+Public Module TestSupport
+    Public Const Conn As String = "server=localhost; user id=root;port=3306; password=; database = hms_lite"
+
+    ''' <summary>
+    ''' The programs read their files beside the running executable (Application.StartupPath), which
+    ''' under the test runner is the test host's folder: put the shipped files there once.
+    ''' </summary>
+    Public Sub ShipFiles()
+        Dim here = AppDomain.CurrentDomain.BaseDirectory
+        For Each name In {"serverip.txt", "no_image.png"}
+            If IO.File.Exists(IO.Path.Combine(here, name)) Then IO.File.Copy(IO.Path.Combine(here, name), IO.Path.Combine(Application.StartupPath, name), True)
+        Next
+    End Sub
+
+    Public Sub Exec(sql As String, ParamArray args() As Object)
+        Using c As New MySqlConnection(Conn)
+            c.Open()
+            Using cmd As New MySqlCommand(sql, c)
+                For i = 0 To args.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, args(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Function Scalar(sql As String, ParamArray args() As Object) As Object
+        Using c As New MySqlConnection(Conn)
+            c.Open()
+            Using cmd As New MySqlCommand(sql, c)
+                For i = 0 To args.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, args(i))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Pumps the message loop until the condition holds or the time runs out.</summary>
+    Public Function PumpUntil(cond As Func(Of Boolean), Optional ms As Integer = 15000) As Boolean
+        Dim sw = Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            If cond() Then Return True
+            Threading.Thread.Sleep(20)
+        Loop While sw.ElapsedMilliseconds < ms
+        Return cond()
+    End Function
+
+    ''' <summary>
+    ''' Runs the action and answers every message box it shows (OK, or the given button), from a
+    ''' timer on this thread; returns the texts shown, one a line.
+    ''' </summary>
+    Public Function Messages(action As Action, Optional answer As DialogResult = DialogResult.OK) As String
+        Dim seen As New List(Of String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                       seen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                       f.DialogResult = answer
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+            PumpUntil(Function() False, 300)
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return String.Join(vbLf, seen)
+    End Function
+
+    ''' <summary>
+    ''' Runs the action, which opens a form named formName modally; once it is shown, onOpen looks at
+    ''' it, then it is closed. Message boxes on the way are answered OK; returns their texts.
+    ''' </summary>
+    Public Function WithDialog(action As Action, formName As String, onOpen As Action(Of Form)) As String
+        Dim t As New Timer With {.Interval = 100}
+        Dim failure As Exception = Nothing
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = formName AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Try
+                                   onOpen(f)
+                               Catch ex As Exception
+                                   failure = ex
+                               End Try
+                               f.Close()
+                           End Sub
+        t.Start()
+        Dim text As String
+        Try
+            text = Messages(action)
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Return text
+    End Function
+
+    ''' <summary>Calls a form's own (private) handler by name, as its Handles clause would.</summary>
+    Public Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, New Object() {target, If(e, EventArgs.Empty)})
+    End Sub
+End Module
