@@ -114,4 +114,35 @@ Public Module TestSupport
     Public Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, New Object() {target, If(e, EventArgs.Empty)})
     End Sub
+
+    ''' <summary>002's start form, shown as the program shows it at start (its default instance).</summary>
+    Public Function MainForm() As HMS_Lite.main_form
+        ShipFiles()
+        Dim m = HMS_Lite.My.MyProject.Forms.main_form
+        If Not m.Visible Then
+            m.Show()
+            PumpUntil(Function() m.Visible, 5000)
+            PumpUntil(Function() False, 300)
+        End If
+        Return m
+    End Function
+
+    ''' <summary>Fills main_form's sign-in panel (area, user, password); the caller clicks Login.</summary>
+    Public Function TypeSignIn(area As String, Optional user As String = "admin", Optional password As String = "admin") As HMS_Lite.main_form
+        Dim m = MainForm()
+        m.Panel11.Show()
+        m.MetroComboBox1.Text = area
+        m.MetroTextBox5.Text = user
+        m.MetroTextBox4.Text = password
+        Return m
+    End Function
+
+    ''' <summary>
+    ''' Signs in to an area whose screen opens modally, and hands that screen (formName) to onOpen
+    ''' while it is shown; it is closed after. Returns the texts of the message boxes on the way.
+    ''' </summary>
+    Public Function SignInTo(area As String, formName As String, onOpen As Action(Of Form)) As String
+        Dim m = TypeSignIn(area)
+        Return WithDialog(Sub() m.ITalk_Button_23.PerformClick(), formName, onOpen)
+    End Function
 End Module
