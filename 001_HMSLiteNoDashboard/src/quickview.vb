@@ -230,7 +230,28 @@ Public Class quickview
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Texts a birthday greeting to the patient last right-clicked (rowIndex) at the phone number
+    ''' patient_reg holds, through the SMS gateway. The panel keeps no gateway key or sender id, so
+    ''' both go empty.
+    ''' </summary>
     Private Sub SendMessageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SendMessageToolStripMenuItem.Click
-        MsgBox("")
+        Try
+            Dim tel As Object
+            Using conn As New MySqlConnection(connection)
+                conn.Open()
+                Dim telcmd As New MySqlCommand("select tel from patient_reg where reg_no = @reg_no", conn)
+                telcmd.Parameters.AddWithValue("@reg_no", MetroGrid2.Rows(rowIndex).Cells(2).Value)
+                tel = telcmd.ExecuteScalar()
+            End Using
+            If tel Is Nothing OrElse String.IsNullOrWhiteSpace(tel.ToString()) Then
+                MsgBox("This patient has no phone number")
+                Exit Sub
+            End If
+            SmsGateway.Send("", "", tel.ToString(), "Happy Birthday " & MetroGrid2.Rows(rowIndex).Cells(4).Value.ToString() & "! Best wishes from all of us.")
+            MsgBox("Done")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
     End Sub
 End Class

@@ -301,13 +301,18 @@ Partial Public Class pharmacy_main
 
         Call addcolors()
         Call loadinsurednoncompany()
+        If My.Settings.printreceipt = "Yes" Then
+            MetroCheckBox1.Checked = True
+        Else
+            MetroCheckBox1.Checked = False
+        End If
         ' Lets the form see key presses before the focused control does.
         Me.KeyPreview = True
 
 
     End Sub
 
-    Private Sub ITalk_Button_16_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_16_Click(sender As Object, e As EventArgs) Handles ITalk_Button_16.Click
         Call loadstores2()
     End Sub
     Public Sub automa()

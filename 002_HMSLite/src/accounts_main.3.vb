@@ -117,7 +117,31 @@ Partial Public Class accounts_main
         Me.Close()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub HomeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HomeToolStripMenuItem.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage1.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage1
+    End Sub
+
+    Private Sub ClinicalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClinicalsToolStripMenuItem.Click, MetroTile5.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage2.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage2
+    End Sub
+
+    Private Sub RadiologyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RadiologyToolStripMenuItem.Click, MetroTile8.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage3.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage3
+    End Sub
+
+    Private Sub MetroTile9_Click(sender As Object, e As EventArgs) Handles MetroTile9.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage4.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage4
+    End Sub
+
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click, MetroTile10.Click
         payment_settings.Close()
         payment_settings.ShowDialog()
     End Sub

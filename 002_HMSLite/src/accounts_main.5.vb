@@ -213,13 +213,18 @@ Partial Public Class accounts_main
     End Sub
 
     Private Sub runmerge2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles runmerge2.RunWorkerCompleted
-        MsgBox("All exported Excels sheets are saved on Desktop with the Record Name", vbInformation, "")
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+        Else
+            MsgBox("All exported Excels sheets are saved on Desktop with the Record Name", vbInformation, "")
+        End If
         ToolStripStatusLabel3.Text = ""
         ToolStripStatusLabel3.Text = ""
         ToolStripProgressBar1.Value = 0
     End Sub
 
     Private Sub ITalk_Button_25_Click(sender As Object, e As EventArgs) Handles ITalk_Button_25.Click
+        excell()
     End Sub
 
     ''' <summary>

@@ -4,7 +4,7 @@ Imports DevExpress.XtraSplashScreen
 Partial Public Class add_item
     Inherits MetroFramework.Forms.MetroForm
 
-    Private Sub add_item_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+    Private Sub add_item_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop, ListView1.DragDrop
         ' autoConvert True also accepts drop data that can be converted to the file-drop format.
         ' The result is an array of full paths.
         Dim a() As String = DirectCast(e.Data.GetData("FileDrop", True), String())
@@ -41,7 +41,80 @@ Partial Public Class add_item
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 
-    Private Sub drag_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+    Private Sub ITalk_Button_13_Click(sender As Object, e As EventArgs) Handles ITalk_Button_13.Click
+        ' Picks a workbook and imports it the same way as a file dropped on the form.
+        OpenFileDialog1.FileName = ""
+        OpenFileDialog1.Filter = "Excel Files (*.xlsx;*.xls)|*.xlsx;*.xls"
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Return
+
+        workbookfile = OpenFileDialog1.FileName
+
+        Label4.Text = "Searching for items"
+        Label4.Show()
+        Label3.Text = ""
+        pblist.Value = 0
+        counter = 0
+        MyExcelRowList.Clear() 'Clear previously Imported Items' List
+
+        SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
+        SplashScreenManager.Default.SetWaitFormDescription("Searching for items")
+
+        BackgroundWorker1.RunWorkerAsync()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the workbook off the UI thread, then hands each row to ProgressChanged, which runs on
+    ''' the UI thread and adds it to the cart.
+    ''' </summary>
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        GetExcelData()
+        For Each row As MyExcelRows In MyExcelRowList
+            counter += 1
+            BackgroundWorker1.ReportProgress(CInt(counter * 100 / MyExcelRowList.Count), row)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds one imported row to the cart in the columns addtokart writes. The sheet has no old
+    ''' price, so the selling price stands for both, and critical is "No".
+    ''' </summary>
+    Private Sub BackgroundWorker1_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
+        Dim rowdata As MyExcelRows = e.UserState
+        Dim currentListViewItem As ListViewItem = ListView1.Items.Add(ListView1.Items.Count + 1)
+        currentListViewItem.SubItems.Add(rowdata.Item_No)
+        currentListViewItem.SubItems.Add(rowdata.productname)
+        currentListViewItem.SubItems.Add(rowdata.genericname)
+        currentListViewItem.SubItems.Add(rowdata.barcode)
+        currentListViewItem.SubItems.Add(rowdata.UOM)
+        currentListViewItem.SubItems.Add(rowdata.qty)
+        currentListViewItem.SubItems.Add(rowdata.costprice)
+        currentListViewItem.SubItems.Add(rowdata.sellingprice)
+        currentListViewItem.SubItems.Add(rowdata.sellingprice)
+        currentListViewItem.SubItems.Add(rowdata.expdate)
+        currentListViewItem.SubItems.Add(rowdata.Mini_Stock_Level)
+        currentListViewItem.SubItems.Add(rowdata.Maxi_Stock_Level)
+        currentListViewItem.SubItems.Add(rowdata.Reorder_level)
+        currentListViewItem.SubItems.Add("No")
+        currentListViewItem.SubItems.Add(rowdata.drugcat)
+        If (currentListViewItem.Index Mod 3 = 0) Then
+            currentListViewItem.BackColor = Color.AliceBlue
+        End If
+        pblist.Value = e.ProgressPercentage
+        Label3.Text = counter & " of " & MyExcelRowList.Count
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        SplashScreenManager.CloseForm(False)
+        Label4.Hide()
+        ' A workbook that could not be read is reported; rows already read stay in the cart.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation, "")
+        End If
+        RemoveListViewDuplicates(New ListView.ListViewItemCollection(ListView1), 1)
+        calculateprofit()
+    End Sub
+
+    Private Sub drag_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter, ListView1.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Without the Copy effect, the drop is refused and DragDrop never fires.
             e.Effect = DragDropEffects.Copy
@@ -67,6 +140,7 @@ Partial Public Class add_item
         MetroTextBox4.Text = DateTime.Now.ToString("ddMMyyhhmmss")
         ' The form needs AllowDrop set, or DragEnter and DragDrop are never raised.
         Me.AllowDrop = True
+        ListView1.AllowDrop = True
     End Sub
 
     Private Function GetExcelData() As Boolean

@@ -280,6 +280,97 @@ Partial Public Class add_item
         calculateprofit()
     End Sub
     ''' <summary>
+    ''' Receive to Shop: every cart line is received as quickstockadd receives one item. The item
+    ''' code is added to (one inventory row with that code) or inserted, the cost is posted to the
+    ''' journal and a stocktrail line is written under the invoice, batch and supplier typed above
+    ''' the cart. Columns as addtokart writes them: 1 item code, 2 product, 3 generic, 4 barcode,
+    ''' 5 UOM, 6 qty, 7 cost, 8 old selling price, 9 new selling price, 10 expiry, 11 mini,
+    ''' 12 max, 13 reorder, 14 critical, 15 category.
+    ''' </summary>
+    Private Sub ITalk_Button_21_Click(sender As Object, e As EventArgs) Handles ITalk_Button_21.Click
+        If ListView1.Items.Count = 0 Then Return
+        Try
+            SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
+            SplashScreenManager.Default.SetWaitFormDescription("Receiving to store")
+            Dim timenow As DateTime = Now
+            Dim mysqlconrec As New MySqlConnection(connection)
+            mysqlconrec.Open()
+            For Each line As ListViewItem In ListView1.Items
+                Dim itemcode As String = line.SubItems(1).Text
+                Dim qty As Integer = CInt(line.SubItems(6).Text)
+                Dim costprice As Decimal = CDec(line.SubItems(7).Text)
+                Dim sellingprice As Decimal = CDec(line.SubItems(9).Text)
+
+                fifo_implementation(itemcode, line.SubItems(2).Text, qty, costprice)
+
+                Dim command As New MySqlCommand("SELECT count(*) FROM inventory WHERE itemcode = @itemcode", mysqlconrec)
+                command.Parameters.AddWithValue("@itemcode", itemcode)
+                If CInt(command.ExecuteScalar()) = 1 Then
+                    command = New MySqlCommand("update inventory set genericname=@genericname,productname=@productname,uom=@uom,qty=qty+@qty,costprice=@costprice,oldsp=@oldsp,sellingprice=@sellingprice,critical=@critical,minilevel=@minilevel,maxlevel=@maxlevel,reorderlevel=@reorderlevel,expiringdate=@expiringdate,barcode=@barcode,productcategory=@productcategory,dateupdated=@date,updatedby=@user where itemcode = @itemcode", mysqlconrec)
+                Else
+                    command = New MySqlCommand("INSERT INTO inventory (itemcode,productname,genericname,uom,qty,costprice,oldsp,sellingprice,critical,minilevel,maxlevel,reorderlevel,expiringdate,barcode,productcategory,dateadded,addedby) values (@itemcode,@productname,@genericname,@uom,@qty,@costprice,@oldsp,@sellingprice,@critical,@minilevel,@maxlevel,@reorderlevel,@expiringdate,@barcode,@productcategory,@date,@user)", mysqlconrec)
+                End If
+                command.Parameters.AddWithValue("@itemcode", itemcode)
+                command.Parameters.AddWithValue("@productname", line.SubItems(2).Text.Trim(charsToTrim))
+                command.Parameters.AddWithValue("@genericname", line.SubItems(3).Text.Trim(charsToTrim))
+                command.Parameters.AddWithValue("@barcode", line.SubItems(4).Text)
+                command.Parameters.AddWithValue("@uom", line.SubItems(5).Text.Trim(charsToTrim))
+                command.Parameters.AddWithValue("@qty", qty)
+                command.Parameters.AddWithValue("@costprice", costprice)
+                command.Parameters.AddWithValue("@oldsp", CDec(line.SubItems(8).Text))
+                command.Parameters.AddWithValue("@sellingprice", sellingprice)
+                command.Parameters.AddWithValue("@expiringdate", line.SubItems(10).Text)
+                command.Parameters.AddWithValue("@minilevel", line.SubItems(11).Text)
+                command.Parameters.AddWithValue("@maxlevel", line.SubItems(12).Text)
+                command.Parameters.AddWithValue("@reorderlevel", line.SubItems(13).Text)
+                command.Parameters.AddWithValue("@critical", line.SubItems(14).Text)
+                command.Parameters.AddWithValue("@productcategory", line.SubItems(15).Text.Trim(charsToTrim))
+                command.Parameters.AddWithValue("@date", timenow.ToString("yyyy-MM-dd"))
+                command.Parameters.AddWithValue("@user", currentlyloggedInusername)
+                command.ExecuteNonQuery()
+
+                post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "PO" & Date.Now.ToString("ddMMyyyyhhmmss"), "000002-INVENTORY ACCOUNT", 0, CDec(qty * costprice), "Receiving Stock", currentlyloggedInusername)
+                post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "PO" & Date.Now.ToString("ddMMyyyyhhmmss"), "000001-CASH ACCOUNT", CDec(qty * costprice), 0, "Receiving Stock", currentlyloggedInusername)
+
+                command = New MySqlCommand("INSERT INTO stocktrail (batchno,itemcode,productname,genericname,qty,invoiceno,stockvalue,stockvalueofprofit,sellingprice,costprice,addedby,dateadded,expiringdate,supplier,productcategory) values (@batchno,@itemcode,@productname,@genericname,@qty,@invoiceno,@stockvalue,@stockvalueofprofit,@sellingprice,@costprice,@addedby,@dateadded,@expiringdate,@supplier,@productcategory)", mysqlconrec)
+                command.Parameters.AddWithValue("@batchno", MetroTextBox2.Text)
+                command.Parameters.AddWithValue("@itemcode", itemcode)
+                command.Parameters.AddWithValue("@productname", line.SubItems(2).Text.Trim(charsToTrim))
+                command.Parameters.AddWithValue("@genericname", line.SubItems(3).Text.Trim(charsToTrim))
+                command.Parameters.AddWithValue("@qty", qty)
+                command.Parameters.AddWithValue("@invoiceno", MetroTextBox4.Text)
+                command.Parameters.AddWithValue("@stockvalue", qty * sellingprice)
+                command.Parameters.AddWithValue("@stockvalueofprofit", (qty * sellingprice) - (qty * costprice))
+                command.Parameters.AddWithValue("@sellingprice", sellingprice)
+                command.Parameters.AddWithValue("@costprice", costprice)
+                command.Parameters.AddWithValue("@addedby", currentlyloggedInusername)
+                command.Parameters.AddWithValue("@dateadded", timenow.ToString("yyyy-MM-dd hh:mm:ss tt"))
+                command.Parameters.AddWithValue("@expiringdate", line.SubItems(10).Text)
+                command.Parameters.AddWithValue("@supplier", MetroTextBox1.Text)
+                command.Parameters.AddWithValue("@productcategory", line.SubItems(15).Text.Trim(charsToTrim))
+                command.ExecuteNonQuery()
+            Next
+            ' The supplier list that automa offers is read from stockreceived.
+            Dim supplier As New MySqlCommand("INSERT INTO stockreceived (supplier) values (@supplier)", mysqlconrec)
+            supplier.Parameters.AddWithValue("@supplier", MetroTextBox1.Text)
+            supplier.ExecuteNonQuery()
+            mysqlconrec.Close()
+            SplashScreenManager.CloseForm(False)
+            MsgBox("Stock successfully been received into shop", MsgBoxStyle.Information, "")
+
+            ListView1.Items.Clear()
+            ListView2.Items.Clear()
+            calculateprofit()
+            MetroTextBox2.Text = DateTime.Now.ToString("ddMMyyhhmmss")
+            MetroTextBox4.Text = DateTime.Now.ToString("ddMMyyhhmmss")
+            If automa.IsBusy = False Then automa.RunWorkerAsync()
+        Catch ex As Exception
+            SplashScreenManager.CloseForm(False)
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Totals are rebuilt from every row. For example, NumericUpDown4 10, cost 2.50 and selling
     ''' 4.00 give cost 25.00, sale 40.00 and profit 15.00.
     ''' </summary>
@@ -495,7 +586,7 @@ GenerateRndId:
             ComboBox1.Text = ""
         End If
     End Sub
-    Private Sub ITalk_Button_12_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_12_Click(sender As Object, e As EventArgs) Handles ITalk_Button_12.Click
         Try
 
             Dim mysqlcommin As MySqlCommand
@@ -535,6 +626,13 @@ GenerateRndId:
 
         End Try
 
+    End Sub
+
+    Private Sub NumericUpDown6_KeyDown(sender As Object, e As KeyEventArgs) Handles NumericUpDown6.KeyDown
+        ' The selling price is the last field of a line: Enter adds the line to the cart.
+        If e.KeyCode = Keys.Enter Then
+            ITalk_Button_11.PerformClick()
+        End If
     End Sub
 
     Private Sub ITalk_Button_14_Click(sender As Object, e As EventArgs) Handles ITalk_Button_14.Click

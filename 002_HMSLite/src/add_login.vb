@@ -15,6 +15,7 @@ Public Class add_login
         ListView1.Items.Add("Laboratary")
         ListView1.Items.Add("Accounting")
         ListView1.Items.Add("Pharmacy")
+        ListView1.Items.Add("Drug Dispencing")
         If ITalk_Button_11.Text = "Update" Then
 
             For i = 0 To arraylist1.Length - 1

@@ -11,7 +11,7 @@ Public Class backup_form
         Dim sfd As New SaveFileDialog()
         sfd.Filter = "SQL|*.sql"
         sfd.Title = "Create Backup"
-        sfd.InitialDirectory = "D:\"
+        sfd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         ' The 12-hour clock plus AM/PM designator keeps names distinct; for example, 14:05 gives
         ' "0205PM" as the last part.
         sfd.FileName = "zalvolin_backup_" & Date.Now.ToString("ddMMyyyyhhmmtt")
@@ -50,7 +50,7 @@ Public Class backup_form
                 .Filter = "SQL|*.sql"
                 .FilterIndex = 4
                 .Title = "Restore Backup"
-                ofd.InitialDirectory = "D:\"
+                ofd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             End With
 
             If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -15,6 +15,17 @@ Public Class capture_vitals
         saveinfo()
     End Sub
     ''' <summary>
+    ''' The read-only "Calculated BMI" box follows weight (kg) and height (cm): BMI = kg / m²,
+    ''' e.g. 70 kg and 175 cm give 22.9.
+    ''' </summary>
+    Private Sub NumericUpDown5_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged
+        If NumericUpDown6.Value > 0 Then
+            TextBox1.Text = Math.Round(NumericUpDown5.Value / ((NumericUpDown6.Value / 100) * (NumericUpDown6.Value / 100)), 1).ToString()
+        Else
+            TextBox1.Text = ""
+        End If
+    End Sub
+    ''' <summary>
     ''' Updates the visit's existing vitals row if there is one; otherwise inserts a row and moves
     ''' the visit to awaiting consultation. The form closes only after the write and the log entry
     ''' both succeed.

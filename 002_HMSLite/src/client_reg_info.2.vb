@@ -133,8 +133,8 @@ Partial Public Class client_reg_info
 
     Public Sub saveinfo(ByVal startvisitstatus As String)
         ' The directory is created before any database work, whichever path is taken.
-        If Not System.IO.Directory.Exists("C:\systempics\") Then
-            System.IO.Directory.CreateDirectory("C:\systempics\")
+        If Not System.IO.Directory.Exists(connection_module.serverpiclocation) Then
+            System.IO.Directory.CreateDirectory(connection_module.serverpiclocation)
 
         Else
 
@@ -208,7 +208,7 @@ Partial Public Class client_reg_info
                         .Parameters.AddWithValue("@payeeinfo2", MetroTextBox12.Text)
                         .Parameters.AddWithValue("@payeeinfo3", MetroTextBox13.Text)
 
-                        .Parameters.AddWithValue("@imageloc", "C:\systempics\" + MetroTextBox3.Text + ".png")
+                        .Parameters.AddWithValue("@imageloc", connection_module.serverpiclocation + MetroTextBox3.Text + ".png")
                         ' The date is stored as text with the month first and two-digit day and
                         ' month.
                         .Parameters.AddWithValue("@dateupdated", DateTime.Now.ToString("MM/dd/yyyy"))

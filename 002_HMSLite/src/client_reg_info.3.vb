@@ -214,8 +214,8 @@ Partial Public Class client_reg_info
         End Try
     End Sub
     Public Sub startvisit(ByVal startvisit As String, ByVal visitid As String)
-        If Not (System.IO.Directory.Exists("C:\systempics\")) Then
-            System.IO.Directory.CreateDirectory("C:\systempics\")
+        If Not (System.IO.Directory.Exists(serverpiclocation)) Then
+            System.IO.Directory.CreateDirectory(serverpiclocation)
         End If
         Try
             Dim cnnssw As New MySqlConnection
@@ -376,12 +376,12 @@ Partial Public Class client_reg_info
 
     Private Sub SplitButton2_Click(sender As Object, e As EventArgs) Handles SplitButton2.Click
         ' Closing first lets the print form be shown again as a fresh dialog. "Print Supplementary
-        ' Sheet" keeps whatever whichtypee was set last.
+        ' Sheet" prints the patient's details as the registration card does.
         printss.Close()
         If SplitButton2.Text = "Print Registration Card" Then
             printss.whichtypee = "generatecard"
         ElseIf SplitButton2.Text = "Print Supplementary Sheet" Then
-
+            printss.whichtypee = "generatecard"
         ElseIf SplitButton2.Text = "Barcode Card Print" Then
             printss.whichtypee = "generatecardbarcode"
         End If
@@ -454,9 +454,9 @@ Partial Public Class client_reg_info
         RemoveHandler Application.Idle, AddressOf AppIdle
         ' The image is copied into a memory stream and the file-backed image is disposed, because
         ' Image.FromFile keeps the file locked until that image is disposed.
-        If File.Exists(MyPicturesFolder + "\" + framesavedcurrent) Then
+        If File.Exists(Path.Combine(MyPicturesFolder, framesavedcurrent)) Then
             Dim msForImg As New System.IO.MemoryStream
-            Dim imgForPB As Image = Image.FromFile(MyPicturesFolder + "\" + framesavedcurrent)
+            Dim imgForPB As Image = Image.FromFile(Path.Combine(MyPicturesFolder, framesavedcurrent))
             imgForPB.Save(msForImg, imgForPB.RawFormat)
             PictureBox1.Image = Image.FromStream(msForImg)
             imgForPB.Dispose()

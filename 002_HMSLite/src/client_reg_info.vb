@@ -158,9 +158,9 @@ Partial Public Class client_reg_info
     Public barcodetext As String
 
     ''' <summary>
-    ''' This absolute path is fixed and is the same on every machine that runs the form.
+    ''' The snapshot folder beside the program.
     ''' </summary>
-    Dim MyPicturesFolder As String = "C:\Temp_Pictures"
+    Dim MyPicturesFolder As String = IO.Path.Combine(Application.StartupPath, "Temp_Pictures")
 
     Dim vidCapture As Emgu.CV.Capture
     ''' <summary>

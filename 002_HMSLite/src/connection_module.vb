@@ -13,7 +13,9 @@ Module connection_module
     Dim mysqlconn As MySqlConnection
 
     Public everydatenow As Date = DateTime.Now.ToString("MM/dd/yyyy hh:mm tt")
-    Public serverpiclocation As String = "C:\systempics\"
+    Public serverpiclocation As String = IO.Path.Combine(Application.StartupPath, "systempics") & IO.Path.DirectorySeparatorChar
+    ' The company logo folder (c:\poslite_comlogo\ on Windows) lies beside the program.
+    Public comlogolocation As String = IO.Path.Combine(Application.StartupPath, "poslite_comlogo")
     Public currentlyloggedIn As String
     Public currentlyloggedInusername As String
 

@@ -59,7 +59,7 @@ Partial Public Class consultation
             ' two spaces before "for".
             mystring = mystring & "select concat(dose, ' ' , unit , ', ' , route , ' (' , frequency , ') ' , ' for ' , duration , ' ' , unit2) as treatment,drugname,instructions from treatment where visitid=@visitid;"
             mystring = mystring & "select namee,orderstatus,certainty from diagcon where visitid=@visitid and typee='Diagnosis';"
-            mystring = mystring & "select namee,orderstatus,datee from diagcon where visitid=@visitid and typee='Diagnosis';"
+            mystring = mystring & "select namee,orderstatus,datee from diagcon where visitid=@visitid and typee='Condition';"
             ' Allergies are keyed by reg_no rather than visitid, so every allergy on record for
             ' the patient is listed.
             mystring = mystring & "select allergy,reaction,severity,comment from allergy where reg_no=@reg_no"

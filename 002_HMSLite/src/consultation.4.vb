@@ -477,6 +477,18 @@ Partial Public Class consultation
         addtodruglist()
     End Sub
 
+    ''' <summary>
+    ''' "Clear" empties the drug entry and puts the dose, unit, frequency, route, duration and
+    ''' instructions back to their defaults, ready for the next drug.
+    ''' </summary>
+    Private Sub ITalk_Button_28_Click(sender As Object, e As EventArgs) Handles ITalk_Button_28.Click
+        ComboBox10.Text = ""
+        TextBox5.Text = ""
+        ListBox2.Items.Clear()
+        drugdefaults()
+        ComboBox10.Focus()
+    End Sub
+
     Sub addtodruglist()
         ' An empty or blank drug name records nothing.
         If String.IsNullOrWhiteSpace(ComboBox10.Text) Then

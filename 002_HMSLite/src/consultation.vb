@@ -19,7 +19,7 @@ Partial Public Class consultation
     Friend WithEvents RadioButton16 As System.Windows.Forms.RadioButton
     Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
 
-    Private Sub consultation_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub consultation_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' Refreshes the main patient list so changes made here show once this form closes.
         main_form.loaddoctors_patient()
@@ -27,7 +27,7 @@ Partial Public Class consultation
 
 
     End Sub
-    Private Sub consultation_Load(sender As Object, e As EventArgs)
+    Private Sub consultation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         Dim ComponentList As AutoCompleteStringCollection = New AutoCompleteStringCollection()
         Dim ComponentList2 As AutoCompleteStringCollection = New AutoCompleteStringCollection()
@@ -65,7 +65,7 @@ Partial Public Class consultation
     ''' Test buttons are built on Shown rather than Load, so the maximized form appears before the
     ''' panels fill.
     ''' </summary>
-    Private Sub consultation_Shown(sender As Object, e As EventArgs)
+    Private Sub consultation_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         populatecheckboxes()
         loadvitals()
         drugdefaults()

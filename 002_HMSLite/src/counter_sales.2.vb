@@ -263,7 +263,7 @@ Partial Public Class counter_sales
             pay()
         End If
     End Sub
-    Private Sub ITalk_Button_22_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_22_Click(sender As Object, e As EventArgs) Handles ITalk_Button_22.Click
         ' A negative bill total stops payment without a message. Text that is not a number throws
         ' here.
         If Convert.ToDouble(Label2.Text) < 0 Then
@@ -281,7 +281,7 @@ Partial Public Class counter_sales
         Label2.Text = "0.00"
         genereatebillid()
     End Sub
-    Private Sub ITalk_Button_11_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_11_Click(sender As Object, e As EventArgs) Handles ITalk_Button_11.Click
         todaysSales()
     End Sub
 
@@ -350,7 +350,7 @@ Partial Public Class counter_sales
 
     End Sub
 
-    Private Sub counter_sales_Load(sender As Object, e As EventArgs)
+    Private Sub counter_sales_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Panel1.Hide()
         ComboBox1.Enabled = False
         ComboBox2.Focus()
@@ -379,7 +379,7 @@ Partial Public Class counter_sales
     ''' <summary>
     ''' The button text carries the panel state: "&lt;" means closed and "&gt;" means open.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If Button1.Text = "<" Then
 
 
@@ -440,7 +440,7 @@ Partial Public Class counter_sales
         End If
     End Sub
 
-    Private Sub counter_sales_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub counter_sales_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             ' F2 calls payabsolute directly, skipping the negative-total check of the pay button.
             Case Keys.F2

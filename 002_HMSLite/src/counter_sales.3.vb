@@ -14,7 +14,7 @@ Partial Public Class counter_sales
     Friend WithEvents EaN13Barcode1 As MyBarcode.EAN13Barcode
     Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
       ComboBox2.Focus()
     End Sub
     Private Sub pdroller_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdroller.PrintPage

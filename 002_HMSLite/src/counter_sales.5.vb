@@ -307,14 +307,14 @@ Partial Public Class counter_sales
         resetme()
     End Sub
 
-    Private Sub EditRecordToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EditRecordToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditRecordToolStripMenuItem.Click
         editcounterbillrecord()
     End Sub
 
     ''' <summary>
     ''' The choice is stored as the strings "Yes" and "No". payautosaved only checks for "Yes".
     ''' </summary>
-    Private Sub MetroCheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub MetroCheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles MetroCheckBox1.CheckedChanged
         If MetroCheckBox1.Checked = True Then
             My.Settings.printreceipt = "Yes"
             My.Settings.Save()
@@ -324,7 +324,7 @@ Partial Public Class counter_sales
         End If
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         genereatebillid()
     End Sub
 
@@ -332,7 +332,7 @@ Partial Public Class counter_sales
     ''' The search form is closed first, and its table is refilled before ShowDialog. This way it
     ''' opens with fresh customer rows.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         search_customer.Close()
         genereatebillid()
         showdata3()
@@ -360,7 +360,7 @@ Partial Public Class counter_sales
         mycon.Close()
     End Sub
 
-    Private Sub ITalk_Button_220_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_220_Click(sender As Object, e As EventArgs) Handles ITalk_Button_220.Click
         payautosaved()
     End Sub
 
@@ -494,7 +494,7 @@ Partial Public Class counter_sales
         End Try
     End Sub
 
-    Private Sub ITalk_Button_12_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_12_Click(sender As Object, e As EventArgs) Handles ITalk_Button_12.Click
         Dim autosaved As New autosaved_transactions
         autosaved.ToolStripStatusLabel1.Text = "countersales"
         autosaved.ShowDialog()

@@ -10,7 +10,7 @@ Partial Public Class counter_sales
     ''' Loads the autosaved lines of the bill shown in Label7 into the list, numbering rows from 1
     ''' in product-name order.
     ''' </summary>
-    Private Sub sendtocounterbill_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub sendtocounterbill_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles sendtocounterbill.DoWork
         Dim wth As String = ""
         Dim strQuery As String
         mysqlconn = New MySqlConnection
@@ -50,7 +50,7 @@ Partial Public Class counter_sales
         myreader.Dispose()
     End Sub
 
-    Private Sub sendtocounterbill_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub sendtocounterbill_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles sendtocounterbill.RunWorkerCompleted
 
 
         ' Runs only after the load finishes, so the commit sees the reloaded lines.
@@ -204,7 +204,7 @@ Partial Public Class counter_sales
 
     End Sub
 
-    Private Sub ComboBox2_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ComboBox2_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles ComboBox2.KeyPress
         Try
             If CheckBox1.Checked = False Then
                 ' KeyPress fires before the key reaches the text, so the typed character is
@@ -231,7 +231,7 @@ Partial Public Class counter_sales
         End Try
     End Sub
 
-    Private Sub ComboBox2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
 
     End Sub
     Public Sub secondwithorwithourbarcode()
@@ -253,7 +253,7 @@ Partial Public Class counter_sales
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked Then
             PictureBox18.Show()
         Else

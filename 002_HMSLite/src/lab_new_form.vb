@@ -21,7 +21,7 @@ Public Class lab_new_form
 
 
 
-    Private Sub ListView1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ListView1_MouseUp(sender As Object, e As MouseEventArgs) Handles ListView1.MouseUp
         If e.Button <> Windows.Forms.MouseButtons.Left Then
             Dim mI As ListViewItem = ListView1.GetItemAt(e.X, e.Y)
             ' Ensure an item was right-clicked.
@@ -636,9 +636,13 @@ Public Class lab_new_form
 
     End Sub
     Private Sub ComboBox4_KeyDown(sender As Object, e As KeyEventArgs) Handles ComboBox5.KeyDown, ComboBox4.KeyDown
-
-
-
+        ' Enter on the names fills the rest from this client's last record (BackgroundWorker3).
+        If e.KeyCode = Keys.Enter Then
+            If BackgroundWorker3.IsBusy Then
+                Return
+            End If
+            BackgroundWorker3.RunWorkerAsync()
+        End If
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click

@@ -472,4 +472,68 @@ Partial Public Class lab_screen
 
         End Using
     End Sub
+
+    Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
+        ' DoWork shows database errors itself; any other error ends up here.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+        End If
+    End Sub
+
+    Private Sub MetroGrid3_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles MetroGrid3.CellMouseUp
+        ' A button other than the left one, on a request row, selects it and opens the request menu.
+        If e.Button <> Windows.Forms.MouseButtons.Left And e.RowIndex >= 0 Then
+            MetroGrid3.CurrentCell = MetroGrid3.Rows(e.RowIndex).Cells(0)
+            requestedStrip2.Show(Cursor.Position)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' requested_test for the request row in focus: its visit id (column 2), name (4) and photo (1).
+    ''' </summary>
+    Sub enterrequestedresults()
+        If MetroGrid3.CurrentRow Is Nothing Then
+            MsgBox("Select a record first")
+            Exit Sub
+        End If
+        requested_test.Close()
+        requested_test.TextBox1.Text = MetroGrid3.CurrentRow.Cells(2).Value
+        requested_test.TextBox2.Text = MetroGrid3.CurrentRow.Cells(4).Value
+        If TypeOf MetroGrid3.CurrentRow.Cells(1).Value Is Image Then
+            requested_test.PictureBox1.Image = MetroGrid3.CurrentRow.Cells(1).Value
+        End If
+        requested_test.ShowDialog()
+    End Sub
+
+    Private Sub MetroGrid3_DoubleClick(sender As Object, e As EventArgs) Handles MetroGrid3.DoubleClick
+        Call enterrequestedresults()
+    End Sub
+
+    Private Sub EnterResultsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnterResultsToolStripMenuItem.Click
+        Call enterrequestedresults()
+    End Sub
+
+    ''' <summary>
+    ''' The labs of the visit in focus are done: the visit goes back to the doctor ('awaiting
+    ''' consultation') and leaves this list.
+    ''' </summary>
+    Private Sub MarkAsDoneToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MarkAsDoneToolStripMenuItem.Click
+        If MetroGrid3.CurrentRow Is Nothing Then
+            MsgBox("Select a record first")
+            Exit Sub
+        End If
+        mysqlconn = New MySqlConnection
+        mysqlconn.ConnectionString = connection
+        Dim cmd As New MySqlCommand("update visit_details set statuss = 'awaiting consultation' where visitid = @visitid and statuss = 'awaiting labs'", mysqlconn)
+        cmd.Parameters.AddWithValue("@visitid", MetroGrid3.CurrentRow.Cells(2).Value)
+        Try
+            mysqlconn.Open()
+            cmd.ExecuteNonQuery()
+            mysqlconn.Close()
+            cmd.Dispose()
+        Catch myerror As MySqlException
+            MsgBox(myerror.ToString)
+        End Try
+        Call loadlabs_patient()
+    End Sub
 End Class

@@ -106,6 +106,39 @@ Partial Public Class lab_screen
         Me.Close()
     End Sub
 
+    ' The top menu goes to this screen's tabs as main_form's same-named items go to its own:
+    ' Home the lab records, Clinicals the clinic requests, Radiology the test ranges, Visit History
+    ' the payer history, User the user tab.
+    Private Sub HomeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HomeToolStripMenuItem.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage1.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage1
+    End Sub
+
+    Private Sub ClinicalsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClinicalsToolStripMenuItem.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage2.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage2
+    End Sub
+
+    Private Sub RadiologyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RadiologyToolStripMenuItem.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage3.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage3
+    End Sub
+
+    Private Sub VisitHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VisitHistoryToolStripMenuItem.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage4.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage4
+    End Sub
+
+    Private Sub UserToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserToolStripMenuItem.Click
+        MetroTabControl1.Visible = True
+        MetroTabPage5.Parent = MetroTabControl1
+        MetroTabControl1.SelectedTab = MetroTabPage5
+    End Sub
+
     ''' <summary>
     ''' Test checkboxes and result lists are reset first, so nothing chosen for the previous patient
     ''' carries over to the one just clicked.

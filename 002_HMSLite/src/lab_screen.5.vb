@@ -44,7 +44,10 @@ Partial Public Class lab_screen
                     .CommandText = "select * from haematology where clientid=@clientid and ((STR_TO_DATE(datee,'%W, %M %d, %Y')) between (STR_TO_DATE(@date1,'%W, %M %d, %Y')) AND (STR_TO_DATE(@date2,'%W, %M %d, %Y')));select * from clinical_pathology where clientid=@clientid and ((STR_TO_DATE(datee,'%W, %M %d, %Y')) between (STR_TO_DATE(@date1,'%W, %M %d, %Y')) AND (STR_TO_DATE(@date2,'%W, %M %d, %Y')));select * from endocrinology where clientid=@clientid and ((STR_TO_DATE(datee,'%W, %M %d, %Y')) between (STR_TO_DATE(@date1,'%W, %M %d, %Y')) AND (STR_TO_DATE(@date2,'%W, %M %d, %Y')));select * from histology where clientid=@clientid and ((STR_TO_DATE(datee,'%W, %M %d, %Y')) between (STR_TO_DATE(@date1,'%W, %M %d, %Y')) AND (STR_TO_DATE(@date2,'%W, %M %d, %Y')));select * from immunology where clientid=@clientid and ((STR_TO_DATE(datee,'%W, %M %d, %Y')) between (STR_TO_DATE(@date1,'%W, %M %d, %Y')) AND (STR_TO_DATE(@date2,'%W, %M %d, %Y')));select * from microbiology where clientid=@clientid and ((STR_TO_DATE(datee,'%W, %M %d, %Y')) between (STR_TO_DATE(@date1,'%W, %M %d, %Y')) AND (STR_TO_DATE(@date2,'%W, %M %d, %Y')))"
                     .Connection = mysqlconn
                     .CommandType = CommandType.Text
-                    .Parameters.AddWithValue("@clientid", TextBox1.Text)
+                    ' Department rows carry the client id lab_new_form stores for a registered
+                    ' patient, "surname othernames_reg_no": TextBox2 holds the name and TextBox1
+                    ' the reg_no.
+                    .Parameters.AddWithValue("@clientid", TextBox2.Text & "_" & TextBox1.Text)
                     ' The pickers' displayed text is sent, so their format must match the '%W, %M
                     ' %d, %Y' pattern the query parses. A start date later than the end date
                     ' matches nothing.

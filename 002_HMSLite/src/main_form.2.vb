@@ -17,6 +17,7 @@ Partial Public Class main_form
         ListView12.Items.Add("Laboratary")
         ListView12.Items.Add("Accounting")
         ListView12.Items.Add("Pharmacy")
+        ListView12.Items.Add("Drug Dispencing")
 
         If String.IsNullOrWhiteSpace(My.Settings.areaselected) Then
             MetroComboBox1.SelectedIndex = 0
@@ -27,7 +28,7 @@ Partial Public Class main_form
         addcolors()
     End Sub
 
-    Private Sub ITalk_Button_21_Click(sender As Object, e As EventArgs) Handles ITalk_Button_21.Click, NewRegistrationToolStripMenuItem.Click
+    Private Sub ITalk_Button_21_Click(sender As Object, e As EventArgs) Handles ITalk_Button_21.Click, NewRegistrationToolStripMenuItem.Click, NewRegistrationToolStripMenuItem1.Click
         client_reg_info.Close()
         client_reg_info.ShowDialog()
     End Sub

@@ -6,7 +6,7 @@ Partial Public Class main_form
 
     ''' <summary>
     ''' Writes the sign-in to userlogs, then routes by MetroComboBox1. Only namee, username,
-    ''' datetimee and the action are stored; role and grantedmodules only drive the routing.
+    ''' datetimee and the action are stored; role, grantedmodules and hasadmin only drive the routing.
     ''' </summary>
     Sub inserttologs(ByVal namee As String, ByVal username As String, ByVal datetimee As String, ByVal actiondescription As String, role As String, ByVal grantedmodules As String, ByVal hasadmin As String)
         Try
@@ -117,7 +117,8 @@ Partial Public Class main_form
                     Else
                         ' Any combo text other than the four module screens signs in to this
                         ' form's own menus.
-                        If role = "Administrator" Then
+                        ' A user given admin privilege (hasadminaccess "Yes") gets the administrator's menus.
+                        If role = "Administrator" Or hasadmin = "Yes" Then
                             showalltabcontrol()
                         Else
                             dontshowalltabcontrol()
@@ -167,7 +168,7 @@ Partial Public Class main_form
     ''' attach it again.
     ''' </summary>
     Sub dontshowalltabcontrol()
-        For Each tbp As TabPage In MetroTabControl1.TabPages
+        For Each tbp As TabPage In MetroTabControl1.TabPages.Cast(Of TabPage).ToList()
             tbp.Parent = Nothing
         Next
         MetroTabControl1.Visible = False
@@ -179,7 +180,7 @@ Partial Public Class main_form
 
     End Sub
     Sub showalltabcontrol()
-        For Each tbp As TabPage In MetroTabControl1.TabPages
+        For Each tbp As TabPage In MetroTabControl1.TabPages.Cast(Of TabPage).ToList()
             tbp.Parent = Nothing
         Next
         ' Only MetroTabPage1 is attached for administrators. The other detached pages stay off the
@@ -201,7 +202,7 @@ Partial Public Class main_form
             ' Clearing first keeps repeat calls from duplicating regions in the shared table. The
             ' connection opens outside the Try, so a failure to open reaches the caller.
             regiondisttable.Rows.Clear()
-            regiondistadapter = New MySqlDataAdapter("select region from regions_district", conn)
+            regiondistadapter = New MySqlDataAdapter("select region, district from regions_district", conn)
             regiondistadapter.Fill(regiondisttable)
         Catch ex As Exception
             MsgBox(ex.Message)

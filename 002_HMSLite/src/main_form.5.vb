@@ -164,8 +164,9 @@ Partial Public Class main_form
             cmd.Connection = mysqlconn
             cmd.Parameters.AddWithValue("@reg_no", reg_no)
             cmd.CommandText = a
-            ' da and dt are fields that are never created here, so they must already exist before
-            ' this call.
+            ' da and dt are the form's shared fields, created here on first use.
+            If da Is Nothing Then da = New MySqlDataAdapter
+            If dt Is Nothing Then dt = New DataTable
             da.SelectCommand = cmd
             ' Clear drops the previous patient's rows but keeps the table's columns for reuse.
             dt.Clear()

@@ -420,6 +420,40 @@ Partial Public Class main_form
     End Sub
 
     ''' <summary>
+    ''' Give and Take Admin Privilege set the focused row's hasadminaccess to "Yes" or "No" (read at
+    ''' sign-in); Reset Password sets the password back to the username, as admin/admin has it.
+    ''' </summary>
+    Private Sub GiveAdminPrivilegeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GiveAdminPrivilegeToolStripMenuItem.Click
+        updatelogin("update logintable set hasadminaccess='Yes' where username=@username", "Gave admin privilege to username < ", "Admin privilege given")
+    End Sub
+
+    Private Sub TakeAdminPrivilegeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TakeAdminPrivilegeToolStripMenuItem.Click
+        updatelogin("update logintable set hasadminaccess='No' where username=@username", "Took admin privilege from username < ", "Admin privilege taken")
+    End Sub
+
+    Private Sub ResetPasswordToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ResetPasswordToolStripMenuItem.Click
+        updatelogin("update logintable set password=@password where username=@username", "Reset password of username < ", "Password reset to the username")
+    End Sub
+
+    Sub updatelogin(ByVal query As String, ByVal logtext As String, ByVal message As String)
+        Try
+            Dim username As String = MetroListView4.FocusedItem.SubItems(1).Text
+            Dim connection As New MySqlConnection(connection_module.connection)
+            Using cmd As New MySqlCommand(query, connection)
+                cmd.Parameters.AddWithValue("@username", username)
+                cmd.Parameters.AddWithValue("@password", getSHA1Hash(username))
+                connection.Open()
+                cmd.ExecuteNonQuery()
+                connection.Close()
+            End Using
+            inserttologs2(currentlyloggedIn, ToolStripStatusLabel2.Text, Date.Now.ToString("dd/MM/yyyy hh:mm tt"), logtext & username & " >")
+            MsgBox(message, MsgBoxStyle.Information, "Success")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The checked modules are joined with commas in the same format that is split when a user is
     ''' clicked. For example, checking A, B and C gives "A,B,C". With none checked, an empty string
     ''' is saved and the user loses all modules.

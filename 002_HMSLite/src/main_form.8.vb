@@ -64,8 +64,8 @@ Partial Public Class main_form
             Dim query As String
             ' The two statements run as one batch: the first gives each distinct user as
             ' "username>namee" (username u1 and namee N1 show as "u1>N1"), the second gives the
-            ' rows whose action is empty.
-            query = "select distinct concat(username , '>' , namee) as concatnamee from userlogs;select * from userlogs where action=''"
+            ' sign-ins, whose action is "User Logged In to <area>".
+            query = "select distinct concat(username , '>' , namee) as concatnamee from userlogs;select * from userlogs where action like 'User Logged In%'"
 
             Dim command As MySqlCommand
             command = New MySqlCommand(query, mysqlconn)
@@ -139,7 +139,7 @@ Partial Public Class main_form
             Dim query As String
             ' The list gets bare usernames, unlike the login history, so the filter in
             ' ListView4_Click compares them with the username column alone.
-            query = "select distinct username as concatnamee from userlogs;select * from userlogs where action<>''"
+            query = "select distinct username as concatnamee from userlogs;select * from userlogs where action not like 'User Logged In%'"
 
             Dim command As MySqlCommand
             command = New MySqlCommand(query, mysqlconn)
@@ -223,9 +223,8 @@ Partial Public Class main_form
 
                 Dim query As String
 
-                ' The "All" view shows only rows with this exact action text, newest id first. The
-                ' background load instead showed rows with an empty action.
-                query = "select * from userlogs where action='User Logged In' order by id desc"
+                ' The "All" view shows the sign-ins ("User Logged In to <area>"), newest id first.
+                query = "select * from userlogs where action like 'User Logged In%' order by id desc"
                 Dim command As MySqlCommand
                 Dim reader As MySqlDataReader
                 command = New MySqlCommand(query, mysqlconn)
@@ -266,7 +265,7 @@ Partial Public Class main_form
 
                 ' @name is compared with the same "username>namee" form the background load put in
                 ' the list, so the text of the picked item matches it directly.
-                query = "select * from userlogs where action='User Logged In' and concat(username , '>' , namee) = @name order by id desc"
+                query = "select * from userlogs where action like 'User Logged In%' and concat(username , '>' , namee) = @name order by id desc"
                 Dim command As MySqlCommand
                 Dim reader As MySqlDataReader
                 command = New MySqlCommand(query, mysqlconn)
@@ -322,9 +321,8 @@ Partial Public Class main_form
 
                 Dim query As String
 
-                ' Everything except logins counts as audit here. The background load instead
-                ' excluded only the rows with an empty action.
-                query = "select * from userlogs where action<>'User Logged In' order by id desc"
+                ' Everything except sign-ins counts as audit, as in the background load.
+                query = "select * from userlogs where action not like 'User Logged In%' order by id desc"
                 Dim command As MySqlCommand
                 Dim reader As MySqlDataReader
                 command = New MySqlCommand(query, mysqlconn)
@@ -364,7 +362,7 @@ Partial Public Class main_form
 
                 ' p is the username text of the picked item and is passed as a parameter, not
                 ' joined into the SQL.
-                query = "select * from userlogs where action<>'User Logged In' and username = @username order by id desc"
+                query = "select * from userlogs where action not like 'User Logged In%' and username = @username order by id desc"
                 Dim command As MySqlCommand
                 Dim reader As MySqlDataReader
                 command = New MySqlCommand(query, mysqlconn)

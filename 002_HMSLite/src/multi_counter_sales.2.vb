@@ -30,7 +30,7 @@ Partial Public Class multi_counter_sales
     ''' <summary>
     ''' This clears the bill the same way resetme does, and also loads the product list.
     ''' </summary>
-    Private Sub counter_sales_Shown(sender As Object, e As EventArgs)
+    Private Sub counter_sales_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
 
         ITalk_Listview1.Items.Clear()
 
@@ -329,7 +329,7 @@ Partial Public Class multi_counter_sales
         End If
     End Sub
 
-    Private Sub ITalk_Button_22_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_22_Click(sender As Object, e As EventArgs) Handles ITalk_Button_22.Click
         If Convert.ToDouble(Label2.Text) < 0 Then
             Return
         Else
@@ -356,7 +356,7 @@ Partial Public Class multi_counter_sales
 
     End Sub
 
-    Private Sub ITalk_Button_11_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_11_Click(sender As Object, e As EventArgs) Handles ITalk_Button_11.Click
         todaysSales()
     End Sub
 
@@ -427,7 +427,7 @@ Partial Public Class multi_counter_sales
 
     End Sub
 
-    Private Sub counter_sales_Load(sender As Object, e As EventArgs)
+    Private Sub counter_sales_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Panel1.Hide()
         ' The customer box starts disabled. Its text still goes into every row as customername, so
@@ -457,7 +457,7 @@ Partial Public Class multi_counter_sales
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
 
         ' The button text is the panel state: "<" means closed and ">" means open. Any other text

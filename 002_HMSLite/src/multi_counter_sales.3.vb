@@ -11,7 +11,7 @@ Partial Public Class multi_counter_sales
     ''' F1 toggles CheckBox1 and PictureBox18 together, so the picture is visible exactly when the
     ''' box is checked. Escape is caught but does nothing.
     ''' </summary>
-    Private Sub counter_sales_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub counter_sales_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             Case Keys.F2
                 payabsolute()
@@ -30,7 +30,7 @@ Partial Public Class multi_counter_sales
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ComboBox2.Focus()
     End Sub
     Protected Ratio As Single

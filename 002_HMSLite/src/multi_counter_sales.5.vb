@@ -272,10 +272,10 @@ Partial Public Class multi_counter_sales
         resetme()
     End Sub
 
-    Private Sub EditRecordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditRecordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditRecordToolStripMenuItem.Click
         editcounterbillrecord()
     End Sub
-    Private Sub MetroCheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MetroCheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MetroCheckBox1.CheckedChanged
         ' The setting is stored as the strings "Yes" and "No", and it is saved at once so the
         ' choice outlasts the session.
         If MetroCheckBox1.Checked = True Then
@@ -286,11 +286,11 @@ Partial Public Class multi_counter_sales
             My.Settings.Save()
         End If
     End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         genereatebillid()
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ' Closing first and then calling ShowDialog opens the search form modally each time, after
         ' the customer table has been refilled.
         search_customer.Close()
@@ -324,7 +324,7 @@ Partial Public Class multi_counter_sales
         Dconn4.Close()
 
     End Sub
-    Private Sub ITalk_Button_220_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ITalk_Button_220_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ITalk_Button_220.Click
         payautosaved()
     End Sub
 

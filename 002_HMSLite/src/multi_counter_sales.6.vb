@@ -140,7 +140,7 @@ Partial Public Class multi_counter_sales
         End If
     End Sub
 
-    Private Sub ITalk_Button_12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ITalk_Button_12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ITalk_Button_12.Click
         Dim pos As New autosaved_transactions
         pos.ToolStripStatusLabel1.Text = "Multi Counter - Sales"
         pos.ShowDialog()
@@ -365,7 +365,7 @@ Partial Public Class multi_counter_sales
 
     End Sub
 
-    Private Sub MetroTextBox6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub MetroTextBox6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MetroTextBox6.KeyDown
         ' Key code 13 is Enter.
         If e.KeyCode = 13 Then
             searchlistview(MetroTextBox6.Text)
@@ -409,7 +409,7 @@ Partial Public Class multi_counter_sales
         End If
     End Sub
 
-    Private Sub ComboBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ComboBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ComboBox2.KeyPress
         Try
             ' Suggestions appear only while CheckBox1 is unchecked.
             If Not CheckBox1.Checked Then
@@ -431,7 +431,7 @@ Partial Public Class multi_counter_sales
         End Try
 
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
 
     End Sub
 
@@ -452,7 +452,7 @@ Partial Public Class multi_counter_sales
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then
             PictureBox18.Show()
         Else

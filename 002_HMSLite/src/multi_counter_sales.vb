@@ -102,7 +102,7 @@ Partial Public Class multi_counter_sales
     Public Sub populateproduct()
     End Sub
 
-    Private Sub ComboBox2_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ComboBox2_KeyDown(sender As Object, e As KeyEventArgs) Handles ComboBox2.KeyDown
         If e.KeyCode = Keys.Enter Then
             withorwithoutbasrcode(ComboBox2.Text)
         End If
@@ -188,12 +188,12 @@ Partial Public Class multi_counter_sales
         End Try
     End Sub
 
-    Private Sub RemoveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RemoveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveToolStripMenuItem.Click
         ITalk_Listview1.FocusedItem.Remove()
         commitchanges_counterbill()
     End Sub
 
-    Private Sub ITalk_Listview1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ITalk_Listview1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ITalk_Listview1.DoubleClick
         If ITalk_Listview1.SelectedItems.Count > 0 Then
             editcounterbillrecord()
         End If
@@ -313,7 +313,7 @@ Partial Public Class multi_counter_sales
         End Try
     End Sub
 
-    Private Sub ITalk_Listview1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ITalk_Listview1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ITalk_Listview1.KeyDown
         If (e.KeyCode = Keys.Delete) Then
             ' This recount covers only numbering and the gross total. Discount, change and the
             ' line count stay as they were until commitchanges_counterbill runs again.
@@ -334,7 +334,7 @@ Partial Public Class multi_counter_sales
         End If
     End Sub
 
-    Private Sub ITalk_Listview1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITalk_Listview1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITalk_Listview1.MouseUp
         ' Any button other than left opens the menu, but only over a row. That row is selected
         ' first so the menu acts on it.
         If Not (e.Button = MouseButtons.Left) Then
@@ -375,7 +375,7 @@ Partial Public Class multi_counter_sales
     End Sub
 
 
-    Private Sub counter_sales_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub counter_sales_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         main_form.MetroTextBox4.Text = ""
     End Sub
 End Class

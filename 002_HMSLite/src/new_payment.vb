@@ -76,13 +76,9 @@ Public Class new_payment
 
     End Sub
     ''' <summary>
-    ''' Visits load only once a payment type is chosen. Choosing the customer first leaves the visit
-    ''' list empty until the customer text changes again.
+    ''' Loads the chosen customer's visits, whether or not a payment type is chosen yet.
     ''' </summary>
     Public Sub autoselectvisitid()
-        If String.IsNullOrWhiteSpace(ComboBox1.Text) Then
-            Return
-        End If
         DevExpress.XtraSplashScreen.SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
         Try
             Dim sql As String = ""
@@ -511,10 +507,10 @@ Public Class new_payment
     ''' </summary>
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then
-            My.Settings.printreceipt = "Yes"
+            My.Settings.accprintreceipt = "Yes"
             My.Settings.Save()
         ElseIf CheckBox1.Checked = False Then
-            My.Settings.printreceipt = "No"
+            My.Settings.accprintreceipt = "No"
             My.Settings.Save()
         End If
     End Sub

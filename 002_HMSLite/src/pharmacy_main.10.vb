@@ -137,12 +137,29 @@ Partial Public Class pharmacy_main
     Private Sub ITalk_Button_118_Click(sender As Object, e As EventArgs) Handles ITalk_Button_118.Click
         returnedills.RunWorkerAsync()
     End Sub
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         search_customer.Close()
         genereatebillid()
         showdata3()
         search_customer.Text = "Search Customer - Admin"
         search_customer.ShowDialog()
+    End Sub
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
+        withorwithoutbasrcode(ComboBox2.Text)
+    End Sub
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        genereatebillid()
+    End Sub
+    ''' <summary>
+    ''' The choice is stored as "Yes" or "No"; pay and payautosaved print only on "Yes".
+    ''' </summary>
+    Private Sub MetroCheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles MetroCheckBox1.CheckedChanged
+        If MetroCheckBox1.Checked = True Then
+            My.Settings.printreceipt = "Yes"
+        Else
+            My.Settings.printreceipt = "No"
+        End If
+        My.Settings.Save()
     End Sub
     ''' <summary>
     ''' Rows are cleared before the fill so that opening the search again does not duplicate
@@ -162,7 +179,7 @@ Partial Public Class pharmacy_main
         End Try
         con.Close()
     End Sub
-    Private Sub ComboBox2_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ComboBox2_KeyDown(sender As Object, e As KeyEventArgs) Handles ComboBox2.KeyDown
         If e.KeyCode = Keys.Enter Then
             withorwithoutbasrcode(ComboBox2.Text)
         End If
@@ -178,7 +195,7 @@ Partial Public Class pharmacy_main
         End If
     End Sub
 
-    Private Sub ComboBox2_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub ComboBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ComboBox2.KeyPress
         Try
             ' Suggestions appear only in name mode. In barcode mode the text is taken as typed.
             If CheckBox7.Checked = False Then
@@ -198,7 +215,7 @@ Partial Public Class pharmacy_main
 
     End Sub
 
-    Private Sub CheckBox7_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox7_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox7.CheckedChanged
         If CheckBox7.Checked Then
             ' The picture shows while barcode lookup is on.
             PictureBox18.Show()
@@ -217,11 +234,11 @@ Partial Public Class pharmacy_main
         ListBox2.Items.Clear()
         ComboBox2.Focus()
     End Sub
-    Private Sub listbox2_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub listbox2_DoubleClick(sender As Object, e As EventArgs) Handles ListBox2.DoubleClick
         secondwithorwithourbarcode()
     End Sub
 
-    Private Sub listbox2_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub listbox2_KeyDown(sender As Object, e As KeyEventArgs) Handles ListBox2.KeyDown
         If e.KeyCode = Keys.Enter Then
             secondwithorwithourbarcode()
         End If

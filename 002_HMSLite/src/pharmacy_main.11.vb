@@ -92,7 +92,7 @@ Partial Public Class pharmacy_main
     Private Sub EditRecordToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditRecordToolStripMenuItem.Click
         editcounterbillrecord()
     End Sub
-    Private Sub PictureBox6_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
         Try
 
             ' Setting Parent to Nothing detaches the page from the tab control but keeps the page
@@ -137,7 +137,7 @@ Partial Public Class pharmacy_main
         End If
 
     End Sub
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Try
             Dim i As Integer = MetroTabControl3.SelectedIndex
             MetroTabControl3.TabPages(i).Parent = Nothing
@@ -165,7 +165,7 @@ Partial Public Class pharmacy_main
             End If
         End Try
     End Sub
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         ' The arrow text records the panel state. Text other than ">" or "<" leaves the panel
         ' unchanged.
         If Button12.Text = ">" Then
@@ -258,7 +258,7 @@ Partial Public Class pharmacy_main
                         mysqlconn.Open()
                     End If
 
-                    ComboBox4.Items.Add("All")
+                    ComboBox9.Items.Add("All")
                     Dim sql As String = "SELECT distinct productcategory from inventory order by productcategory Asc"
                     Dim cmd As New MySqlCommand
                     cmd.CommandText = sql

@@ -172,7 +172,7 @@ Partial Public Class pharmacy_main
     ''' If CheckBox11 is checked, the full inventory table is reloaded and exported with 13 columns.
     ''' Otherwise the seven columns shown in inventory_list are exported.
     ''' </summary>
-    Private Sub ITalk_Button_21_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_21_Click(sender As Object, e As EventArgs) Handles ITalk_Button_21.Click
         If CheckBox11.Checked = True Then
             loadstores_for_lisstvinventory()
         Else

@@ -120,7 +120,7 @@ Partial Public Class pharmacy_main
         inventory_list.Items.Clear()
     End Sub
 
-    Private Sub inventory_list_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub inventory_list_DoubleClick(sender As Object, e As EventArgs) Handles inventory_list.DoubleClick
         Try
             ' Double-click does the same as the Add Stock menu item. Any failure in it is ignored.
             AddStockToolStripMenuItem.PerformClick()
@@ -129,7 +129,7 @@ Partial Public Class pharmacy_main
         End Try
     End Sub
 
-    Private Sub inventory_list_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub inventory_list_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles inventory_list.MouseMove
         Dim itm = inventory_list.GetItemAt(e.X, e.Y)
         ' The Tag marks a row as already repainted, so each row is invalidated only the first time
         ' the pointer passes over it.
@@ -139,7 +139,7 @@ Partial Public Class pharmacy_main
         End If
     End Sub
 
-    Private Sub inventory_list_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub inventory_list_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles inventory_list.MouseUp
         ' Any button except the left one selects the row under the cursor and opens the menu
         ' there. Empty space gets no menu.
         If e.Button <> Windows.Forms.MouseButtons.Left Then
@@ -441,7 +441,7 @@ first:
         ad.ShowDialog()
     End Sub
 
-    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
         ' Returns before the splash screen opens, so blank text needs no cleanup.
         If String.IsNullOrWhiteSpace(ComboBox3.Text) = True Then Return
 

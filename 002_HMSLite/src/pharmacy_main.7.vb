@@ -128,7 +128,7 @@ Partial Public Class pharmacy_main
         DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
     End Sub
 
-    Private Sub ITalk_Button_19_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_19_Click(sender As Object, e As EventArgs) Handles ITalk_Button_19.Click
         ' Both a unit and a number are needed to build the expiry query. Otherwise the click does
         ' nothing.
         If ComboBox6.SelectedIndex = -1 Or String.IsNullOrWhiteSpace(ComboBox4.Text) Then
@@ -257,7 +257,7 @@ Partial Public Class pharmacy_main
         Next
     End Sub
 
-    Private Sub ITalk_Button_110_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_110_Click(sender As Object, e As EventArgs) Handles ITalk_Button_110.Click
 
         If stockmanualupdates.IsBusy Then
             Exit Sub
@@ -340,7 +340,7 @@ Partial Public Class pharmacy_main
 
     End Sub
 
-    Private Sub MetroTextBox4_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub MetroTextBox4_KeyDown(sender As Object, e As KeyEventArgs) Handles MetroTextBox4.KeyDown
         If e.KeyCode = Keys.Enter Then
 
             ' Pressing Enter in the search box runs the search without a button.

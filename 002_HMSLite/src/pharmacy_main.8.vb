@@ -12,8 +12,8 @@ Partial Public Class pharmacy_main
     Public Sub manualupdateseach()
         Dim productname As String = ""
 
-        Invoke(New FunctionCall(Sub()
-                                End Sub), "")
+        ' The list is emptied first, so it shows only the matches.
+        Invoke(New FunctionCall(AddressOf clearlistview3), "")
         mysqlconn = New MySqlConnection
         mysqlconn.ConnectionString = connection
         mysqlconn.Open()
@@ -67,7 +67,7 @@ Partial Public Class pharmacy_main
             End If
         Next
     End Sub
-    Private Sub ITalk_Button_12_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_12_Click(sender As Object, e As EventArgs) Handles ITalk_Button_12.Click
         MetroTabControl2.Visible = True
         ' Assigning Parent puts the page back into the tab control, which must happen before it
         ' can become the selected tab.
@@ -85,21 +85,21 @@ Partial Public Class pharmacy_main
         End If
     End Sub
 
-    Private Sub ITalk_Button_11_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_11_Click(sender As Object, e As EventArgs) Handles ITalk_Button_11.Click
         MetroTabControl2.Visible = True
         MetroTabPage6.Parent = MetroTabControl2
         MetroTabControl2.SelectedTab = MetroTabPage6
         Label42.Text = sender.text.ToString.ToUpper
     End Sub
 
-    Private Sub ITalk_Button_13_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_13_Click(sender As Object, e As EventArgs) Handles ITalk_Button_13.Click
         MetroTabControl2.Visible = True
         MetroTabPage8.Parent = MetroTabControl2
         MetroTabControl2.SelectedTab = MetroTabPage8
         Label42.Text = sender.text.ToString.ToUpper
     End Sub
 
-    Private Sub ITalk_Button_14_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_14_Click(sender As Object, e As EventArgs) Handles ITalk_Button_14.Click
         MetroTabControl2.Visible = True
         MetroTabPage9.Parent = MetroTabControl2
         MetroTabControl2.SelectedTab = MetroTabPage9
@@ -114,7 +114,7 @@ Partial Public Class pharmacy_main
         End If
     End Sub
 
-    Private Sub HomeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HomeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HomeToolStripMenuItem.Click
         MetroTabControl1.Visible = True
         MetroTabPage1.Parent = MetroTabControl1
         MetroTabControl1.SelectedTab = MetroTabPage1
@@ -153,7 +153,7 @@ Partial Public Class pharmacy_main
         showpinneditems()
     End Sub
 
-    Private Sub ITalk_Button_18_Click(sender As Object, e As EventArgs) Handles MetroTile9.Click
+    Private Sub ITalk_Button_18_Click(sender As Object, e As EventArgs) Handles MetroTile9.Click, ITalk_Button_18.Click
         ' ShowDialog fails on a form that is already shown, so the default instance is closed
         ' first and then opened as a dialog.
         add_item.Close()
@@ -185,7 +185,7 @@ Partial Public Class pharmacy_main
         End If
     End Sub
 
-    Private Sub ITalk_Button_15_Click(sender As Object, e As EventArgs) Handles MetroTile7.Click
+    Private Sub ITalk_Button_15_Click(sender As Object, e As EventArgs) Handles MetroTile7.Click, ITalk_Button_15.Click
         all_stock_changes.Close()
         all_stock_changes.ShowDialog()
     End Sub
@@ -201,10 +201,10 @@ Partial Public Class pharmacy_main
     End Sub
     Sub loadlogo()
         Try
-            If File.Exists("C:\poslite_comlogo\companylogo.png") Then
+            If File.Exists(Path.Combine(comlogolocation, "companylogo.png")) Then
                 Dim ms As New System.IO.MemoryStream()
                 Dim img As Image
-                img = Image.FromFile("c:\poslite_comlogo\companylogo.png")
+                img = Image.FromFile(Path.Combine(comlogolocation, "companylogo.png"))
                 img.Save(ms, img.RawFormat)
                 img.Dispose()
                 ms.Close()
@@ -213,9 +213,9 @@ Partial Public Class pharmacy_main
             End If
             ' The logo is scaled to a fixed 600 by 100; when no file exists, the built-in resource
             ' image is used instead.
-            If File.Exists("C:\poslite_comlogo\companylogo.png") Then
+            If File.Exists(Path.Combine(comlogolocation, "companylogo.png")) Then
                 Dim logo As Image
-                logo = Image.FromFile("c:\poslite_comlogo\companylogo.png")
+                logo = Image.FromFile(Path.Combine(comlogolocation, "companylogo.png"))
                 logome = FixedSizeimage(logo, 600, 100)
             Else
                 logome = FixedSizeimage(My.Resources._21, 600, 100)
@@ -225,7 +225,7 @@ Partial Public Class pharmacy_main
             MsgBox(ex.ToString)
         End Try
     End Sub
-    Private Sub ITalk_Button_115_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_115_Click(sender As Object, e As EventArgs) Handles ITalk_Button_115.Click
         ITalk_Listview6.Items.Clear()
         TextBox1.Text = Nothing
         TextBox2.Text = Nothing
@@ -258,7 +258,7 @@ Partial Public Class pharmacy_main
         counter_sales.Text = MetroLabel11.Text
         counter_sales.ShowDialog()
     End Sub
-    Private Sub ITalk_Button_114_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_114_Click(sender As Object, e As EventArgs) Handles ITalk_Button_114.Click
         MetroTabControl3.Visible = True
         MetroTabPage11.Parent = MetroTabControl3
         MetroTabControl3.SelectedTab = MetroTabPage11
@@ -266,14 +266,14 @@ Partial Public Class pharmacy_main
 
     End Sub
 
-    Private Sub ITalk_Button_113_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_113_Click(sender As Object, e As EventArgs) Handles ITalk_Button_113.Click
         MetroTabControl3.Visible = True
         MetroTabPage10.Parent = MetroTabControl3
         MetroTabControl3.SelectedTab = MetroTabPage10
         Label1.Text = sender.text.ToString.ToUpper
     End Sub
 
-    Private Sub ITalk_Button_112_Click(sender As Object, e As EventArgs)
+    Private Sub ITalk_Button_112_Click(sender As Object, e As EventArgs) Handles ITalk_Button_112.Click
         MetroTabControl3.Visible = True
         MetroTabPage12.Parent = MetroTabControl3
         MetroTabControl3.SelectedTab = MetroTabPage12

@@ -389,6 +389,84 @@ Partial Public Class pharmacy_main
 
     End Sub
 
+    ''' <summary>
+    ''' Reprints the processed bill chosen in ComboBox7 on the receipt printer, as Printroller
+    ''' prints a new sale.
+    ''' </summary>
+    Private Sub ITalk_Button_24_Click(sender As Object, e As EventArgs) Handles ITalk_Button_24.Click
+        Try
+            a4receiptnewbills = New System.Drawing.Printing.PrintDocument()
+            a4receiptnewbills.DocumentName = "Receipt"
+            a4receiptnewbills.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("Roll Paper", 314, 500)
+            a4receiptnewbills.PrinterSettings.PrinterName = My.Settings.printername
+            a4receiptnewbills.Print()
+            a4receiptnewbills.Dispose()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The roll receipt of the processed bill, laid out as pdroller_PrintPage lays out a new sale:
+    ''' header, one line per item of processedbills_list, the totals of the tab and the bill's
+    ''' EAN-13 (ddMMyy, bill number, yy).
+    ''' </summary>
+    Private Sub a4receiptnewbills_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles a4receiptnewbills.PrintPage
+        Dim g As Graphics = e.Graphics
+        Dim WithValues6 As New Font(fontreceipt, 9, FontStyle.Regular)
+        Dim WithValues5 As New Font(fontreceipt, 8, FontStyle.Underline)
+        Dim WithValues4 As New Font(fontreceipt, 10, FontStyle.Bold)
+        Dim p1 As New Pen(Color.Black, 0.5F)
+        p1.DashPattern = New Single() {5.0F, 2.0F, 5.0F, 4.0F}
+        Dim p8 As New Pen(Color.Black, 0.5F)
+        Dim billno As String = ComboBox7.Text.Split(New String() {" >> "}, StringSplitOptions.None)(0)
+        e.HasMorePages = False
+
+        Dim TextSize As SizeF = g.MeasureString(My.Settings.companyname, WithValues4)
+        g.DrawString(My.Settings.companyname, WithValues4, Brushes.Black, CSng(e.PageBounds.Width / 2 - TextSize.Width / 2), 40)
+        g.DrawLine(p1, 5, 52, 255, 52)
+        g.DrawString("Customer :" & Label54.Text.ToUpper, WithValues6, Brushes.Black, 5, 60)
+        g.DrawString("Transaction #:" & billno, WithValues6, Brushes.Black, 5, 80)
+        g.DrawString("Date : " & Label49.Text, WithValues6, Brushes.Black, 5, 100)
+        g.DrawString("Employee : " & Label53.Text.ToUpper, WithValues6, Brushes.Black, 5, 120)
+        g.DrawLine(p8, 5, 140, 255, 140)
+        g.DrawLine(p8, 5, 145, 255, 145)
+
+        Dim y As Integer = 150
+        g.DrawString("Qty", WithValues5, Brushes.Black, 5, y)
+        g.DrawString("Item", WithValues5, Brushes.Black, 50, y)
+        g.DrawString("Price", WithValues5, Brushes.Black, 200, y)
+        g.DrawString("Total", WithValues5, Brushes.Black, 250, y)
+        y = 170
+        For Each item As ListViewItem In processedbills_list.Items
+            g.DrawString(Microsoft.VisualBasic.Left(item.SubItems(2).Text, 14), WithValues6, Brushes.Black, 5, y)
+            g.DrawString(Microsoft.VisualBasic.Left(item.SubItems(1).Text, 14), WithValues6, Brushes.Black, 50, y)
+            g.DrawString(Microsoft.VisualBasic.Left(item.SubItems(4).Text, 14), WithValues6, Brushes.Black, 200, y)
+            g.DrawString(Microsoft.VisualBasic.Left(item.SubItems(5).Text, 14), WithValues6, Brushes.Black, 250, y)
+            y = y + 15
+        Next
+        y = y + 1
+
+        g.DrawLine(p1, 5, y, 255, y)
+        g.DrawString("Sub Total : " & TextBox9.Text, WithValues6, Brushes.Black, 110, y + 5)
+        g.DrawString("Discount %: " & TextBox8.Text, WithValues6, Brushes.Black, 110, y + 15)
+        g.DrawLine(p8, 5, y + 30, 255, y + 30)
+        g.DrawString("Overall Total: " & Label57.Text, WithValues6, Brushes.Black, 60, y + 40)
+        g.DrawLine(p8, 5, y + 60, 255, y + 60)
+        y = y + 80
+        Dim TextSize1 As SizeF = g.MeasureString("Thank You for Coming", WithValues6)
+        g.DrawString("Thank You for Coming", WithValues6, Brushes.Black, CSng(e.PageBounds.Width / 2 - TextSize1.Width / 2), y)
+
+        Try
+            EaN13Barcode1.ShowCheckSum = True
+            EaN13Barcode1.ShowBarcodeText = True
+            EaN13Barcode1.Value = Date.Now.ToString("ddMMyy") & billno & Date.Now.ToString("yy")
+            EaN13Barcode1.PrintToGraphics(g, New Rectangle(e.MarginBounds.X, y + 60, e.MarginBounds.Width, e.MarginBounds.Height))
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
     Private Sub autosaved2_worker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles autosaved2_worker.RunWorkerCompleted
         ' Blank paid and discount fields become 0, so the discount and change steps in
         ' commitchanges2_counterbill still run.

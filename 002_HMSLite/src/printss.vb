@@ -107,7 +107,7 @@ Public Class printss
             Dim r5 As New ReportParameter("idno", test_results.TextBox1.Text)
             ' This must be the same path the Shown handler saves to, built from the same TextBox1
             ' text.
-            Dim r6 As New ReportParameter("imagepath", "C:\Barcodes\" & test_results.TextBox1.Text & ".png")
+            Dim r6 As New ReportParameter("imagepath", Path.Combine(Application.StartupPath, "Barcodes", test_results.TextBox1.Text & ".png"))
             Dim r7 As New ReportParameter("printedon", Date.Now.ToString("dd/MM/yyyy  hh:mm tt") & " by " & connection_module.currentlyloggedIn)
             ' Every parameter name set here must be declared in the report definition.
             Me.ReportViewer1.LocalReport.SetParameters(New ReportParameter() {r7})
@@ -130,9 +130,9 @@ Public Class printss
         If whichtypee = "page1" Then
             Try
                 Dim finaltext As String
-                If Directory.Exists("C:\Barcodes") Then
+                If Directory.Exists(Path.Combine(Application.StartupPath, "Barcodes")) Then
                 Else
-                    Directory.CreateDirectory("C:\Barcodes")
+                    Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Barcodes"))
                 End If
 
                 EaN13Barcode1.BackColor = Color.White
@@ -164,10 +164,10 @@ Public Class printss
 
                 ' An existing file is never overwritten, so later reports for the same ID reuse
                 ' the first barcode saved, even though the date in the value has changed.
-                If (File.Exists("C:\Barcodes\" & test_results.TextBox1.Text & ".png")) Then
+                If (File.Exists(Path.Combine(Application.StartupPath, "Barcodes", test_results.TextBox1.Text & ".png"))) Then
 
                 Else
-                    bmpBarcodeautoken.Save("C:\Barcodes\" & test_results.TextBox1.Text & ".png", Imaging.ImageFormat.Png)
+                    bmpBarcodeautoken.Save(Path.Combine(Application.StartupPath, "Barcodes", test_results.TextBox1.Text & ".png"), Imaging.ImageFormat.Png)
                 End If
             Catch ex As Exception
 
@@ -180,9 +180,9 @@ Public Class printss
             generatecard()
         ElseIf whichtypee = "generatecardbarcode" Then
             Try
-                If Directory.Exists("C:\Barcodes\cardbarcode") Then
+                If Directory.Exists(Path.Combine(Application.StartupPath, "Barcodes", "cardbarcode")) Then
                 Else
-                    Directory.CreateDirectory("C:\Barcodes\cardbarcode")
+                    Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Barcodes", "cardbarcode"))
                 End If
                 EaN13Barcode1.BackColor = Color.White
                 EaN13Barcode1.ShowCheckSum = Nothing
@@ -197,10 +197,10 @@ Public Class printss
 
                 ' The file is named by registration number so that generatecardbarcode can find it
                 ' through the same MetroTextBox3 text.
-                If (File.Exists("C:\Barcodes\cardbarcode\" & client_reg_info.MetroTextBox3.Text & ".png")) Then
+                If (File.Exists(Path.Combine(Application.StartupPath, "Barcodes", "cardbarcode", client_reg_info.MetroTextBox3.Text & ".png"))) Then
 
                 Else
-                    barcode.Save("C:\Barcodes\cardbarcode\" & client_reg_info.MetroTextBox3.Text & ".png", Imaging.ImageFormat.Png)
+                    barcode.Save(Path.Combine(Application.StartupPath, "Barcodes", "cardbarcode", client_reg_info.MetroTextBox3.Text & ".png"), Imaging.ImageFormat.Png)
                 End If
                 ' Called only after a successful save. Any error before this point skips the card
                 ' and shows a message instead.
@@ -260,7 +260,7 @@ Public Class printss
             Dim r6 As New ReportParameter("district", client_reg_info.ComboBox1.Text)
             Dim r7 As New ReportParameter("region", client_reg_info.ComboBox2.Text)
             ' Loaded as an external image, which needs EnableExternalImages set above.
-            Dim r8 As New ReportParameter("imagepath", "C:\systempics\" & client_reg_info.MetroTextBox3.Text & ".png")
+            Dim r8 As New ReportParameter("imagepath", connection_module.serverpiclocation & client_reg_info.MetroTextBox3.Text & ".png")
             Dim r19 As New ReportParameter("datee", client_reg_info.reg_date_date)
             Dim r21 As New ReportParameter("dob", client_reg_info.DateTimePicker1.Text)
 
@@ -329,9 +329,9 @@ Public Class printss
             Dim r5 As New ReportParameter("address", client_reg_info.MetroTextBox5.Text)
             Dim r6 As New ReportParameter("district", client_reg_info.ComboBox1.Text)
             Dim r7 As New ReportParameter("region", client_reg_info.ComboBox2.Text)
-            Dim r8 As New ReportParameter("imagepath", "C:\systempics\" & client_reg_info.MetroTextBox3.Text & ".png")
+            Dim r8 As New ReportParameter("imagepath", connection_module.serverpiclocation & client_reg_info.MetroTextBox3.Text & ".png")
             ' Must match the path the Shown handler saves the card barcode to.
-            Dim r10 As New ReportParameter("barcode", "C:\Barcodes\cardbarcode\" & client_reg_info.MetroTextBox3.Text & ".png")
+            Dim r10 As New ReportParameter("barcode", Path.Combine(Application.StartupPath, "Barcodes", "cardbarcode", client_reg_info.MetroTextBox3.Text & ".png"))
             Dim r19 As New ReportParameter("datee", client_reg_info.reg_date_date)
             Dim r21 As New ReportParameter("dob", client_reg_info.DateTimePicker1.Text)
 

@@ -71,6 +71,9 @@ Partial Class settings
         Me.RadioButton4 = New System.Windows.Forms.RadioButton()
         Me.RadioButton5 = New System.Windows.Forms.RadioButton()
         Me.RadioButton6 = New System.Windows.Forms.RadioButton()
+        Me.TabPage5 = New System.Windows.Forms.TabPage()
+        Me.Button18 = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.ITalk_TabControl1.SuspendLayout()
         Me.TabPage3.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
@@ -84,6 +87,7 @@ Partial Class settings
         Me.TabPage4.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox4.SuspendLayout()
+        Me.TabPage5.SuspendLayout()
         Me.SuspendLayout()
         '
         'OpenFileDialog1
@@ -97,6 +101,7 @@ Partial Class settings
         Me.ITalk_TabControl1.Controls.Add(Me.TabPage1)
         Me.ITalk_TabControl1.Controls.Add(Me.TabPage2)
         Me.ITalk_TabControl1.Controls.Add(Me.TabPage4)
+        Me.ITalk_TabControl1.Controls.Add(Me.TabPage5)
         Me.ITalk_TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ITalk_TabControl1.DrawMode = System.Windows.Forms.TabDrawMode.OwnerDrawFixed
         Me.ITalk_TabControl1.ItemSize = New System.Drawing.Size(44, 135)
@@ -676,6 +681,52 @@ Partial Class settings
         Me.RadioButton6.Text = "Other"
         Me.RadioButton6.UseVisualStyleBackColor = True
         '
+        'TabPage5
+        '
+        Me.TabPage5.BackColor = System.Drawing.Color.FromArgb(CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer))
+        Me.TabPage5.Controls.Add(Me.Button1)
+        Me.TabPage5.Controls.Add(Me.Button18)
+        Me.TabPage5.Location = New System.Drawing.Point(139, 4)
+        Me.TabPage5.Name = "TabPage5"
+        Me.TabPage5.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage5.Size = New System.Drawing.Size(822, 404)
+        Me.TabPage5.TabIndex = 4
+        Me.TabPage5.Text = "Backup and Restore"
+        '
+        'Button18
+        '
+        Me.Button18.BackColor = System.Drawing.Color.White
+        Me.Button18.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.Button18.FlatAppearance.BorderSize = 2
+        Me.Button18.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Button18.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button18.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.Button18.Image = My.Resources.Resources.iconfinder_Orange_Backup_B_66624
+        Me.Button18.Location = New System.Drawing.Point(240, 110)
+        Me.Button18.Name = "Button18"
+        Me.Button18.Size = New System.Drawing.Size(138, 145)
+        Me.Button18.TabIndex = 0
+        Me.Button18.Text = "BACKUP TO HDD"
+        Me.Button18.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.Button18.UseVisualStyleBackColor = False
+        '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.Color.White
+        Me.Button1.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.Button1.FlatAppearance.BorderSize = 2
+        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Button1.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer))
+        Me.Button1.Image = My.Resources.Resources.iconfinder_Green_Backup_66589
+        Me.Button1.Location = New System.Drawing.Point(440, 110)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(138, 145)
+        Me.Button1.TabIndex = 1
+        Me.Button1.Text = "RESTORE FROM HDD"
+        Me.Button1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.Button1.UseVisualStyleBackColor = False
+        '
         'settings
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -708,6 +759,7 @@ Partial Class settings
         Me.GroupBox2.PerformLayout()
         Me.GroupBox4.ResumeLayout(False)
         Me.GroupBox4.PerformLayout()
+        Me.TabPage5.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
@@ -760,4 +812,7 @@ Partial Class settings
     Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
 End Class

@@ -72,11 +72,11 @@ Public Class settings
         End If
 
         Try
-            If File.Exists("C:\poslite_comlogo\companylogo.png") Then
+            If File.Exists(Path.Combine(comlogolocation, "companylogo.png")) Then
                 ' Copying the image into memory and disposing img releases the lock Image.FromFile
                 ' keeps on the file, so Browse and Clear can overwrite it while this form is open.
                 Dim ms As New MemoryStream()
-                Dim img As Image = Image.FromFile("c:\poslite_comlogo\companylogo.png")
+                Dim img As Image = Image.FromFile(Path.Combine(comlogolocation, "companylogo.png"))
                 img.Save(ms, img.RawFormat)
                 PictureBox1.Image = Image.FromStream(ms)
                 img.Dispose()
@@ -234,13 +234,13 @@ Public Class settings
 
     End Sub
 
-    Private Sub Button18_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button18_Click(sender As System.Object, e As System.EventArgs) Handles Button18.Click
         Dim backup As New SaveFileDialog
 
         backup.Filter = "SQL|*.sql"
         backup.Title = "Create Backup"
-        backup.InitialDirectory = "D:\"
-        backup.FileName = "poslite_backup_" + Date.Now.ToString("dd/MM/yyyy hhmmtt")
+        backup.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        backup.FileName = "poslite_backup_" + Date.Now.ToString("ddMMyyyy hhmmtt")
 
         If backup.ShowDialog = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
@@ -267,7 +267,7 @@ Public Class settings
 
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         If MessageBox.Show("Please Note that Restoring a Database Backup will drop all current records and replace it with the records in the backup, Do you want to proceed?", "Restore Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then
             Exit Sub
@@ -277,7 +277,7 @@ Public Class settings
                 .Filter = "SQL|*.sql"
                 .FilterIndex = 4
                 .Title = "Restore Backup"
-                .InitialDirectory = "D:\"
+                .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             End With
             If restore.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If restore.FileName <> "" Then
@@ -313,13 +313,13 @@ Public Class settings
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
 
-            If Directory.Exists("c:\poslite_comlogo") Then
+            If Directory.Exists(comlogolocation) Then
                 ' The picked image is always re-saved as PNG at this fixed path, whatever its
                 ' source format, overwriting the previous logo.
-                PictureBox1.Image.Save("c:\poslite_comlogo\companylogo.png", System.Drawing.Imaging.ImageFormat.Png)
+                PictureBox1.Image.Save(Path.Combine(comlogolocation, "companylogo.png"), System.Drawing.Imaging.ImageFormat.Png)
             Else
-                Directory.CreateDirectory("c:\poslite_comlogo")
-                PictureBox1.Image.Save("c:\poslite_comlogo\companylogo.png", System.Drawing.Imaging.ImageFormat.Png)
+                Directory.CreateDirectory(comlogolocation)
+                PictureBox1.Image.Save(Path.Combine(comlogolocation, "companylogo.png"), System.Drawing.Imaging.ImageFormat.Png)
             End If
         End If
 
@@ -332,11 +332,11 @@ Public Class settings
 
         ' Clearing writes the resource image over the logo file, so Load shows that image rather
         ' than nothing.
-        If Directory.Exists("c:\poslite_comlogo") Then
-            PictureBox1.Image.Save("c:\poslite_comlogo\companylogo.png", System.Drawing.Imaging.ImageFormat.Png)
+        If Directory.Exists(comlogolocation) Then
+            PictureBox1.Image.Save(Path.Combine(comlogolocation, "companylogo.png"), System.Drawing.Imaging.ImageFormat.Png)
         Else
-            Directory.CreateDirectory("c:\poslite_comlogo")
-            PictureBox1.Image.Save("c:\poslite_comlogo\companylogo.png", System.Drawing.Imaging.ImageFormat.Png)
+            Directory.CreateDirectory(comlogolocation)
+            PictureBox1.Image.Save(Path.Combine(comlogolocation, "companylogo.png"), System.Drawing.Imaging.ImageFormat.Png)
         End If
 
     End Sub

@@ -12,6 +12,11 @@ Public Class test_results
     ''' The department tables; a testranges type maps to one by lower case and "_" for spaces.
     ''' </summary>
     Dim departmenttables() As String = {"haematology", "clinical_pathology", "endocrinology", "histology", "immunology", "microbiology", "ultrasound"}
+    ''' <summary>
+    ''' A testranges type set by lab_screen's Update Test Results menu: only its tests are shown.
+    ''' Blank shows every department the record asked for.
+    ''' </summary>
+    Public departmentonly As String = ""
 
     Function departmenttable(ByVal department As String) As String
         Dim table As String = department.Trim().ToLower().Replace(" ", "_")
@@ -27,6 +32,7 @@ Public Class test_results
             Dim cmd As New MySqlCommand("select testcat from lab_client where recordid=@recordid", conn)
             cmd.Parameters.AddWithValue("@recordid", TextBox1.Text)
             Dim testcat As String = Convert.ToString(cmd.ExecuteScalar())
+            If Not String.IsNullOrWhiteSpace(departmentonly) Then testcat = departmentonly
             For Each department As String In testcat.Split(","c)
                 Dim table As String = departmenttable(department)
                 If table = "" Then Continue For

@@ -1,0 +1,463 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+Imports HMS_Lite
+
+''' <summary>
+''' 002: R20 users (main_form's Users tab, add_login, change_password), R21 login history and audit
+''' trail, P29 settings, P30 wipe, backup and restore (settings).
+''' </summary>
+Public Class AdminTests
+
+    Private Shared Sub SeedUsers()
+        Exec("delete from logintable where username <> 'admin'")
+        Exec("delete from userlogs")
+    End Sub
+
+    Private Shared Sub AddUser(username As String, password As String, role As String, modules As String, Optional admin As String = "No")
+        Exec("insert into logintable (namee, username, password, role, modulesgranted, hasadminaccess) values (@p0,@p1,sha1(@p2),@p3,@p4,@p5)", "User " & username, username, password, role, modules, admin)
+    End Sub
+
+    ''' <summary>Signs in as admin to REGISTRATION and opens the Users tab, its list loaded.</summary>
+    Private Shared Function UsersTab() As main_form
+        Dim m = TypeSignIn("REGISTRATION")
+        Assert.Equal("", Messages(Sub() m.ITalk_Button_23.PerformClick()))
+        m.UserToolStripMenuItem.PerformClick()
+        Raise(m, "ITalk_Button_15_Click")
+        Assert.True(PumpUntil(Function() Not m.loaduserlogins.IsBusy))
+        Return m
+    End Function
+
+    ''' <summary>Picks a user's row as the right-click on it does.</summary>
+    Private Shared Sub Pick(m As main_form, username As String)
+        Dim item = m.MetroListView4.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = username)
+        item.Selected = True
+        m.MetroListView4.FocusedItem = item
+    End Sub
+
+    ''' <summary>Signs in on main_form to OPD (its own menus); returns the messages shown.</summary>
+    Private Shared Function SignIn(user As String, password As String) As String
+        Dim m = TypeSignIn("OPD", user, password)
+        Return Messages(Sub() m.ITalk_Button_23.PerformClick())
+    End Function
+
+    Private Shared Function Hash(password As String) As String
+        Return CStr(Scalar("select sha1(@p0)", password))
+    End Function
+
+    Private Shared Sub Tick(list As ListView, text As String, value As Boolean)
+        list.Items.Cast(Of ListViewItem).First(Function(i) i.Text = text).Checked = value
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action, which opens a file dialog (Open or Save); the dialog is answered with path.
+    ''' </summary>
+    Private Shared Sub WithFile(path As String, action As Action)
+        Dim t As New Timer With {.Interval = 100}
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Signs in to PHARMACY and opens Settings from pharmacy_main's menu, as a user does.</summary>
+    Private Shared Function InSettings(onOpen As Action(Of settings)) As String
+        Return SignInTo("PHARMACY", "pharmacy_main",
+                        Sub(p) WithDialog(Sub() CType(p, pharmacy_main).ToolStripMenuItem1.PerformClick(), "settings", Sub(s) onOpen(CType(s, settings))))
+    End Function
+
+    ''' <summary>
+    ''' Signs in to PHARMACY USER, opens a sale tab (multi_counter_sales) and its "Change Password"
+    ''' (change_password) and types the three boxes; returns the messages shown.
+    ''' </summary>
+    Private Shared Function ChangePassword(user As String, signInPassword As String, old As String, new1 As String, new2 As String) As String
+        Dim m = TypeSignIn("PHARMACY USER", user, signInPassword)
+        Dim seen = ""
+        WithDialog(Sub() m.ITalk_Button_23.PerformClick(), "multi_new_countersales",
+                   Sub(f)
+                       Raise(f, "AddFomrToolStripMenuItem_Click")
+                       Dim sale = f.MdiChildren.OfType(Of multi_counter_sales).First()
+                       seen = WithDialog(Sub() Raise(sale, "ToolStripSplitButton1_Click"), "change_password",
+                                         Sub(c)
+                                             Dim cp = CType(c, change_password)
+                                             cp.TextBox1.Text = old
+                                             cp.TextBox2.Text = new1
+                                             cp.TextBox3.Text = new2
+                                             cp.Button1.PerformClick()
+                                         End Sub)
+                   End Sub)
+        Return seen
+    End Function
+
+    <Fact>
+    Public Sub R20_AddEditAndDeleteAUser()
+        SeedUsers()
+        Dim m = UsersTab()
+        ' Add User: add_login, a Nurse with Registration.
+        WithDialog(Sub() Raise(m, "ITalk_Button_25_Click"), "add_login",
+                   Sub(f)
+                       Dim a = CType(f, add_login)
+                       a.ComboBox1.Text = "Nurse"
+                       a.TextBox1.Text = "Kofi Mensah"
+                       a.TextBox2.Text = "kofi"
+                       a.TextBox3.Text = "pw1"
+                       Tick(a.ListView1, "Registration", True)
+                       a.ITalk_Button_11.PerformClick()
+                   End Sub)
+        Assert.Equal("Kofi Mensah|Nurse|Registration", Scalar("select concat(namee,'|',role,'|',modulesgranted) from logintable where username='kofi' and password=@p0", Hash("pw1")))
+        Assert.Equal("", SignIn("kofi", "pw1"))
+        Assert.True(m.HomeToolStripMenuItem.Visible)
+        Assert.False(m.RadiologyToolStripMenuItem.Visible)
+
+        ' Edit: name, role, one more module and a new password.
+        m = UsersTab()
+        Pick(m, "kofi")
+        WithDialog(Sub() m.EditToolStripMenuItem1.PerformClick(), "add_login",
+                   Sub(f)
+                       Dim a = CType(f, add_login)
+                       Assert.False(a.TextBox2.Enabled)
+                       Assert.True(a.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Registration").Checked)
+                       a.TextBox1.Text = "Kofi M."
+                       a.ComboBox1.Text = "Doctor"
+                       Tick(a.ListView1, "Consultation", True)
+                       a.TextBox3.Text = "pw2"
+                       a.ITalk_Button_11.PerformClick()
+                   End Sub)
+        Assert.Equal("Kofi M.|Doctor|Registration,Consultation", Scalar("select concat(namee,'|',role,'|',modulesgranted) from logintable where username='kofi' and password=@p0", Hash("pw2")))
+        Assert.Equal(1L, Scalar("select count(*) from userlogs where action='Edited login credentials for username kofi'"))
+        Assert.Contains("Wrong username and password", SignIn("kofi", "pw1"))
+        Assert.Equal("", SignIn("kofi", "pw2"))
+        Assert.True(m.RadiologyToolStripMenuItem.Visible)
+
+        ' Delete.
+        m = UsersTab()
+        Pick(m, "kofi")
+        Assert.Equal("Deleted Successfully", Messages(Sub() m.ToolStripMenuItem13.PerformClick()))
+        Assert.Equal(0L, Scalar("select count(*) from logintable where username='kofi'"))
+        Assert.DoesNotContain(m.MetroListView4.Items.Cast(Of ListViewItem), Function(i) i.SubItems(1).Text = "kofi")
+        Assert.Contains("Wrong username and password", SignIn("kofi", "pw2"))
+    End Sub
+
+    <Fact>
+    Public Sub R20_PermissionsAdminPrivilegeAndPasswordReset()
+        SeedUsers()
+        AddUser("esi", "pw", "Nurse", "Registration,Nurses Station")
+        ' Permissions: click the user, change the ticks, Update.
+        Dim m = UsersTab()
+        Pick(m, "esi")
+        Raise(m, "MetroListView4_Click")
+        Assert.True(m.ListView12.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Nurses Station").Checked)
+        Tick(m.ListView12, "Registration", False)
+        Tick(m.ListView12, "Visit History", True)
+        Tick(m.ListView12, "Drug Dispencing", True)
+        Raise(m, "ITalk_Button_26_Click")
+        Assert.Equal("Nurses Station,Visit History,Drug Dispencing", Scalar("select modulesgranted from logintable where username='esi'"))
+        Assert.True(PumpUntil(Function() Not m.loaduserlogins.IsBusy))
+        Assert.Equal("", SignIn("esi", "pw"))
+        Assert.False(m.HomeToolStripMenuItem.Visible)
+        Assert.True(m.VisitHistoryToolStripMenuItem.Visible)
+        Assert.False(m.UserToolStripMenuItem.Visible)
+        ' The pharmacy granted from the list lets her in.
+        Dim seen = ""
+        Dim p = TypeSignIn("PHARMACY", "esi", "pw")
+        WithDialog(Sub() p.ITalk_Button_23.PerformClick(), "pharmacy_main", Sub(f) seen = f.Name)
+        Assert.Equal("pharmacy_main", seen)
+
+        ' Give, then take admin privilege.
+        m = UsersTab()
+        Pick(m, "esi")
+        Assert.Equal("Admin privilege given", Messages(Sub() m.GiveAdminPrivilegeToolStripMenuItem.PerformClick()))
+        Assert.Equal("Yes", Scalar("select hasadminaccess from logintable where username='esi'"))
+        Assert.Equal("", SignIn("esi", "pw"))
+        Assert.True(m.UserToolStripMenuItem.Visible)
+        Assert.True(m.HomeToolStripMenuItem.Visible)
+
+        m = UsersTab()
+        Pick(m, "esi")
+        Assert.Equal("Admin privilege taken", Messages(Sub() m.TakeAdminPrivilegeToolStripMenuItem.PerformClick()))
+        Assert.Equal("No", Scalar("select hasadminaccess from logintable where username='esi'"))
+        Assert.Equal("", SignIn("esi", "pw"))
+        Assert.False(m.UserToolStripMenuItem.Visible)
+
+        ' Reset the password: it becomes the username.
+        m = UsersTab()
+        Pick(m, "esi")
+        Assert.Equal("Password reset to the username", Messages(Sub() m.ResetPasswordToolStripMenuItem.PerformClick()))
+        Assert.Equal(Hash("esi"), Scalar("select password from logintable where username='esi'"))
+        Assert.Contains("Wrong username and password", SignIn("esi", "pw"))
+        Assert.Equal("", SignIn("esi", "esi"))
+        Assert.Equal(3L, Scalar("select count(*) from userlogs where username='admin' and action like '%username < esi >'"))
+    End Sub
+
+    <Fact>
+    Public Sub R20_ChangeOwnPassword()
+        SeedUsers()
+        AddUser("yaw", "old", "Nurse", "Pharmacy")
+        Assert.Contains("Password changed", ChangePassword("yaw", "old", "old", "new", "new"))
+        Assert.Equal(Hash("new"), Scalar("select password from logintable where username='yaw'"))
+        Assert.Contains("Wrong username and password", SignIn("yaw", "old"))
+        Assert.Equal("", SignIn("yaw", "new"))
+    End Sub
+
+    <Fact>
+    Public Sub R20_ChangePasswordRefusesMismatchAndAWrongOldPassword()
+        SeedUsers()
+        AddUser("yaw", "old", "Nurse", "Pharmacy")
+        Assert.Contains("The new passwords do not match", ChangePassword("yaw", "old", "old", "new", "other"))
+        Assert.Contains("The old password is wrong", ChangePassword("yaw", "old", "bad", "new", "new"))
+        Assert.Equal(Hash("old"), Scalar("select password from logintable where username='yaw'"))
+    End Sub
+
+    <Fact>
+    Public Sub R20_AddUserRefusesATakenUsernameAndEmptyFields()
+        SeedUsers()
+        Dim m = UsersTab()
+        Dim shown = WithDialog(Sub() Raise(m, "ITalk_Button_25_Click"), "add_login",
+                               Sub(f)
+                                   Dim a = CType(f, add_login)
+                                   a.TextBox1.Text = "Someone"
+                                   a.TextBox2.Text = "admin"
+                                   a.TextBox3.Text = "x"
+                                   a.ITalk_Button_11.PerformClick()
+                               End Sub)
+        Assert.Equal("This username is not available", shown)
+        Assert.Equal(1L, Scalar("select count(*) from logintable where username='admin'"))
+        Assert.Equal(Hash("admin"), Scalar("select password from logintable where username='admin'"))
+
+        ' An empty name, username or password saves nothing and leaves the form open.
+        For Each blank In {1, 2, 3}
+            Dim stillOpen = False
+            shown = WithDialog(Sub() Raise(m, "ITalk_Button_25_Click"), "add_login",
+                               Sub(f)
+                                   Dim a = CType(f, add_login)
+                                   a.TextBox1.Text = If(blank = 1, "", "Ben")
+                                   a.TextBox2.Text = If(blank = 2, "", "ben")
+                                   a.TextBox3.Text = If(blank = 3, "", "pw")
+                                   a.ITalk_Button_11.PerformClick()
+                                   stillOpen = a.Visible
+                               End Sub)
+            Assert.Equal("", shown)
+            Assert.True(stillOpen)
+        Next
+        Assert.Equal(0L, Scalar("select count(*) from logintable where username in ('ben','')"))
+    End Sub
+
+    <Fact>
+    Public Sub R21_SignInShowsInLoginHistoryAndActionsInAuditTrail()
+        SeedUsers()
+        AddUser("ama", "pw", "Nurse", "Registration")
+        Assert.Equal("", SignIn("ama", "pw"))
+        Dim m = UsersTab()
+        Pick(m, "ama")
+        Messages(Sub() m.GiveAdminPrivilegeToolStripMenuItem.PerformClick())
+
+        ' User Logs: the two sign-ins, not the action.
+        Raise(m, "ITalk_Button_16_Click")
+        Assert.True(PumpUntil(Function() Not m.userlogs.IsBusy))
+        Dim rows = m.MetroListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToList()
+        Assert.Equal({"ama", "admin"}, rows.OrderByDescending(Function(u) u).ToArray())
+        Dim row = m.ListView5.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "ama>User ama")
+        row.Selected = True
+        m.ListView5.FocusedItem = row
+        Raise(m, "ListView5_Click")
+        Assert.Equal(1, m.MetroListView1.Items.Count)
+        Assert.Equal("User ama", m.MetroListView1.Items(0).Text)
+
+        ' Audit Trail: the action, not the sign-ins.
+        Raise(m, "ITalk_Button_17_Click")
+        Assert.True(PumpUntil(Function() Not m.loadaudit.IsBusy))
+        Assert.Equal(1, m.ListView11.Items.Count)
+        Assert.Equal("admin", m.ListView11.Items(0).Text)
+        Assert.Equal("Gave admin privilege to username < ama >", m.ListView11.Items(0).SubItems(1).Text)
+    End Sub
+
+    ''' <summary>The settings the settings screen writes; a test puts them back as it found them.</summary>
+    Private Shared ReadOnly SettingNames As String() = {"companyname", "companyaddress", "shoptelno", "shopemail", "contactperson", "key", "senderid", "email", "password", "printername", "printreceipt", "whatprint", "shoptype", "barcodemode"}
+
+    Private Shared Function KeepSettings() As Dictionary(Of String, Object)
+        Return SettingNames.ToDictionary(Function(n) n, Function(n) HMS_Lite.My.MySettings.Default(n))
+    End Function
+
+    Private Shared Sub PutBack(kept As Dictionary(Of String, Object))
+        For Each n In SettingNames
+            HMS_Lite.My.MySettings.Default(n) = kept(n)
+        Next
+        HMS_Lite.My.MySettings.Default.Save()
+    End Sub
+
+    <Fact>
+    Public Sub P29_SettingsAreSavedAndReadBack()
+        Dim s = HMS_Lite.My.MySettings.Default
+        Dim kept = KeepSettings()
+        Dim logo = Path.Combine(Application.StartupPath, "poslite_comlogo", "companylogo.png")
+        Dim keptLogo As Byte() = If(File.Exists(logo), File.ReadAllBytes(logo), Nothing)
+        Dim picked = Path.Combine(Path.GetTempPath(), "h15_logo_" & Guid.NewGuid().ToString("N") & ".png")
+        Try
+            Using b As New Bitmap(40, 40)
+                Using g = Graphics.FromImage(b)
+                    g.Clear(Color.FromArgb(255, 200, 30, 60))
+                End Using
+                b.Save(picked, Imaging.ImageFormat.Png)
+            End Using
+            If File.Exists(logo) Then File.Delete(logo)
+            SignInTo("PHARMACY", "pharmacy_main",
+                     Sub(p)
+                         Dim pm = CType(p, pharmacy_main)
+                         WithDialog(Sub() pm.ToolStripMenuItem1.PerformClick(), "settings",
+                                    Sub(f)
+                                        Dim st = CType(f, settings)
+                                        st.ITalk_TextBox_Big1.Text = "H15 Chemists"
+                                        st.ITalk_TextBox_Small1.Text = "1 Main Street"
+                                        st.ITalk_TextBox_Big2.Text = "0244 000 111"
+                                        st.ITalk_TextBox_Big3.Text = "shop@h15.test"
+                                        st.ITalk_TextBox_Big4.Text = "Ama Boateng"
+                                        st.TextBox1.Text = "KEY15"
+                                        st.TextBox2.Text = "H15SHOP"
+                                        st.TextBox4.Text = "mail@h15.test"
+                                        st.TextBox3.Text = "secret"
+                                        st.ComboBox1.Text = "H15 Printer"
+                                        st.CheckBox1.Checked = True
+                                        st.RadioButton2.Checked = True
+                                        st.RadioButton4.Checked = True
+                                        st.CheckBox16.Checked = True
+                                        WithFile(picked, Sub() Raise(st, "ITalk_Button_12_Click"))
+                                    End Sub)
+                         ' Closing settings saved them and had pharmacy_main load the logo.
+                         Assert.True(File.Exists(logo))
+                         Assert.Equal(Color.FromArgb(255, 200, 30, 60).ToArgb(), CType(pharmacy_main.logome, Bitmap).GetPixel(300, 50).ToArgb())
+                         WithDialog(Sub() pm.ToolStripMenuItem1.PerformClick(), "settings",
+                                    Sub(f)
+                                        Dim st = CType(f, settings)
+                                        Assert.Equal("H15 Chemists", st.ITalk_TextBox_Big1.Text)
+                                        Assert.Equal("1 Main Street", st.ITalk_TextBox_Small1.Text)
+                                        Assert.Equal("0244 000 111", st.ITalk_TextBox_Big2.Text)
+                                        Assert.Equal("shop@h15.test", st.ITalk_TextBox_Big3.Text)
+                                        Assert.Equal("Ama Boateng", st.ITalk_TextBox_Big4.Text)
+                                        Assert.Equal("KEY15|H15SHOP|mail@h15.test|secret", String.Join("|", st.TextBox1.Text, st.TextBox2.Text, st.TextBox4.Text, st.TextBox3.Text))
+                                        Assert.Equal("H15 Printer", st.ComboBox1.Text)
+                                        Assert.True(st.CheckBox1.Checked)
+                                        Assert.True(st.RadioButton2.Checked)
+                                        Assert.True(st.RadioButton4.Checked)
+                                        Assert.True(st.CheckBox16.Checked)
+                                        Assert.Equal(Color.FromArgb(255, 200, 30, 60).ToArgb(), CType(st.PictureBox1.Image, Bitmap).GetPixel(20, 20).ToArgb())
+                                    End Sub)
+                     End Sub)
+            Assert.Equal("H15 Chemists|1 Main Street|0244 000 111|shop@h15.test|Ama Boateng", String.Join("|", s.companyname, s.companyaddress, s.shoptelno, s.shopemail, s.contactperson))
+            Assert.Equal("KEY15|H15SHOP|mail@h15.test|secret", String.Join("|", s.key, s.senderid, s.email, s.password))
+            Assert.Equal("H15 Printer|Yes|A4|Super Market/Mini Mart|Yes", String.Join("|", s.printername, s.printreceipt, s.whatprint, s.shoptype, s.barcodemode))
+        Finally
+            PutBack(kept)
+            If keptLogo IsNot Nothing Then File.WriteAllBytes(logo, keptLogo) Else If File.Exists(logo) Then File.Delete(logo)
+            If File.Exists(picked) Then File.Delete(picked)
+        End Try
+    End Sub
+
+    Private Shared Sub SeedStock()
+        For Each t In {"inventory", "stocktrail", "stockupdates", "stockreceived", "sales", "sales_autosaved", "journalposting", "userlogs"}
+            Exec("delete from " & t)
+        Next
+        Exec("insert into inventory (productname, qty) values ('H15 Backup Drug', 7)")
+        Exec("insert into stocktrail (productname, qty) values ('H15 Backup Drug', 7)")
+        Exec("insert into stockupdates (productname) values ('H15 Backup Drug')")
+        Exec("insert into stockreceived (supplier) values ('H15 Supplier')")
+        Exec("insert into sales (billno, productname, status) values ('B1','H15 Backup Drug','Processed'),('B2','H15 Backup Drug','returned')")
+        Exec("insert into sales_autosaved (billno, productname) values ('B3','H15 Backup Drug')")
+        Exec("insert into journalposting (referenceid, accountname, debit) values ('B1','000001-CASH ACCOUNT', 5)")
+        Exec("insert into userlogs (namee, username, action) values ('X','x','H15 earlier action')")
+    End Sub
+
+    Private Shared Function Count(table As String) As Long
+        Return CLng(Scalar("select count(*) from " & table))
+    End Function
+
+    ''' <summary>
+    ''' Puts back the schema's seed rows (admin login, accountlist, regions_district, testranges) as
+    ''' database/hms_lite.sql has them, should a restore or wipe have taken any away.
+    ''' </summary>
+    Private Shared Sub Reseed(<CallerFilePath> Optional here As String = "")
+        Dim sql = File.ReadAllText(Path.Combine(Path.GetDirectoryName(here), "..", "..", "database", "hms_lite.sql"))
+        For Each t In {"logintable", "accountlist", "regions_district", "testranges"}
+            Dim at = sql.IndexOf("INSERT IGNORE INTO " & t & " ")
+            Exec(sql.Substring(at, sql.IndexOf(";", at) - at))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub P30_BackupWipeAndRestoreFromSettings()
+        SeedStock()
+        Dim backup = Path.Combine(Path.GetTempPath(), "h15_backup_" & Guid.NewGuid().ToString("N") & ".sql")
+        Try
+            InSettings(Sub(st)
+                           ' Backup to a file.
+                           WithFile(backup, Sub() Raise(st, "Button18_Click"))
+                           Assert.Contains("'H15 Backup Drug'", File.ReadAllText(backup))
+
+                           ' Wipe the returned items only, then stock, sales, journal and logs.
+                           st.CheckBox18.Checked = True
+                           Assert.Contains("Delete will delete all stock", Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.Yes))
+                           Assert.Equal("Processed", Scalar("select group_concat(status) from sales"))
+                           Assert.Equal(1L, Count("inventory"))
+                           st.CheckBox18.Checked = False
+                           st.CheckBox2.Checked = True
+                           st.CheckBox5.Checked = True
+                           st.CheckBox15.Checked = True
+                           st.CheckBox19.Checked = True
+                           Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.Yes)
+                           For Each t In {"inventory", "stocktrail", "stockupdates", "stockreceived", "sales", "sales_autosaved", "journalposting"}
+                               Assert.Equal(0L, Count(t))
+                           Next
+                           ' Only the wipe's own log row is left.
+                           Assert.Equal(1L, Count("userlogs"))
+                           Assert.Contains("truncate table inventory", CStr(Scalar("select action from userlogs")))
+
+                           ' Restore from the file brings the rows back.
+                           Dim warned = Messages(Sub() WithFile(backup, Sub() Raise(st, "Button1_Click")), DialogResult.Yes)
+                           Assert.Contains("Restoring a Database Backup will drop all current records", warned)
+                       End Sub)
+            Assert.Equal("H15 Backup Drug", Scalar("select productname from inventory where qty=7"))
+            Assert.Equal(1L, Count("stocktrail"))
+            Assert.Equal(1L, Count("stockreceived"))
+            Assert.Equal("Processed,returned", Scalar("select group_concat(status order by id) from sales"))
+            Assert.Equal(1L, Count("journalposting"))
+            Assert.Equal(1L, Scalar("select count(*) from userlogs where action='H15 earlier action'"))
+        Finally
+            If File.Exists(backup) Then File.Delete(backup)
+            Reseed()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub P30_WipeAndRestoreAskFirstAndWipeNeedsATick()
+        SeedStock()
+        ' Opened on its own (not modally) so that only these answers reach its message boxes.
+        Dim kept = KeepSettings()
+        Dim st As New settings
+        st.Show()
+        Try
+            st.CheckBox2.Checked = True
+            Assert.Contains("Delete will delete all stock", Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.No))
+            Assert.Equal(1L, Count("inventory"))
+            st.CheckBox2.Checked = False
+            Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.Yes)
+            Assert.Equal(1L, Count("inventory"))
+            Assert.Equal(1L, Count("userlogs"))
+            Assert.Contains("Restoring a Database Backup", Messages(Sub() Raise(st, "Button1_Click"), DialogResult.No))
+            Assert.Equal(2L, Count("sales"))
+        Finally
+            st.Close()
+            PutBack(kept)
+        End Try
+    End Sub
+End Class

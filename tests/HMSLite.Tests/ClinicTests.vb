@@ -1,0 +1,146 @@
+Imports HMS_Lite
+
+''' <summary>002, R9 to R19: the nurses' station, the doctor's screen, consultation and visit history.</summary>
+Public Class ClinicTests
+
+    ''' <summary>Patient R1 (Mensah Kofi) with open visit V1; patient R2 (Boateng Yaa) with none.</summary>
+    Private Shared Sub Seed(Optional status As String = "In Progress")
+        For Each t In {"patient_vitals", "historyexam", "diagcon", "treatment", "allergy", "lab_request", "visit_details", "patient_reg"}
+            Exec("delete from " & t)
+        Next
+        Exec("insert into patient_reg (reg_no, surname, othernames, gender, age, dob, dateadded, nearname, payeetype, imageloc) values " &
+             "('R1','Mensah','Kofi','Male',34,'02/03/1990','01/05/2026','Ama Mensah','Cash','')," &
+             "('R2','Boateng','Yaa','Female',28,'04/05/1996','01/06/2026','','Cash','')")
+        Exec("insert into visit_details (reg_no, visitid, startvisit, endvisit, statuss, locationvisit) values ('R1','V1','01/07/2026','',@p0,'OPD')", status)
+    End Sub
+
+    ''' <summary>V1 has its vitals and waits for the doctor; R1 also has an ended visit V0, and R2 an open visit V2 without vitals.</summary>
+    Private Shared Sub SeedAwaiting()
+        Seed("awaiting consultation")
+        Exec("insert into visit_details (reg_no, visitid, startvisit, endvisit, statuss, locationvisit) values " &
+             "('R1','V0','12/01/2025','12/02/2025','visit ended','OPD'),('R2','V2','01/07/2026','','awaiting consultation','OPD')")
+        Exec("insert into patient_vitals (visitid, pulse, temp, blood_sys, blood_dia, weight, height, bmi, dateadded, capturedby) values ('V1','72','37','120','80','70','175','22.9','01/07/2026','Nurse Ama')")
+    End Sub
+
+    Private Shared Function SignIn() As main_form
+        Dim m = TypeSignIn("OPD")
+        Assert.Equal("", Messages(Sub() m.ITalk_Button_23.PerformClick()))
+        Return m
+    End Function
+
+    ''' <summary>Selects a grid row as the grids' right-click handlers do.</summary>
+    Private Shared Sub PickRow(grid As DataGridView, Optional row As Integer = 0)
+        grid.CurrentCell = grid.Rows(row).Cells(1)
+        grid.Rows(row).Selected = True
+    End Sub
+
+    ''' <summary>The nurses' station: Capture Vitals menu, search, pick the visit.</summary>
+    Private Shared Function OpenVisits() As main_form
+        Dim m = SignIn()
+        m.ClinicalsToolStripMenuItem.PerformClick()
+        Assert.Same(m.MetroTabPage2, m.MetroTabControl1.SelectedTab)
+        m.MetroTextBox2.Text = "Mensah"
+        Assert.Equal("", Messages(Sub() m.ITalk_Button_12.PerformClick()))
+        Assert.Equal(1, m.MetroGrid2.Rows.Count)
+        PickRow(m.MetroGrid2)
+        Return m
+    End Function
+
+    ''' <summary>The doctor's path: Clinicals menu, refresh, double-click the patient.</summary>
+    Private Shared Function OpenSummary() As main_form
+        Dim m = SignIn()
+        m.RadiologyToolStripMenuItem.PerformClick()
+        Assert.Same(m.MetroTabPage3, m.MetroTabControl1.SelectedTab)
+        Assert.Equal("", Messages(Sub() m.Button2.PerformClick()))
+        PickRow(m.MetroGrid3)
+        Assert.Equal("", Messages(Sub() Raise(m, "MetroGrid3_DoubleClick")))
+        Return m
+    End Function
+
+    <Fact>
+    Public Sub R9_CapturesVitalsWithTheBmi()
+        Seed()
+        Dim m = OpenVisits()
+        Dim bmi = ""
+        Dim text = WithDialog(Sub() m.ToolStripMenuItem1.PerformClick(), "capture_vitals",
+                              Sub(f)
+                                  Dim v = CType(f, capture_vitals)
+                                  Assert.Equal("V1", v.TextBox2.Text)
+                                  v.NumericUpDown1.Value = 72
+                                  v.NumericUpDown4.Value = 37
+                                  v.NumericUpDown2.Value = 120
+                                  v.NumericUpDown3.Value = 80
+                                  v.NumericUpDown5.Value = 70
+                                  v.NumericUpDown6.Value = 175
+                                  bmi = v.TextBox1.Text
+                                  v.ITalk_Button_21.PerformClick()
+                              End Sub)
+        Assert.Equal("", text)
+        Assert.Equal("22.9", bmi)
+        Assert.Equal("72|37|120/80|70|175|22.9", Scalar("select concat(pulse,'|',temp,'|',blood_sys,'/',blood_dia,'|',weight,'|',height,'|',bmi) from patient_vitals where visitid='V1'"))
+        Assert.Equal("awaiting consultation", Scalar("select statuss from visit_details where visitid='V1'"))
+    End Sub
+
+    <Fact>
+    Public Sub R10_ShowsTheVisitSummary()
+        SeedAwaiting()
+        Exec("insert into historyexam (visitid, reg_no, chiefcomplaint, chiefyears, chiefperiod, examnote) values ('V1','R1','Fever','3','Day(s)','Warm to touch')")
+        Dim m = OpenVisits()
+        Dim shown = ""
+        Assert.Equal("", WithDialog(Sub() m.ViewVisitDetailsToolStripMenuItem.PerformClick(), "visit_summary",
+                                    Sub(f)
+                                        Dim v = CType(f, visit_summary)
+                                        shown = v.TextBox1.Text & v.TextBox2.Text & v.TextBox3.Text
+                                    End Sub))
+        Assert.Contains("Name: Mensah Kofi", shown)
+        Assert.Contains("Visit ID: V1", shown)
+        Assert.Contains("BMI: 22.9", shown)
+        Assert.Contains("Chief Complaint: Fever since 3 Day(s)", shown)
+    End Sub
+
+    <Fact>
+    Public Sub R11_ClosesTheVisit()
+        Seed()
+        Dim m = OpenVisits()
+        Assert.Equal("", WithDialog(Sub() m.CloseVisitToolStripMenuItem1.PerformClick(), "closevisit",
+                                    Sub(f)
+                                        Dim c = CType(f, closevisit)
+                                        Assert.Equal("R1|V1", c.TextBox2.Text & "|" & c.TextBox3.Text)
+                                        c.Button1.PerformClick()
+                                    End Sub))
+        Assert.Equal("visit ended", Scalar("select statuss from visit_details where visitid='V1'"))
+        Assert.NotEqual("", Scalar("select endvisit from visit_details where visitid='V1'"))
+        Assert.Equal(0, m.MetroGrid2.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub R12_ListsOnlyVisitsWithVitalsAwaitingTheDoctor()
+        SeedAwaiting()
+        Dim m = SignIn()
+        m.RadiologyToolStripMenuItem.PerformClick()
+        Assert.Equal("", Messages(Sub() m.Button2.PerformClick()))
+        Assert.Equal(1, m.MetroGrid3.Rows.Count)
+        Assert.Equal("V1|R1|Mensah Kofi", String.Join("|", {2, 3, 4}.Select(Function(i) m.MetroGrid3.Rows(0).Cells(i).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub R13_SummarisesThePatientForTheDoctor()
+        SeedAwaiting()
+        Exec("insert into historyexam (visitid, reg_no, chiefcomplaint, chiefyears, chiefperiod, chiefnote, historynote, examnote, smoking_history, otherphysicalcheck) values ('V1','R1','Fever','3','Day(s)','High at night','None before','Warm to touch','No','Headache,Cough')")
+        Exec("insert into allergy (reg_no, visitid, allergy, reaction, severity, comment, dateadded) values ('R1','V0','Penicillins','Rash','Severe','','12/01/2025')")
+        Exec("insert into treatment (reg_no, visitid, drugname, dose, unit, frequency, route, duration, unit2, instructions, dateadded) values ('R1','V1','Paracetamol','2','Tablet(s)','Thrice a day','Oral','5','Day(s)','After Meals','01/07/2026')")
+        Exec("insert into lab_request (reg_no, visitid, labtestname, typee, results) values ('R1','V1','Haemoglobin','Haematology','13.5')")
+        Dim m = OpenSummary()
+        Assert.Equal("V1|R1|Mensah Kofi", m.Label23.Text & "|" & m.Label24.Text & "|" & m.Label18.Text)
+        Assert.Equal("Male 34 Year(s)", m.Label19.Text)
+        Assert.Equal("22.9", m.MetroLabel9.Text)
+        Assert.Equal("Fever since 3 Day(s)", m.TextBox14.Text)
+        Assert.Equal(2, m.ListView3.Items.Count)
+        Assert.Equal("Penicillins", m.DataGridView1.Rows(0).Cells(1).Value)
+        ' The ended visit V0 is listed among the previous visits; the open one is not.
+        Assert.Equal(1, m.ListView1.Items.Count)
+        Assert.Equal("V0", m.ListView1.Items(0).SubItems(1).Text)
+        Assert.Equal("Paracetamol", m.DataGridView2.Rows(0).Cells(1).Value)
+        Assert.Equal("Haemoglobin|13.5", m.MetroGrid5.Rows(0).Cells(0).Value & "|" & m.MetroGrid5.Rows(0).Cells(1).Value)
+    End Sub
+End Class
