@@ -72,10 +72,15 @@ Public Class AdminTests
         End Try
     End Sub
 
-    ''' <summary>Signs in to PHARMACY and opens Settings from pharmacy_main's menu, as a user does.</summary>
+    ''' <summary>
+    ''' Signs in to PHARMACY and opens Settings from pharmacy_main's menu, as a user does; returns the
+    ''' messages shown on the way (answered OK, which the Yes/No questions take as a yes).
+    ''' </summary>
     Private Shared Function InSettings(onOpen As Action(Of settings)) As String
-        Return SignInTo("PHARMACY", "pharmacy_main",
-                        Sub(p) WithDialog(Sub() CType(p, pharmacy_main).ToolStripMenuItem1.PerformClick(), "settings", Sub(s) onOpen(CType(s, settings))))
+        Dim inner = ""
+        Dim outer = SignInTo("PHARMACY", "pharmacy_main",
+                             Sub(p) inner = WithDialog(Sub() CType(p, pharmacy_main).ToolStripMenuItem1.PerformClick(), "settings", Sub(s) onOpen(CType(s, settings))))
+        Return outer & vbLf & inner
     End Function
 
     ''' <summary>
@@ -85,7 +90,7 @@ Public Class AdminTests
     Private Shared Function ChangePassword(user As String, signInPassword As String, old As String, new1 As String, new2 As String) As String
         Dim m = TypeSignIn("PHARMACY USER", user, signInPassword)
         Dim seen = ""
-        WithDialog(Sub() m.ITalk_Button_23.PerformClick(), "multi_new_countersales",
+        Dim outer = WithDialog(Sub() m.ITalk_Button_23.PerformClick(), "multi_new_countersales",
                    Sub(f)
                        Raise(f, "AddFomrToolStripMenuItem_Click")
                        Dim sale = f.MdiChildren.OfType(Of multi_counter_sales).First()
@@ -98,7 +103,7 @@ Public Class AdminTests
                                              cp.Button1.PerformClick()
                                          End Sub)
                    End Sub)
-        Return seen
+        Return outer & vbLf & seen
     End Function
 
     <Fact>
@@ -399,14 +404,14 @@ Public Class AdminTests
         SeedStock()
         Dim backup = Path.Combine(Path.GetTempPath(), "h15_backup_" & Guid.NewGuid().ToString("N") & ".sql")
         Try
-            InSettings(Sub(st)
+            Dim shown = InSettings(Sub(st)
                            ' Backup to a file.
                            WithFile(backup, Sub() Raise(st, "Button18_Click"))
                            Assert.Contains("'H15 Backup Drug'", File.ReadAllText(backup))
 
                            ' Wipe the returned items only, then stock, sales, journal and logs.
                            st.CheckBox18.Checked = True
-                           Assert.Contains("Delete will delete all stock", Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.Yes))
+                           Raise(st, "ITalk_Button_11_Click")
                            Assert.Equal("Processed", Scalar("select group_concat(status) from sales"))
                            Assert.Equal(1L, Count("inventory"))
                            st.CheckBox18.Checked = False
@@ -414,7 +419,7 @@ Public Class AdminTests
                            st.CheckBox5.Checked = True
                            st.CheckBox15.Checked = True
                            st.CheckBox19.Checked = True
-                           Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.Yes)
+                           Raise(st, "ITalk_Button_11_Click")
                            For Each t In {"inventory", "stocktrail", "stockupdates", "stockreceived", "sales", "sales_autosaved", "journalposting"}
                                Assert.Equal(0L, Count(t))
                            Next
@@ -423,9 +428,10 @@ Public Class AdminTests
                            Assert.Contains("truncate table inventory", CStr(Scalar("select action from userlogs")))
 
                            ' Restore from the file brings the rows back.
-                           Dim warned = Messages(Sub() WithFile(backup, Sub() Raise(st, "Button1_Click")), DialogResult.Yes)
-                           Assert.Contains("Restoring a Database Backup will drop all current records", warned)
+                           WithFile(backup, Sub() Raise(st, "Button1_Click"))
                        End Sub)
+            Assert.Contains("Delete will delete all stock", shown)
+            Assert.Contains("Restoring a Database Backup will drop all current records", shown)
             Assert.Equal("H15 Backup Drug", Scalar("select productname from inventory where qty=7"))
             Assert.Equal(1L, Count("stocktrail"))
             Assert.Equal(1L, Count("stockreceived"))

@@ -143,4 +143,62 @@ Public Class ClinicTests
         Assert.Equal("Paracetamol", m.DataGridView2.Rows(0).Cells(1).Value)
         Assert.Equal("Haemoglobin|13.5", m.MetroGrid5.Rows(0).Cells(0).Value & "|" & m.MetroGrid5.Rows(0).Cells(1).Value)
     End Sub
+
+    ''' <summary>
+    ''' One test per department in testranges, loaded into the catalogue main_form keeps for the
+    ''' consultation's test buttons (main_form loads it when first shown).
+    ''' </summary>
+    Private Shared Sub TestCatalogue(m As main_form)
+        Exec("delete from testranges")
+        Exec("insert into testranges (testname, ranges, type, amount) values ('Haemoglobin','12.0 - 17.5 g/dL','Haematology',20),('Widal Test','Titre < 1:80','Immunology',25)," &
+             "('Fasting Blood Sugar','3.9 - 5.5 mmol/L','Clinical Pathology',15),('TSH','0.4 - 4.0 mIU/L','Endocrinology',60),('Pap Smear','Negative','Histology',80)," &
+             "('Urine Culture','No growth','Microbiology',50),('Pelvic Ultrasound','Normal study','Ultrasound',120)")
+        For Each type In {"Haematology", "Immunology", "Clinical Pathology", "Endocrinology", "Histology", "Microbiology", "Ultrasound"}
+            If Not connection_module.testranges.Tables.Contains(type) Then connection_module.testranges.Tables.Add(type)
+            m.create_test_template(type, type)
+        Next
+    End Sub
+
+    ''' <summary>Opens the consultation from the doctor's screen ("Consultation") and hands it to onOpen.</summary>
+    Private Shared Function Consult(m As main_form, onOpen As Action(Of consultation)) As String
+        Return WithDialog(Sub() m.ITalk_Button_22.PerformClick(), "consultation", Sub(f) onOpen(CType(f, consultation)))
+    End Function
+
+    <Fact>
+    Public Sub R14_SavesHistoryAndExaminationThenRoutesTheVisit()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Dim text = Consult(m, Sub(c)
+                                  c.ComboBox1.Text = "Fever"
+                                  c.NumericUpDown1.Value = 3
+                                  c.ComboBox2.Text = "Day(s)"
+                                  c.TextBox1.Text = "High at night"
+                                  c.TextBox2.Text = "None before"
+                                  c.TextBox3.Text = "Warm to touch"
+                                  c.RadioButton1.Checked = True
+                                  c.CheckBox1.Checked = True
+                                  c.CheckBox3.Checked = True
+                                  c.ITalk_Button_213.PerformClick()
+                              End Sub)
+        Assert.Equal("Done", text)
+        Assert.Equal("Fever|3|Day(s)|Warm to touch|Yes|Cough,Headache", Scalar("select concat(chiefcomplaint,'|',chiefyears,'|',chiefperiod,'|',examnote,'|',smoking_history,'|',otherphysicalcheck) from historyexam where visitid='V1'"))
+        Assert.Equal("awaiting consultation", Scalar("select statuss from visit_details where visitid='V1'"))
+
+        ' Opened again, the consultation shows what was saved; routed to admission, the visit leaves the doctor's screen.
+        Dim shown = ""
+        Dim buttons = 0
+        text = Consult(m, Sub(c)
+                              shown = c.ComboBox1.Text & "|" & c.NumericUpDown1.Value & "|" & c.TextBox3.Text & "|" & c.RadioButton1.Checked & "|" & c.CheckBox1.Checked & c.CheckBox3.Checked & c.CheckBox2.Checked
+                              buttons = c.FlowLayoutPanel1.Controls.Count
+                              c.RadioButton16.Checked = True
+                              c.ITalk_Button_213.PerformClick()
+                          End Sub)
+        Assert.Equal("Done", text)
+        Assert.Equal("Fever|3|Warm to touch|True|TrueTrueFalse", shown)
+        Assert.Equal(1, buttons)
+        Assert.Equal("patient admitted", Scalar("select statuss from visit_details where visitid='V1'"))
+        Assert.Equal("X", m.Label24.Text)
+        Assert.Equal(0, m.MetroGrid3.Rows.Count)
+    End Sub
 End Class

@@ -29,20 +29,65 @@ Public Class SalesTests
              bill, customer, employee, If(day, Today), product, qty, price, (qty * price).ToString())
     End Sub
 
+    ''' <summary>
+    ''' Runs the action, which opens formName modally, hands the form to onOpen, then closes it.
+    ''' Message boxes are answered (and returned) only outside onOpen, so that Messages and this
+    ''' helper can be nested inside onOpen without two timers racing for one box.
+    ''' </summary>
+    Private Shared Function Open(action As Action, formName As String, onOpen As Action(Of Form)) As String
+        Dim seen As New List(Of String)
+        Dim failure As Exception = Nothing
+        Dim inside = False, done = False
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               If inside Then Return
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                       seen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                       f.DialogResult = DialogResult.OK
+                                   ElseIf Not done AndAlso f.GetType().Name = formName AndAlso f.Visible Then
+                                       inside = True
+                                       done = True
+                                       Try
+                                           onOpen(f)
+                                       Catch ex As Exception
+                                           failure = ex
+                                       End Try
+                                       If f.Visible Then f.Close()
+                                       inside = False
+                                       Return
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+            PumpUntil(Function() False, 200)
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Assert.True(done, formName & " did not open")
+        Return String.Join(vbLf, seen)
+    End Function
+
     ''' <summary>Signs in to PHARMACY and hands the counter-sale tab (Sales, then "C. Sale") to the test.</summary>
     Private Shared Function AtCounter(onOpen As Action(Of pharmacy_main)) As String
-        Return SignInTo("PHARMACY", "pharmacy_main", Sub(f)
-                                                          Dim pm = DirectCast(f, pharmacy_main)
-                                                          Raise(pm, "ToolStripMenuItem18_Click") ' the Sales tile
-                                                          pm.ITalk_Button_115.PerformClick()
-                                                          onOpen(pm)
-                                                      End Sub)
+        Dim m = TypeSignIn("PHARMACY")
+        Return Open(Sub() m.ITalk_Button_23.PerformClick(), "pharmacy_main",
+                    Sub(f)
+                        Dim pm = DirectCast(f, pharmacy_main)
+                        Raise(pm, "ToolStripMenuItem18_Click") ' the Sales tile
+                        pm.ITalk_Button_115.PerformClick()
+                        onOpen(pm)
+                    End Sub)
     End Function
 
     ''' <summary>Types a product and clicks "Go"; in the pop-up, the quantity and "Add".</summary>
     Private Shared Function AddLine(pm As pharmacy_main, product As String, qty As Integer) As String
         pm.ComboBox2.Text = product
-        Return WithDialog(Sub() pm.Button13.PerformClick(), "popup_countersale",
+        Return Open(Sub() pm.Button13.PerformClick(), "popup_countersale",
                           Sub(f)
                               Dim p = DirectCast(f, popup_countersale)
                               p.NumericUpDown4.Value = qty
@@ -85,13 +130,13 @@ Public Class SalesTests
         AtCounter(Sub(pm)
                       AddLine(pm, "Amoxil 500", 3)
                       pm.ComboBox2.Text = "Panadol" ' the other way in: Enter in the product box
-                      WithDialog(Sub() Raise(pm, "ComboBox2_KeyDown", New KeyEventArgs(Keys.Enter)), "popup_countersale",
+                      Open(Sub() Raise(pm, "ComboBox2_KeyDown", New KeyEventArgs(Keys.Enter)), "popup_countersale",
                                  Sub(f)
                                      DirectCast(f, popup_countersale).NumericUpDown4.Value = 2
                                      DirectCast(f, popup_countersale).ITalk_Button_21.PerformClick()
                                  End Sub)
                       Assert.Equal(2, pm.ITalk_Listview6.Items.Count)
-                      Assert.Equal(20D, CDec(pm.Label10.Text)) ' 3 x 5.00 + 2 x 2.50
+                      Assert.True(20D = CDec(pm.Label10.Text), String.Join("; ", pm.ITalk_Listview6.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(",", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(x) x.Text)))) & " total " & pm.Label10.Text & " disc " & pm.TextBox26.Text & "/" & pm.TextBox4.Text) ' 3 x 5.00 + 2 x 2.50
                       bill = pm.Label7.Text
                       Assert.Equal("", Messages(Sub() pm.ITalk_Button_22.PerformClick()))
                       Assert.Equal(0, pm.ITalk_Listview6.Items.Count)

@@ -65,9 +65,9 @@ Public Class StockTests
 
     ''' <summary>
     ''' Runs the action and answers the file dialog it opens (Save or Open) with the given path, typed
-    ''' into the dialog's name box and confirmed with its button. Message boxes are answered OK.
+    ''' into the dialog's name box and confirmed with its button.
     ''' </summary>
-    Private Shared Function WithFile(action As Action, file As String) As String
+    Private Shared Sub WithFile(action As Action, file As String)
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
@@ -81,12 +81,12 @@ Public Class StockTests
                            End Sub
         t.Start()
         Try
-            Return Messages(action)
+            action()
         Finally
             t.Stop()
             t.Dispose()
         End Try
-    End Function
+    End Sub
 
     Private Shared Function Fresh(name As String) As String
         Dim p = Path.Combine(Work, name)
@@ -109,17 +109,20 @@ Public Class StockTests
                            End Sub)
     End Function
 
-    ''' <summary>Types one cart line (new or known item) and clicks "Add to Cart".</summary>
-    Private Shared Function Line(a As add_item, code As String, name As String, generic As String, qty As Integer, cost As Decimal, price As Decimal) As String
-        a.ComboBox1.Text = code
+    ''' <summary>
+    ''' Types one cart line and clicks "Add to Cart". The name goes first: a known name picks its item,
+    ''' and the code typed after it stands.
+    ''' </summary>
+    Private Shared Sub Line(a As add_item, code As String, name As String, generic As String, qty As Integer, cost As Decimal, price As Decimal)
         a.ComboBox2.Text = name
+        a.ComboBox1.Text = code
         a.ComboBox3.Text = generic
         a.ComboBox5.Text = "Tab"
         a.NumericUpDown4.Value = qty
         a.NumericUpDown5.Value = cost
         a.NumericUpDown6.Value = price
-        Return Messages(Sub() a.ITalk_Button_11.PerformClick())
-    End Function
+        a.ITalk_Button_11.PerformClick()
+    End Sub
 
     <Fact>
     Public Sub P1_EachSectionOpensAndLogOutCloses()
@@ -131,8 +134,10 @@ Public Class StockTests
                         Assert.Same(pm.MetroTabPage1, pm.MetroTabControl1.SelectedTab)
                         pm.MetroTile11.PerformClick()
                         Assert.Same(pm.MetroTabPage3, pm.MetroTabControl1.SelectedTab)
+                        pm.HomeToolStripMenuItem.PerformClick()
                         pm.MetroTile5.PerformClick()
                         Assert.Same(pm.MetroTabPage4, pm.MetroTabControl1.SelectedTab)
+                        pm.HomeToolStripMenuItem.PerformClick()
                         pm.MetroTile4.PerformClick()
                         Assert.Same(pm.MetroTabPage2, pm.MetroTabControl1.SelectedTab)
 
@@ -204,7 +209,7 @@ Public Class StockTests
                     End Sub)
         Assert.Equal(0, Num("select count(*) from inventory where itemcode='D2'"))
         Assert.Equal(1, Num("select count(*) from inventory where itemcode='D1'"))
-        Assert.Equal("Deleted a duplicate item Flagyl_Flagyl_3.", Scalar("select action from userlogs"))
+        Assert.Equal("Deleted a duplicate item Flagyl_Flagyl_3.", Scalar("select action from userlogs where action like 'Deleted%'"))
     End Sub
 
     <Fact>
@@ -236,19 +241,18 @@ Public Class StockTests
     Public Sub P5_ReceivedCartLandsInInventoryAndStocktrailWithItsPrices()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
-        Dim changed = ""
-        AtReceiving(Sub(a)
+        Dim text = AtReceiving(Sub(a)
                         a.MetroTextBox4.Text = "INV-77"
                         a.MetroTextBox1.Text = "MedSupply"
                         a.MetroTextBox2.Text = "B-1"
                         ' A new item, then the known one picked by its code with a new selling price.
-                        Assert.Equal("", Line(a, "N1", "Cipro 500", "ciprofloxacin", 10, 2D, 3.5D))
+                        Line(a, "N1", "Cipro 500", "ciprofloxacin", 10, 2D, 3.5D)
                         a.ComboBox1.Text = "A1"
                         Enter(a.ComboBox1)
                         Assert.Equal("Amoxil 500", a.ComboBox2.Text)
                         a.NumericUpDown4.Value = 5
                         a.NumericUpDown6.Value = 6
-                        changed = WithDialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
+                        WithDialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
                         ' A third line, taken out again from the cart's menu.
                         Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
                         Assert.Equal(3, a.ListView1.Items.Count)
@@ -267,10 +271,12 @@ Public Class StockTests
                         Assert.Equal("12", Row(a.ListView1, "N1").SubItems(6).Text)
                         Assert.Equal(CStr(12 * 2 + 5 * 3), a.MetroTextBox3.Text.Replace(".00", ""))
 
-                        Assert.Equal("Stock successfully been received into shop", Messages(Sub() a.ITalk_Button_21.PerformClick()))
+                        a.ITalk_Button_21.PerformClick()
                         Assert.Equal(0, a.ListView1.Items.Count)
-                    End Sub)
-        Assert.StartsWith("Selling price changed from 5.00 to 6", changed)
+                    End Sub).Split(ControlChars.Lf)
+        Assert.Equal(2, text.Length)
+        Assert.StartsWith("Selling price changed from 5.00 to 6", text(0))
+        Assert.Equal("Stock successfully been received into shop", text(1))
         Assert.Equal(12, Num("select qty from inventory where itemcode='N1'"))
         Assert.Equal(3.5D, Num("select sellingprice from inventory where itemcode='N1'"))
         Assert.Equal(2D, Num("select costprice from inventory where itemcode='N1'"))
@@ -289,11 +295,10 @@ Public Class StockTests
     <Fact>
     Public Sub P5_EmptyProductNameIsRefused()
         Seed()
-        Dim text = ""
-        AtReceiving(Sub(a)
-                        text = Line(a, "N1", "", "ciprofloxacin", 10, 2D, 3.5D)
-                        Assert.Equal(0, a.ListView1.Items.Count)
-                    End Sub)
+        Dim text = AtReceiving(Sub(a)
+                                   Line(a, "N1", "", "ciprofloxacin", 10, 2D, 3.5D)
+                                   Assert.Equal(0, a.ListView1.Items.Count)
+                               End Sub)
         Assert.Equal("Please make sure all required fields are not empty", text)
     End Sub
 
@@ -301,11 +306,10 @@ Public Class StockTests
     Public Sub P5_ANameHeldByAnotherCodeIsRefused()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
-        Dim text = ""
-        AtReceiving(Sub(a)
-                        text = Line(a, "N1", "Amoxil 500", "amoxicillin", 10, 2D, 5D)
-                        Assert.Equal(0, a.ListView1.Items.Count)
-                    End Sub)
+        Dim text = AtReceiving(Sub(a)
+                                   Line(a, "N1", "Amoxil 500", "amoxicillin", 10, 2D, 5D)
+                                   Assert.Equal(0, a.ListView1.Items.Count)
+                               End Sub)
         Assert.Equal("The product name is already in the system and associate with the itemcode A1.", text)
     End Sub
 
@@ -336,12 +340,13 @@ Public Class StockTests
         Dim desktop = My.Computer.FileSystem.SpecialDirectories.Desktop
         Dim before = If(Directory.Exists(desktop), Directory.GetFiles(desktop, "template_*.xlsx"), New String() {})
         Dim saved As String() = {}
-        AtReceiving(Sub(a)
-                        Assert.Equal("", Messages(Sub() a.ITalk_Button_22.PerformClick()))
+        Dim text = AtReceiving(Sub(a)
+                        a.ITalk_Button_22.PerformClick()
                         Assert.True(a.Enabled)
                         saved = Directory.GetFiles(desktop, "template_*.xlsx").Except(before).ToArray()
                     End Sub)
         Try
+            Assert.Equal("", text)
             Dim lines = File.ReadAllLines(saved.Single())
             Assert.Equal("[Sheet1]", lines(0))
             Assert.StartsWith("Item No" & vbTab & "Product Name" & vbTab & "Generic Name", lines(1))
@@ -358,11 +363,10 @@ Public Class StockTests
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
         Item("B2", "Panadol", "paracetamol", 10, 1D, 2.5D)
-        Dim text = ""
-        AtReceiving(Sub(a)
+        Dim text = AtReceiving(Sub(a)
                         a.ComboBox1.Text = "A1"
                         Enter(a.ComboBox1)
-                        text = Messages(Sub() a.ITalk_Button_12.PerformClick())
+                        a.ITalk_Button_12.PerformClick()
                         Assert.Equal("", a.ComboBox2.Text)
                         PumpUntil(Function() Not a.automa.IsBusy)
                     End Sub)
@@ -389,13 +393,12 @@ Public Class StockTests
     Public Sub P9_QuickAddsStockToAKnownItem()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
-        Dim text = ""
-        AtQuickAdd(Sub(q)
+        Dim text = AtQuickAdd(Sub(q)
                        q.ComboBox1.Text = "A1"
                        Enter(q.ComboBox1)
                        Assert.Equal("Amoxil 500", q.ComboBox2.Text)
                        q.NumericUpDown4.Value = 6
-                       text = Messages(Sub() q.ITalk_Button_21.PerformClick())
+                       q.ITalk_Button_21.PerformClick()
                    End Sub)
         Assert.Equal("Stock successfully been received into shop", text)
         Assert.Equal(26, Num("select qty from inventory where itemcode='A1'"))
@@ -408,12 +411,11 @@ Public Class StockTests
     Public Sub P9_ZeroQuantityIsIgnored()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
-        Dim text = "x"
-        AtQuickAdd(Sub(q)
+        Dim text = AtQuickAdd(Sub(q)
                        q.ComboBox1.Text = "A1"
                        Enter(q.ComboBox1)
                        q.NumericUpDown4.Value = 0
-                       text = Messages(Sub() q.ITalk_Button_21.PerformClick())
+                       q.ITalk_Button_21.PerformClick()
                    End Sub)
         Assert.Equal("", text)
         Assert.Equal(20, Num("select qty from inventory where itemcode='A1'"))
@@ -456,10 +458,9 @@ Public Class StockTests
     Public Sub P10_AdjustingOutBelowZeroIsRefused()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 4, 2D, 5D)
-        Dim text = ""
-        AtInventory(Sub(pm)
+        Dim text = AtInventory(Sub(pm)
                         StockList(pm)
-                        text = Adjust(pm, "A1", Sub(u)
+                        Adjust(pm, "A1", Sub(u)
                                                     u.RadioButton2.Checked = True
                                                     u.NumericUpDown4.Value = 5
                                                     u.ITalk_Button_11.PerformClick()
@@ -507,8 +508,7 @@ Public Class StockTests
     Public Sub P16_StockTrailSummaryAndItsSearch()
         SeedTrail()
         Dim row As String() = {}
-        Dim empty = ""
-        AtStockTake(Sub(sc)
+        Dim text = AtStockTake(Sub(sc)
                         sc.ITalk_TabControl1.SelectedTab = sc.TabPage1
                         sc.ITalk_Button_11.PerformClick()
                         row = sc.ListView1.Items.Cast(Of ListViewItem).Single().SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
@@ -516,10 +516,10 @@ Public Class StockTests
                         Enter(sc.MetroTextBox6)
                         Assert.True(sc.ListView1.Items(0).Selected)
                         sc.MetroTextBox6.Text = ""
-                        empty = Messages(Sub() Enter(sc.MetroTextBox6))
+                        Enter(sc.MetroTextBox6)
                     End Sub)
         Assert.Equal({"Amoxil 500", "amoxicillin", "10", "2", "3", "5"}, row)
-        Assert.Equal("Please enter search text.", empty)
+        Assert.Equal("Please enter search text.", text)
     End Sub
 
     <Fact>
@@ -550,18 +550,16 @@ Public Class StockTests
         Item("A1", "Amoxil 500", "amoxicillin", 10, 2D, 5D)
         Item("B2", "Panadol", "paracetamol", 8, 1D, 2.5D)
         Dim sheet = Fresh("stocktake.xlsx")
-        Dim text = ""
-        AtStockTake(Sub(sc)
+        Dim text = AtStockTake(Sub(sc)
                         sc.ITalk_TabControl1.SelectedTab = sc.TabPage2
                         Assert.Equal(2, sc.MetroGrid1.Rows.Count)
                         WithFile(Sub() sc.ITalk_Button_213.PerformClick(), sheet)
                         sc.MetroGrid1.Rows(0).Cells(4).Value = "14"
                         sc.MetroGrid1.Rows(1).Cells(4).Value = "6"
                         sc.MetroGrid1.Rows(1).Cells(7).Value = "3.00"
-                        text = Messages(Sub()
-                                            sc.ITalk_Button_21.PerformClick()
-                                            PumpUntil(Function() Not sc.BackgroundWorker1.IsBusy)
-                                        End Sub)
+                        sc.ITalk_Button_21.PerformClick()
+                        PumpUntil(Function() Not sc.BackgroundWorker1.IsBusy)
+                        PumpUntil(Function() False, 300)
                     End Sub)
         Dim lines = File.ReadAllLines(sheet)
         Assert.StartsWith("[StockTake-", lines(0))
@@ -578,19 +576,16 @@ Public Class StockTests
     Public Sub P15_StockTakeRefusesABadExpiryOrQuantity()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 10, 2D, 5D)
-        Dim dates = ""
-        Dim qtys = ""
-        AtStockTake(Sub(sc)
+        Dim text = AtStockTake(Sub(sc)
                         sc.ITalk_TabControl1.SelectedTab = sc.TabPage2
                         sc.MetroGrid1.Rows(0).Cells(8).Value = "2027-01"
-                        dates = Messages(Sub() sc.ITalk_Button_21.PerformClick())
+                        sc.ITalk_Button_21.PerformClick()
                         sc.MetroGrid1.Rows(0).Cells(8).Value = "01/27"
                         sc.MetroGrid1.Rows(0).Cells(4).Value = "ten"
-                        qtys = Messages(Sub() sc.ITalk_Button_21.PerformClick())
+                        sc.ITalk_Button_21.PerformClick()
                         Assert.Equal(Color.OrangeRed, sc.MetroGrid1.Rows(0).DefaultCellStyle.BackColor)
                     End Sub)
-        Assert.Equal("Some Expiring Dates are not in the right format", dates)
-        Assert.Equal("Some quantities are not in the right format", qtys)
+        Assert.Equal("Some Expiring Dates are not in the right format" & vbLf & "Some quantities are not in the right format", text)
         Assert.Equal("n/a", Scalar("select expiringdate from inventory where itemcode='A1'"))
         Assert.Equal(0, Num("select count(*) from stockupdates"))
     End Sub
