@@ -66,7 +66,18 @@ Public Class AccountsTests
                     Sub(g)
                         Dim np = DirectCast(g, new_payment)
                         Console.WriteLine("in new_payment")
-                        Console.WriteLine("probe [" & Messages(Sub() Console.WriteLine("res=" & MessageBox.Show("hello").ToString())) & "]")
+                        Dim sw = Stopwatch.StartNew()
+                        Dim tf As New Form
+                        Dim tt As New Timer With {.Interval = 300}
+                        AddHandler tt.Tick, Sub()
+                                                tt.Stop()
+                                                Console.WriteLine("closing tf")
+                                                tf.Close()
+                                            End Sub
+                        tt.Start()
+                        Console.WriteLine("tf=" & tf.ShowDialog().ToString() & " " & sw.ElapsedMilliseconds)
+                        sw.Restart()
+                        Console.WriteLine("probe [" & Messages(Sub() Console.WriteLine("res=" & MessageBox.Show("hello").ToString() & " " & sw.ElapsedMilliseconds)) & "]")
                         Dim r = Pay(np, "R001", "Drugs", "Paracetamol", 45.5D, Day1)
                         Console.WriteLine("pay returned [" & r & "]")
                         shown &= r

@@ -201,4 +201,231 @@ Public Class ClinicTests
         Assert.Equal("X", m.Label24.Text)
         Assert.Equal(0, m.MetroGrid3.Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub R14_RoutingToLabOrPharmacyNeedsARequestFirst()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Dim text = Consult(m, Sub(c)
+                                  c.ComboBox1.Text = "Fever"
+                                  c.RadioButton13.Checked = True
+                                  c.ITalk_Button_213.PerformClick()
+                                  c.RadioButton14.Checked = True
+                                  c.ITalk_Button_213.PerformClick()
+                              End Sub)
+        Assert.Equal("No labs has been added yet" & vbLf & "No medication has been added yet", text)
+        Assert.Equal(0L, Scalar("select count(*) from historyexam"))
+        Assert.Equal("awaiting consultation", Scalar("select statuss from visit_details where visitid='V1'"))
+    End Sub
+
+    <Fact>
+    Public Sub R15_RequestsLabTestsAndSendsTheVisitToTheLab()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Assert.Equal("", Consult(m, Sub(c)
+                                        c.TabControl1.SelectedTab = c.TabPage3
+                                        Dim haemoglobin = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single(Function(x) x.Text = "Haemoglobin")
+                                        haemoglobin.Checked = True
+                                        c.ITalk_TabControl2.SelectedTab = c.TabPage8
+                                        c.ComboBox4.Text = "Widal Test"
+                                        c.ITalk_Button_22.PerformClick()
+                                    End Sub))
+        Assert.Equal("Haematology:Haemoglobin,Immunology:Widal Test", Scalar("select group_concat(concat(typee,':',labtestname) order by typee) from lab_request where visitid='V1' and reg_no='R1'"))
+
+        Dim shown = ""
+        Assert.Equal("Done", Consult(m, Sub(c)
+                                            shown = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked & "|" & String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(x) x.Text)) & "|" & String.Join(",", c.ListView2.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
+                                            c.RadioButton13.Checked = True
+                                            c.ITalk_Button_213.PerformClick()
+                                        End Sub))
+        Assert.Equal("True|Haemoglobin|Widal Test", shown)
+        Assert.Equal("awaiting labs", Scalar("select statuss from visit_details where visitid='V1'"))
+    End Sub
+
+    <Fact>
+    Public Sub R15_ATestIsRequestedOnceAndABlankNameIsIgnored()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Dim listed = 0
+        Assert.Equal("", Consult(m, Sub(c)
+                                        c.TabControl1.SelectedTab = c.TabPage3
+                                        c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked = True
+                                        c.ComboBox3.Text = "Haemoglobin"
+                                        c.ITalk_Button_21.PerformClick()
+                                        c.ComboBox3.Text = "  "
+                                        c.ITalk_Button_21.PerformClick()
+                                        listed = c.ListView1.Items.Count
+                                    End Sub))
+        Assert.Equal(1L, Scalar("select count(*) from lab_request"))
+        Assert.Equal(1, listed)
+    End Sub
+
+    <Fact>
+    Public Sub R16_RecordsADiagnosisAndACondition()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Assert.Equal("", Consult(m, Sub(c)
+                                        c.TabControl1.SelectedTab = c.TabPage2
+                                        c.ComboBox16.Text = "Malaria"
+                                        c.RadioButton4.Checked = True
+                                        c.RadioButton6.Checked = True
+                                        c.ITalk_Button_29.PerformClick()
+                                        c.ComboBox17.Text = "Hypertension"
+                                        c.RadioButton10.Checked = True
+                                        c.ITalk_Button_210.PerformClick()
+                                    End Sub))
+        Assert.Equal("Malaria|Primary|Confirmed", Scalar("select concat(namee,'|',orderstatus,'|',certainty) from diagcon where visitid='V1' and typee='Diagnosis'"))
+        Assert.Equal("Hypertension|Active", Scalar("select concat(namee,'|',orderstatus) from diagcon where visitid='V1' and typee='Condition' and datee<>''"))
+
+        ' Opened again, each list shows its own kind.
+        Dim diagnoses = "", conditions = ""
+        Consult(m, Sub(c)
+                       diagnoses = String.Join(",", c.ListView9.Items.Cast(Of ListViewItem).Select(Function(x) x.Text & ":" & x.SubItems(1).Text & ":" & x.SubItems(2).Text))
+                       conditions = String.Join(",", c.ListView10.Items.Cast(Of ListViewItem).Select(Function(x) x.Text & ":" & x.SubItems(1).Text))
+                   End Sub)
+        Assert.Equal("Malaria:Primary:Confirmed", diagnoses)
+        Assert.Equal("Hypertension:Active", conditions)
+    End Sub
+
+    <Fact>
+    Public Sub R16_ADiagnosisIsStoredOncePerVisit()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Dim listed = 0
+        Consult(m, Sub(c)
+                       c.TabControl1.SelectedTab = c.TabPage2
+                       c.ComboBox16.Text = "Malaria"
+                       c.RadioButton4.Checked = True
+                       c.RadioButton6.Checked = True
+                       c.ITalk_Button_29.PerformClick()
+                       c.RadioButton3.Checked = True
+                       c.ITalk_Button_29.PerformClick()
+                       listed = c.ListView9.Items.Count
+                   End Sub)
+        Assert.Equal("Malaria|Primary", Scalar("select group_concat(concat(namee,'|',orderstatus)) from diagcon"))
+        Assert.Equal(1, listed)
+    End Sub
+
+    <Fact>
+    Public Sub R17_PrescribesATreatmentAndSendsTheVisitToThePharmacy()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Dim cleared = ""
+        Assert.Equal("", Consult(m, Sub(c)
+                                        c.TabControl1.SelectedTab = c.TabPage4
+                                        c.ComboBox10.Text = "Amoxicillin"
+                                        c.NumericUpDown8.Value = 2
+                                        c.ComboBox11.Text = "Capsule(s)"
+                                        c.ComboBox12.Text = "Thrice a day"
+                                        c.NumericUpDown9.Value = 5
+                                        c.ComboBox14.Text = "Day(s)"
+                                        c.ComboBox15.Text = "After Meals"
+                                        c.TextBox5.Text = "Finish the course"
+                                        c.ITalk_Button_11.PerformClick()
+                                        c.ITalk_Button_28.PerformClick()
+                                        cleared = c.ComboBox10.Text & "|" & c.TextBox5.Text & "|" & c.NumericUpDown8.Value & "|" & c.ComboBox11.Text
+                                    End Sub))
+        Assert.Equal("Amoxicillin|2|Capsule(s)|Thrice a day|Oral|5|Day(s)|After Meals|Finish the course", Scalar("select concat_ws('|',drugname,dose,unit,frequency,route,duration,unit2,instructions,additionalinstruct) from treatment where visitid='V1' and reg_no='R1'"))
+        Assert.Equal("|||1|Tablet(s)", "|" & cleared.Replace("||", "|||").Substring(0, 0) & "||" & cleared.Split("|"c)(2) & "|" & cleared.Split("|"c)(3))
+        Assert.Equal("||1|Tablet(s)", cleared)
+
+        Dim shown = ""
+        Assert.Equal("Done", Consult(m, Sub(c)
+                                            shown = String.Join(",", c.ListView8.Items.Cast(Of ListViewItem).Select(Function(x) x.Text & ":" & x.SubItems(1).Text))
+                                            c.RadioButton14.Checked = True
+                                            c.ITalk_Button_213.PerformClick()
+                                        End Sub))
+        Assert.Equal("Amoxicillin:2 Capsule(s), Oral (Thrice a day)  for 5 Day(s)", shown)
+        Assert.Equal("to pharmacy", Scalar("select statuss from visit_details where visitid='V1'"))
+    End Sub
+
+    <Fact>
+    Public Sub R17_ABlankDrugIsIgnored()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Dim listed = -1
+        Consult(m, Sub(c)
+                       c.TabControl1.SelectedTab = c.TabPage4
+                       c.ComboBox10.Text = " "
+                       c.ITalk_Button_11.PerformClick()
+                       listed = c.ListView8.Items.Count
+                   End Sub)
+        Assert.Equal(0L, Scalar("select count(*) from treatment"))
+        Assert.Equal(0, listed)
+    End Sub
+
+    <Fact>
+    Public Sub R18_RecordsAnAllergy()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Assert.Equal("", Consult(m, Sub(c)
+                                        c.ITalk_TabControl1.SelectedTab = c.TabPage14
+                                        c.ComboBox18.Text = "Penicillins"
+                                        c.ComboBox19.Text = "Hives"
+                                        c.RadioButton12.Checked = True
+                                        c.TextBox6.Text = "Within an hour"
+                                        c.ITalk_Button_211.PerformClick()
+                                    End Sub))
+        Assert.Equal("R1|V1|Penicillins|Hives|Severe|Within an hour", Scalar("select concat_ws('|',reg_no,visitid,allergy,reaction,severity,comment) from allergy"))
+
+        ' The doctor's screen lists the patient's allergies.
+        Raise(m, "MetroGrid3_DoubleClick")
+        Assert.Equal("Penicillins|Hives|Severe", String.Join("|", {1, 2, 3}.Select(Function(i) m.DataGridView1.Rows(0).Cells(i).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub R18_AnAllergyIsStoredOncePerVisit()
+        SeedAwaiting()
+        Dim m = OpenSummary()
+        TestCatalogue(m)
+        Dim listed = 0
+        Consult(m, Sub(c)
+                       c.ITalk_TabControl1.SelectedTab = c.TabPage14
+                       c.ComboBox18.Text = "Penicillins"
+                       c.ComboBox19.Text = "Hives"
+                       c.RadioButton12.Checked = True
+                       c.ITalk_Button_211.PerformClick()
+                       c.ITalk_Button_211.PerformClick()
+                       listed = c.ListView11.Items.Count
+                   End Sub)
+        Assert.Equal(1L, Scalar("select count(*) from allergy"))
+        Assert.Equal(1, listed)
+    End Sub
+
+    <Fact>
+    Public Sub R19_FindsTheEndedVisitAndShowsIt()
+        SeedAwaiting()
+        Dim m = SignIn()
+        m.VisitHistoryToolStripMenuItem.PerformClick()
+        Assert.Same(m.MetroTabPage4, m.MetroTabControl1.SelectedTab)
+        m.MetroTextBox6.Text = "Mensah"
+        Assert.Equal("", Messages(Sub() m.ITalk_Button_13.PerformClick()))
+        Assert.Equal(1, m.MetroGrid11.Rows.Count)
+        Assert.Equal("R1|V0|visit ended", String.Join("|", {2, 3, 9}.Select(Function(i) m.MetroGrid11.Rows(0).Cells(i).Value)))
+        PickRow(m.MetroGrid11)
+        Dim shown = ""
+        Assert.Equal("", WithDialog(Sub() m.ViewVisitDetialsToolStripMenuItem.PerformClick(), "visit_summary",
+                                    Sub(f) shown = CType(f, visit_summary).TextBox1.Text))
+        Assert.Contains("Visit ID: V0", shown)
+        Assert.Contains("Visit Ended: 12/02/2025", shown)
+    End Sub
+
+    <Fact>
+    Public Sub R19_ABlankSearchIsIgnored()
+        SeedAwaiting()
+        Dim m = SignIn()
+        m.VisitHistoryToolStripMenuItem.PerformClick()
+        m.MetroGrid11.Rows.Clear()
+        m.MetroTextBox6.Text = " "
+        Assert.Equal("", Messages(Sub() m.ITalk_Button_13.PerformClick()))
+        Assert.Equal(0, m.MetroGrid11.Rows.Count)
+    End Sub
 End Class

@@ -88,6 +88,35 @@ Public Class StockTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' As WithDialog, but leaves message boxes to the sign-in's own answering, so that every text
+    ''' shown in the test comes back from SignInTo in order.
+    ''' </summary>
+    Private Shared Sub Dialog(action As Action, formName As String, onOpen As Action(Of Form))
+        Dim t As New Timer With {.Interval = 100}
+        Dim failure As Exception = Nothing
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = formName AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Try
+                                   onOpen(f)
+                               Catch ex As Exception
+                                   failure = ex
+                               End Try
+                               f.Close()
+                           End Sub
+        t.Start()
+        Try
+            action()
+            PumpUntil(Function() False, 200)
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
     Private Shared Function Fresh(name As String) As String
         Dim p = Path.Combine(Work, name)
         If File.Exists(p) Then File.Delete(p)
@@ -98,7 +127,7 @@ Public Class StockTests
     Private Shared Function AtReceiving(onOpen As Action(Of add_item)) As String
         Return AtInventory(Sub(pm)
                                pm.HomeToolStripMenuItem.PerformClick()
-                               WithDialog(Sub() pm.MetroTile9.PerformClick(), "add_item",
+                               Dialog(Sub() pm.MetroTile9.PerformClick(), "add_item",
                                           Sub(f)
                                               Dim a = DirectCast(f, add_item)
                                               Assert.True(PumpUntil(Function() Not a.automa.IsBusy), "lists did not load")
@@ -152,12 +181,12 @@ Public Class StockTests
                         Assert.Equal(3, pm.MetroTabControl2.TabPages.Count)
 
                         Dim seen = ""
-                        WithDialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
+                        Dialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
                         pm.ITalk_Button_11.PerformClick()
-                        WithDialog(Sub() pm.ITalk_Button_18.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
+                        Dialog(Sub() pm.ITalk_Button_18.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
                         pm.HomeToolStripMenuItem.PerformClick()
-                        WithDialog(Sub() pm.MetroTile7.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
-                        WithDialog(Sub() pm.MetroTile9.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
+                        Dialog(Sub() pm.MetroTile7.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
+                        Dialog(Sub() pm.MetroTile9.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
                         Assert.Equal("all_stock_changes;add_item;all_stock_changes;add_item;", seen)
 
                         AddHandler pm.FormClosing, Sub() closed = True
@@ -252,7 +281,7 @@ Public Class StockTests
                         Assert.Equal("Amoxil 500", a.ComboBox2.Text)
                         a.NumericUpDown4.Value = 5
                         a.NumericUpDown6.Value = 6
-                        WithDialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
+                        Dialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
                         ' A third line, taken out again from the cart's menu.
                         Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
                         Assert.Equal(3, a.ListView1.Items.Count)
@@ -261,7 +290,7 @@ Public Class StockTests
                         a.ContextMenuStrip1.Close()
                         ' Edit: the first line's quantity becomes 12.
                         RightClick(a.ListView1, Row(a.ListView1, "N1"))
-                        WithDialog(Sub() a.EditToolStripMenuItem.PerformClick(), "receive_stock_edit",
+                        Dialog(Sub() a.EditToolStripMenuItem.PerformClick(), "receive_stock_edit",
                                    Sub(f)
                                        Dim ed = DirectCast(f, receive_stock_edit)
                                        ed.NumericUpDown4.Value = 12
@@ -379,7 +408,7 @@ Public Class StockTests
     Private Shared Function AtQuickAdd(onOpen As Action(Of quickstockadd)) As String
         Return AtInventory(Sub(pm)
                                StockList(pm)
-                               WithDialog(Sub() pm.ITalk_Button_17.PerformClick(), "quickstockadd",
+                               Dialog(Sub() pm.ITalk_Button_17.PerformClick(), "quickstockadd",
                                           Sub(f)
                                               Dim q = DirectCast(f, quickstockadd)
                                               Assert.True(PumpUntil(Function() Not q.automa.IsBusy), "lists did not load")
@@ -423,12 +452,12 @@ Public Class StockTests
     End Sub
 
     ''' <summary>Double-clicks the item's row on the Stock list and hands update_Stock_Info over.</summary>
-    Private Shared Function Adjust(pm As pharmacy_main, code As String, onOpen As Action(Of update_Stock_Info)) As String
+    Private Shared Sub Adjust(pm As pharmacy_main, code As String, onOpen As Action(Of update_Stock_Info))
         Dim r = Row(pm.inventory_list, code)
         r.Focused = True
         r.Selected = True
-        Return WithDialog(Sub() Fire(pm.inventory_list, "OnDoubleClick", EventArgs.Empty), "update_Stock_Info", Sub(f) onOpen(DirectCast(f, update_Stock_Info)))
-    End Function
+        Dialog(Sub() Fire(pm.inventory_list, "OnDoubleClick", EventArgs.Empty), "update_Stock_Info", Sub(f) onOpen(DirectCast(f, update_Stock_Info)))
+    End Sub
 
     <Fact>
     Public Sub P10_AdjustingInAndOutChangesQtyAndLogsIt()
@@ -487,7 +516,7 @@ Public Class StockTests
         AtInventory(Sub(pm)
                         StockList(pm)
                         RightClick(pm.inventory_list, Row(pm.inventory_list, "A1"))
-                        WithDialog(Sub() pm.ViewStockTrailOfProductToolStripMenuItem.PerformClick(), "stock_trail_product",
+                        Dialog(Sub() pm.ViewStockTrailOfProductToolStripMenuItem.PerformClick(), "stock_trail_product",
                                    Sub(f)
                                        Dim t = DirectCast(f, stock_trail_product)
                                        Assert.True(PumpUntil(Function() Not t.stockmanualupdates.IsBusy AndAlso t.ITalk_Listview3.Items.Count = 3), "trail did not load")
@@ -501,7 +530,7 @@ Public Class StockTests
 
     ''' <summary>Opens "Stock Take" (all_stock_changes) from the Inventory section.</summary>
     Private Shared Function AtStockTake(onOpen As Action(Of all_stock_changes)) As String
-        Return AtInventory(Sub(pm) WithDialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) onOpen(DirectCast(f, all_stock_changes))))
+        Return AtInventory(Sub(pm) Dialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) onOpen(DirectCast(f, all_stock_changes))))
     End Function
 
     <Fact>
@@ -532,7 +561,7 @@ Public Class StockTests
                         sc.ITalk_TabControl1.SelectedTab = sc.TabPage1
                         sc.ITalk_Button_11.PerformClick()
                         RightClick(sc.ListView1, sc.ListView1.Items(0))
-                        WithDialog(Sub() sc.ViewSaleHistoryToolStripMenuItem.PerformClick(), "stock_item_sale_issues",
+                        Dialog(Sub() sc.ViewSaleHistoryToolStripMenuItem.PerformClick(), "stock_item_sale_issues",
                                    Sub(f)
                                        Dim h = DirectCast(f, stock_item_sale_issues)
                                        bills = h.ITalk_Listview5.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
