@@ -447,9 +447,8 @@ Partial Public Class consultation
     ''' Removes repeated entries from the given list view, comparing the item Text.
     ''' </summary>
     Sub checkduplicate(ByVal listviewme As ListView)
-        ' This collection wraps the list view's own items, so removals through it change the
-        ' control directly.
-        Dim its As New ListView.ListViewItemCollection(listviewme)
+        ' The list view's own items, so removals through it change the control directly.
+        Dim its As ListView.ListViewItemCollection = listviewme.Items
         Dim dedupeditems = RemoveListViewDuplicates(its, 0)
     End Sub
     ''' <summary>
@@ -464,7 +463,7 @@ Partial Public Class consultation
                      Group By Text = If(SubitemCompare = 0,
                     I.Text, I.SubItems(SubitemCompare).Text) Into G = Group
                      Where G.Count > 1
-                     Select G).SelectMany(Function(Z As IGrouping(Of String, ListViewItem)) Z.Skip(1))
+                     Select G).SelectMany(Function(Z As IEnumerable(Of ListViewItem)) Z.Skip(1))
         ' ToArray evaluates the query fully before any removal. Without it, the grouping would
         ' enumerate Items while they are being modified.
         For Each LI In Dupes.ToArray

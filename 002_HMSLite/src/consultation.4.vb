@@ -265,9 +265,9 @@ Partial Public Class consultation
 
         addremove_diagcon(ComboBox16.Text, orderstatus, certainty, 0, "Diagnosis", "")
 
-        ' This collection wraps ListView9's own items, so duplicate removal on column 0, the
-        ' diagnosis name, acts on the visible list.
-        Dim ClmName As New ListView.ListViewItemCollection(ListView9)
+        ' ListView9's own items, so duplicate removal on column 0, the diagnosis name, acts on the
+        ' visible list.
+        Dim ClmName As ListView.ListViewItemCollection = ListView9.Items
         Dim RemoveDulicate = RemoveListViewDuplicates(ClmName, 0)
     End Sub
 
@@ -469,7 +469,7 @@ Partial Public Class consultation
 
         addremove_diagcon(ComboBox17.Text, orderstatus, "", 0, "Condition", DateTimePicker1.Text)
 
-        Dim ClmName As New ListView.ListViewItemCollection(ListView10)
+        Dim ClmName As ListView.ListViewItemCollection = ListView10.Items
         Dim RemoveDulicate = RemoveListViewDuplicates(ClmName, 0)
     End Sub
 
@@ -631,7 +631,7 @@ Partial Public Class consultation
 
         ' The display row is added on every call, whatever code is and whatever the database step
         ' did. Duplicates by drug name in column 0 are then collapsed.
-        Dim ClmName As New ListView.ListViewItemCollection(ListView8)
+        Dim ClmName As ListView.ListViewItemCollection = ListView8.Items
         Dim RemoveDulicate = RemoveListViewDuplicates(ClmName, 0)
     End Sub
 

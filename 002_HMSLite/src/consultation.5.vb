@@ -138,7 +138,7 @@ Partial Public Class consultation
                         itm = liiisview.Items.Add(valuee)
                         itm.ImageIndex = 0
                         control.Text = Nothing
-                        Dim itmcollection = New ListView.ListViewItemCollection(liiisview)
+                        Dim itmcollection = liiisview.Items
                         Dim _itm As System.Windows.Forms.ListView.ListViewItemCollection = RemoveListViewDuplicates(itmcollection, 0)
                     Catch myerror As MySqlException
                         MsgBox(myerror.ToString)

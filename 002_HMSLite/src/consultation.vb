@@ -356,9 +356,8 @@ Partial Public Class consultation
             severit = RadioButton12.Text
         End If
         addremove_allergy(ComboBox18.Text, ComboBox19.Text, severit, TextBox6.Text, 0)
-        ' Built with ListView11 as owner, so list1 works on the control's own items rather than a
-        ' copy.
-        Dim list1 As ListView.ListViewItemCollection = New ListView.ListViewItemCollection(ListView11)
+        ' ListView11's own items, so list1 works on the control rather than a copy.
+        Dim list1 As ListView.ListViewItemCollection = ListView11.Items
 
         allergylv = RemoveListViewDuplicates(list1, 0)
 

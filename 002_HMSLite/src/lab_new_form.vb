@@ -66,9 +66,9 @@ Public Class lab_new_form
         End If
 
         ListView1.Items.Add(ComboBox2.Text)
-        ' This collection wraps ListView1 itself, so removing from it removes rows from the
-        ' visible list.
-        Dim CollectionWithDuplicates As New ListView.ListViewItemCollection(ListView1)
+        ' This is ListView1's own collection, so removing from it removes rows from the visible
+        ' list.
+        Dim CollectionWithDuplicates As ListView.ListViewItemCollection = ListView1.Items
         Dim CollectionWihtoutDuplicates = RemoveListViewDuplicates(CollectionWithDuplicates, 0)
 
 
@@ -450,7 +450,7 @@ Public Class lab_new_form
             End If
 
             ListView1.Items.Add(ComboBox2.Text)
-            Dim CollectionWithDuplicates As New ListView.ListViewItemCollection(ListView1)
+            Dim CollectionWithDuplicates As ListView.ListViewItemCollection = ListView1.Items
             Dim CollectionWihtoutDuplicates = RemoveListViewDuplicates(CollectionWithDuplicates, 0)
 
         End If

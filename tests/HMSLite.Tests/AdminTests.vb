@@ -269,6 +269,7 @@ Public Class AdminTests
         Messages(Sub() m.GiveAdminPrivilegeToolStripMenuItem.PerformClick())
 
         ' User Logs: the two sign-ins, not the action.
+        m.ITalk_TabControl2.SelectedTab = m.TabPage17
         Raise(m, "ITalk_Button_16_Click")
         Assert.True(PumpUntil(Function() Not m.userlogs.IsBusy))
         Dim rows = m.MetroListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToList()
@@ -277,15 +278,14 @@ Public Class AdminTests
         row.Selected = True
         m.ListView5.FocusedItem = row
         Raise(m, "ListView5_Click")
-        Assert.Equal(1, m.MetroListView1.Items.Count)
-        Assert.Equal("User ama", m.MetroListView1.Items(0).Text)
+        Assert.Equal({"User ama"}, m.MetroListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
 
         ' Audit Trail: the action, not the sign-ins.
+        m.ITalk_TabControl2.SelectedTab = m.TabPage18
         Raise(m, "ITalk_Button_17_Click")
         Assert.True(PumpUntil(Function() Not m.loadaudit.IsBusy))
-        Assert.Equal(1, m.ListView11.Items.Count)
-        Assert.Equal("admin", m.ListView11.Items(0).Text)
-        Assert.Equal("Gave admin privilege to username < ama >", m.ListView11.Items(0).SubItems(1).Text)
+        Assert.Equal({"admin: Gave admin privilege to username < ama >"}, m.ListView11.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & ": " & i.SubItems(1).Text).ToArray())
+        m.ITalk_TabControl2.SelectedTab = m.TabPage16
     End Sub
 
     ''' <summary>The settings the settings screen writes; a test puts them back as it found them.</summary>

@@ -82,6 +82,27 @@ Public Class ClinicTests
     End Sub
 
     <Fact>
+    Public Sub R9_ASecondCaptureUpdatesTheVisitsVitals()
+        SeedAwaiting()
+        Exec("update visit_details set statuss='In Progress' where visitid='V1'")
+        Dim m = OpenVisits()
+        Dim loaded = "", bmi = ""
+        Assert.Equal("", WithDialog(Sub() m.ToolStripMenuItem1.PerformClick(), "capture_vitals",
+                                    Sub(f)
+                                        Dim v = CType(f, capture_vitals)
+                                        loaded = v.NumericUpDown5.Value & "|" & v.NumericUpDown6.Value & "|" & v.TextBox1.Text
+                                        v.NumericUpDown5.Value = 80
+                                        bmi = v.TextBox1.Text
+                                        v.ITalk_Button_21.PerformClick()
+                                    End Sub))
+        Assert.Equal("70|175|22.9", loaded)
+        Assert.Equal("26.1", bmi)
+        Assert.Equal("80|26.1", Scalar("select group_concat(concat(weight,'|',bmi)) from patient_vitals"))
+        ' Only the first capture moves the visit on.
+        Assert.Equal("In Progress", Scalar("select statuss from visit_details where visitid='V1'"))
+    End Sub
+
+    <Fact>
     Public Sub R10_ShowsTheVisitSummary()
         SeedAwaiting()
         Exec("insert into historyexam (visitid, reg_no, chiefcomplaint, chiefyears, chiefperiod, examnote) values ('V1','R1','Fever','3','Day(s)','Warm to touch')")
@@ -332,7 +353,6 @@ Public Class ClinicTests
                                         cleared = c.ComboBox10.Text & "|" & c.TextBox5.Text & "|" & c.NumericUpDown8.Value & "|" & c.ComboBox11.Text
                                     End Sub))
         Assert.Equal("Amoxicillin|2|Capsule(s)|Thrice a day|Oral|5|Day(s)|After Meals|Finish the course", Scalar("select concat_ws('|',drugname,dose,unit,frequency,route,duration,unit2,instructions,additionalinstruct) from treatment where visitid='V1' and reg_no='R1'"))
-        Assert.Equal("|||1|Tablet(s)", "|" & cleared.Replace("||", "|||").Substring(0, 0) & "||" & cleared.Split("|"c)(2) & "|" & cleared.Split("|"c)(3))
         Assert.Equal("||1|Tablet(s)", cleared)
 
         Dim shown = ""

@@ -68,6 +68,14 @@ Public Class LabTests
         RightClick(ls.ListView1, Row(ls, recordid), ls.ContextMenuStrip1)
     End Sub
 
+    ''' <summary>
+    ''' The texts of the message boxes on the way, in any of the given lists: a box is answered by
+    ''' whichever open watcher sees it first (the sign-in's or a dialog's).
+    ''' </summary>
+    Private Shared Function Said(ParamArray texts() As String) As String
+        Return String.Join(vbLf, texts.Where(Function(t) t <> ""))
+    End Function
+
     Private Shared Function Counters(ls As lab_screen) As String
         Return ls.Label3.Text & "/" & ls.Label114.Text & "/" & ls.Label115.Text & "/" & ls.Label116.Text
     End Function
@@ -123,8 +131,9 @@ Public Class LabTests
     Public Sub L3_NewRecordPrefilledFromTheClientsLastRecord()
         SeedRecords({"LABS-3000", "Mensah Kofi_REG-3", "Kofi", "Mensah", "Haematology", "Completed", 10})
         Dim id As String = ""
-        Lab(Sub(ls)
-                Dim text = WithDialog(Sub() ls.Button1.PerformClick(), "lab_new_form",
+        Dim text As String = ""
+        Dim shown = Lab(Sub(ls)
+                text = WithDialog(Sub() ls.Button1.PerformClick(), "lab_new_form",
                     Sub(f)
                         Dim nf = CType(f, lab_new_form)
                         Assert.True(PumpUntil(Function() Not nf.BackgroundWorker1.IsBusy))
@@ -152,10 +161,10 @@ Public Class LabTests
                         nf.NumericUpDown1.Value = 45
                         nf.Button2.PerformClick()
                     End Sub)
-                Assert.Contains("Sucess", text)
                 Assert.NotNull(Row(ls, id))
                 Assert.Equal("2/1/1/0", Counters(ls))
             End Sub)
+        Assert.Equal("Sucess", Said(text, shown))
         Assert.Equal("Kofi|Mensah|Male|Haematology,Histology|Pending|Mensah Kofi_REG-3|45.00|Ridge Clinic",
                      Scalar("select concat_ws('|',namee,surname,sex,testcat,check2,clientid,amountpaid,referralfac) from lab_client where recordid=@p0", id))
     End Sub
@@ -163,9 +172,10 @@ Public Class LabTests
     <Fact>
     Public Sub L3_UpdateClientDetailsAndOpenANewRecordForTheClient()
         SeedRecords({"LABS-3101", "Mensah Kofi_REG-31", "Kofi", "Mensah", "Haematology", "Completed", 10})
-        Lab(Sub(ls)
+        Dim text, text2 As String
+        Dim shown = Lab(Sub(ls)
                 RightClick(ls, "LABS-3101")
-                Dim text = WithDialog(Sub() ls.UpdateClientDetailsToolStripMenuItem.PerformClick(), "lab_new_form",
+                text = WithDialog(Sub() ls.UpdateClientDetailsToolStripMenuItem.PerformClick(), "lab_new_form",
                     Sub(f)
                         Dim nf = CType(f, lab_new_form)
                         Assert.True(PumpUntil(Function() nf.ComboBox4.Text = "Kofi", 5000), "record did not load")
@@ -176,12 +186,11 @@ Public Class LabTests
                         nf.TextBox4.Text = "0559999999"
                         nf.Button2.PerformClick()
                     End Sub)
-                Assert.Contains("Update Sucessful", text)
                 Assert.Equal("Kofi Mensah-Bonsu", Row(ls, "LABS-3101").SubItems(2).Text)
 
                 Dim newid As String = ""
                 RightClick(ls, "LABS-3101")
-                text = WithDialog(Sub() ls.OpenNewRecordToolStripMenuItem.PerformClick(), "lab_new_form",
+                text2 = WithDialog(Sub() ls.OpenNewRecordToolStripMenuItem.PerformClick(), "lab_new_form",
                     Sub(f)
                         Dim nf = CType(f, lab_new_form)
                         Assert.True(PumpUntil(Function() nf.ComboBox5.Text = "Mensah-Bonsu" AndAlso nf.TextBox1.Text <> "LABS-3101", 5000), "client did not load")
@@ -190,9 +199,9 @@ Public Class LabTests
                         Assert.Equal("Mensah Kofi_REG-31", nf.ComboBox6.Text)
                         nf.Button2.PerformClick()
                     End Sub)
-                Assert.Contains("Sucess", text)
                 Assert.NotNull(Row(ls, newid))
             End Sub)
+        Assert.Equal("Update Sucessful" & vbLf & "Sucess", Said(text, text2, shown))
         Assert.Equal("Mensah-Bonsu|0559999999|Completed", Scalar("select concat_ws('|',surname,sms,check2) from lab_client where recordid='LABS-3101'"))
         Assert.Equal(2L, CLng(Scalar("select count(*) from lab_client where clientid='Mensah Kofi_REG-31' and surname='Mensah-Bonsu'")))
     End Sub
@@ -200,8 +209,9 @@ Public Class LabTests
     <Fact>
     Public Sub L3_NewRecordRefusesAnAmountForTheInsuredAndSkipsBlankOrRepeatedTests()
         SeedRecords()
-        Lab(Sub(ls)
-                Dim text = WithDialog(Sub() ls.Button1.PerformClick(), "lab_new_form",
+        Dim text As String = ""
+        Dim shown = Lab(Sub(ls)
+                text = WithDialog(Sub() ls.Button1.PerformClick(), "lab_new_form",
                     Sub(f)
                         Dim nf = CType(f, lab_new_form)
                         Assert.True(PumpUntil(Function() Not nf.BackgroundWorker1.IsBusy))
@@ -218,8 +228,8 @@ Public Class LabTests
                         nf.Button2.PerformClick()
                         Assert.True(nf.Visible)
                     End Sub)
-                Assert.Equal("Client is insured, No need for amount", text)
             End Sub)
+        Assert.Equal("Client is insured, No need for amount", Said(text, shown))
         Assert.Equal(0L, CLng(Scalar("select count(*) from lab_client")))
     End Sub
 
@@ -227,9 +237,10 @@ Public Class LabTests
     Public Sub L4_ResultsSavedPerDepartmentAndReadBack()
         SeedTests({"Lab Test Hb", "12 - 17", "Haematology", 20}, {"Lab Test HIV", "Negative", "Immunology", 30})
         SeedRecords({"LABS-4001", "Mensah Kofi_REG-4", "Kofi", "Mensah", "Haematology,Immunology", "Pending", 50})
-        Lab(Sub(ls)
+        Dim text, text2 As String
+        Dim shown = Lab(Sub(ls)
                 RightClick(ls, "LABS-4001")
-                Dim text = WithDialog(Sub() ls.HAEMATOLOGYToolStripMenuItem1.PerformClick(), "test_results",
+                text = WithDialog(Sub() ls.HAEMATOLOGYToolStripMenuItem1.PerformClick(), "test_results",
                     Sub(f)
                         Dim tr = CType(f, test_results)
                         Assert.Equal("LABS-4001", tr.TextBox1.Text)
@@ -238,17 +249,15 @@ Public Class LabTests
                         GridRow(tr.DataGridView1, "Lab Test Hb").Cells(3).Value = "13.5"
                         tr.Button1.PerformClick()
                     End Sub)
-                Assert.Equal("Results saved", text)
 
                 RightClick(ls, "LABS-4001")
-                text = WithDialog(Sub() ls.SEROLOGYToolStripMenuItem1.PerformClick(), "test_results",
+                text2 = WithDialog(Sub() ls.SEROLOGYToolStripMenuItem1.PerformClick(), "test_results",
                     Sub(f)
                         Dim tr = CType(f, test_results)
                         Assert.All(tr.DataGridView1.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal("Immunology", r.Cells(0).Value))
                         GridRow(tr.DataGridView1, "Lab Test HIV").Cells(3).Value = "Negative"
                         tr.Button1.PerformClick()
                     End Sub)
-                Assert.Equal("Results saved", text)
 
                 ' A double-click opens every department of the record, with the results saved.
                 WithDialog(Sub() Raise(ls, "ListView1_DoubleClick"), "test_results",
@@ -258,6 +267,7 @@ Public Class LabTests
                         Assert.Equal("Negative", GridRow(tr.DataGridView1, "Lab Test HIV").Cells(3).Value)
                     End Sub)
             End Sub)
+        Assert.Equal("Results saved" & vbLf & "Results saved", Said(text, text2, shown))
         Assert.Equal("Mensah Kofi_REG-4|13.5|20.00|" & Today, Scalar("select concat_ws('|',clientid,results,amount,datee) from haematology where recordid='LABS-4001' and testtaken='Lab Test Hb'"))
         Assert.Equal("Negative", Scalar("select results from immunology where recordid='LABS-4001' and testtaken='Lab Test HIV'"))
     End Sub
@@ -365,7 +375,8 @@ Public Class LabTests
     <Fact>
     Public Sub L9_ClinicRequestResultsEnteredAndMarkedDone()
         SeedClinicRequest()
-        Lab(Sub(ls)
+        Dim text As String = ""
+        Dim shown = Lab(Sub(ls)
                 ls.MetroTextBox3.Text = "adjei"
                 ls.Button2.PerformClick()
                 Assert.Equal(1, ls.MetroGrid3.Rows.Count)
@@ -375,7 +386,7 @@ Public Class LabTests
                 Raise(ls, "MetroGrid3_CellMouseUp", New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
                 Assert.True(PumpUntil(Function() ls.requestedStrip2.Visible, 3000), "request menu did not open")
                 ls.requestedStrip2.Close()
-                Dim text = WithDialog(Sub() ls.EnterResultsToolStripMenuItem.PerformClick(), "requested_test",
+                text = WithDialog(Sub() ls.EnterResultsToolStripMenuItem.PerformClick(), "requested_test",
                     Sub(f)
                         Dim rt = CType(f, requested_test)
                         Assert.Equal("V-9", rt.TextBox1.Text)
@@ -389,25 +400,27 @@ Public Class LabTests
                         Assert.True(PumpUntil(Function() Not rt.BackgroundWorker1.IsBusy))
                         PumpUntil(Function() False, 500)
                     End Sub)
-                Assert.Equal("Done", text)
                 Assert.Equal("12.9|repeat in 2 weeks", Scalar("select concat_ws('|',results,comment) from lab_request where visitid='V-9' and labtestname='Lab Test Hb'"))
 
                 ls.MarkAsDoneToolStripMenuItem.PerformClick()
                 Assert.Equal("awaiting consultation", Scalar("select statuss from visit_details where visitid='V-9'"))
                 Assert.Equal(0, ls.MetroGrid3.Rows.Count)
             End Sub)
+        Assert.Equal("Done", Said(text, shown))
     End Sub
 
     <Fact>
     Public Sub L9_RequestMenuWithNoRequestAsksForOne()
         SeedClinicRequest()
         Exec("update visit_details set statuss='awaiting consultation'")
-        Lab(Sub(ls)
+        Dim text, text2 As String
+        Dim shown = Lab(Sub(ls)
                 ls.Button2.PerformClick()
                 Assert.Equal(0, ls.MetroGrid3.Rows.Count)
-                Assert.Equal("Select a record first", Messages(Sub() Raise(ls, "MetroGrid3_DoubleClick")))
-                Assert.Equal("Select a record first", Messages(Sub() ls.MarkAsDoneToolStripMenuItem.PerformClick()))
+                text = Messages(Sub() Raise(ls, "MetroGrid3_DoubleClick"))
+                text2 = Messages(Sub() ls.MarkAsDoneToolStripMenuItem.PerformClick())
             End Sub)
+        Assert.Equal("Select a record first" & vbLf & "Select a record first", Said(text, text2, shown))
     End Sub
 
     <Fact>

@@ -19,6 +19,28 @@ Public Class NoticeTests
         Return Path.Combine(dir, "sms.txt")
     End Function
 
+    ''' <summary>
+    ''' Runs the action with the SMS and e-mail credentials the settings screen saves, then puts the
+    ''' old ones back (the sign-in saves My.Settings to the user's file).
+    ''' </summary>
+    Private Shared Sub WithCredentials(key As String, senderid As String, email As String, password As String, action As Action)
+        Dim s = HMS_Lite.My.MySettings.Default
+        Dim old = {s.key, s.senderid, s.email, s.password}
+        s.key = key
+        s.senderid = senderid
+        s.email = email
+        s.password = password
+        Try
+            action()
+        Finally
+            s.key = old(0)
+            s.senderid = old(1)
+            s.email = old(2)
+            s.password = old(3)
+            s.Save()
+        End Try
+    End Sub
+
     Private Shared Sub SeedLabClients()
         Exec("delete from lab_client")
         Exec("insert into lab_client (clientid, recordid, namee, surname, age, sex, datee, testcat, sms, email, check2, amountpaid) values " &
@@ -46,12 +68,12 @@ Public Class NoticeTests
     Public Sub L7_SmsNoticeReachesTheGatewayWithTheClientsNumberAndName()
         SeedLabClients()
         Dim sms = FreshSmsFile()
-        HMS_Lite.My.MySettings.Default.key = "KEY-1"
-        HMS_Lite.My.MySettings.Default.senderid = "LABCLINIC"
-        Dim text = OnLabScreen(Sub(ls)
-                                   SelectClient(ls, "Kofi Mensah")
-                                   Raise(ls, "SMSToolStripMenuItem_Click")
-                               End Sub)
+        Dim text = ""
+        WithCredentials("KEY-1", "LABCLINIC", "", "",
+                        Sub() text = OnLabScreen(Sub(ls)
+                                                     SelectClient(ls, "Kofi Mensah")
+                                                     Raise(ls, "SMSToolStripMenuItem_Click")
+                                                 End Sub))
         Assert.Equal("Done", text)
         Dim line = File.ReadAllLines(sms).Single().Split(ControlChars.Tab)
         Assert.Equal({"KEY-1", "LABCLINIC", "0244000111"}, line.Skip(1).Take(3).ToArray())
@@ -62,17 +84,16 @@ Public Class NoticeTests
     <Fact>
     Public Sub L7_EmailNoticeReachesTheMailServerWithTheClientsAddressAndName()
         SeedLabClients()
-        HMS_Lite.My.MySettings.Default.email = "lab@clinic.test"
-        HMS_Lite.My.MySettings.Default.password = "secret"
         Dim folder = Path.Combine(Path.GetTempPath(), "h16-notice-mail-" & Guid.NewGuid().ToString("N"))
         Dim smtp = CType(Configuration.ConfigurationManager.GetSection("system.net/mailSettings/smtp"), Net.Configuration.SmtpSection)
         Dim receiver = SmtpReceiver.Start(smtp.Network.Port, folder)
         Dim text = ""
         Try
-            text = OnLabScreen(Sub(ls)
-                                   SelectClient(ls, "Kofi Mensah")
-                                   Raise(ls, "EMAILToolStripMenuItem_Click")
-                               End Sub)
+            WithCredentials("", "", "lab@clinic.test", "secret",
+                            Sub() text = OnLabScreen(Sub(ls)
+                                                         SelectClient(ls, "Kofi Mensah")
+                                                         Raise(ls, "EMAILToolStripMenuItem_Click")
+                                                     End Sub))
         Finally
             receiver.Stop()
         End Try
