@@ -15,12 +15,13 @@ Public Class capture_vitals
         saveinfo()
     End Sub
     ''' <summary>
-    ''' The read-only "Calculated BMI" box follows weight (kg) and height (cm): BMI = kg / m²,
-    ''' e.g. 70 kg and 175 cm give 22.9.
+    ''' The read-only "Calculated BMI" box follows the weight (kg) and height (cm) boxes as they are
+    ''' typed or loaded: BMI = kg / m², e.g. 70 kg and 175 cm give 22.9.
     ''' </summary>
-    Private Sub NumericUpDown5_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged
-        If NumericUpDown6.Value > 0 Then
-            TextBox1.Text = Math.Round(NumericUpDown5.Value / ((NumericUpDown6.Value / 100) * (NumericUpDown6.Value / 100)), 1).ToString()
+    Private Sub NumericUpDown5_TextChanged(sender As Object, e As EventArgs) Handles NumericUpDown5.TextChanged, NumericUpDown6.TextChanged
+        Dim metres As Double = Val(NumericUpDown6.Text) / 100
+        If metres > 0 Then
+            TextBox1.Text = Math.Round(Val(NumericUpDown5.Text) / (metres * metres), 1).ToString()
         Else
             TextBox1.Text = ""
         End If

@@ -308,9 +308,10 @@ Public Class AccountsTests
         Assert.Equal(30D, amount)
         Assert.Contains("Sucess", shown & receipt)
         Assert.Equal("Registatration/Consultation|30.00|R002", Scalar("select concat_ws('|',forservice,amount,reg_no) from payments"))
-        ' The A4 receipt, on the printer the settings name.
-        Assert.Contains("Payment Receipt", receipt)
-        Assert.Contains("30.00", receipt)
+        ' The A4 receipt (not the roll one), on the printer the settings name.
+        Assert.Contains("ACCOUNTS DEPT.", receipt)
+        Assert.Contains("Owusu Ama_R002", receipt)
+        Assert.DoesNotContain("Receipt Powered By", receipt)
     End Sub
 
     <Fact>

@@ -23,6 +23,7 @@ Public Class AdminTests
         Dim m = TypeSignIn("REGISTRATION")
         Assert.Equal("", Messages(Sub() m.ITalk_Button_23.PerformClick()))
         m.UserToolStripMenuItem.PerformClick()
+        m.ITalk_TabControl2.SelectedTab = m.TabPage16
         Raise(m, "ITalk_Button_15_Click")
         Assert.True(PumpUntil(Function() Not m.loaduserlogins.IsBusy))
         Return m
@@ -285,7 +286,6 @@ Public Class AdminTests
         Raise(m, "ITalk_Button_17_Click")
         Assert.True(PumpUntil(Function() Not m.loadaudit.IsBusy))
         Assert.Equal({"admin: Gave admin privilege to username < ama >"}, m.ListView11.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & ": " & i.SubItems(1).Text).ToArray())
-        m.ITalk_TabControl2.SelectedTab = m.TabPage16
     End Sub
 
     ''' <summary>The settings the settings screen writes; a test puts them back as it found them.</summary>

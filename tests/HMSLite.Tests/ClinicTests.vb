@@ -90,7 +90,7 @@ Public Class ClinicTests
         Assert.Equal("", WithDialog(Sub() m.ToolStripMenuItem1.PerformClick(), "capture_vitals",
                                     Sub(f)
                                         Dim v = CType(f, capture_vitals)
-                                        loaded = v.NumericUpDown5.Value & "|" & v.NumericUpDown6.Value & "|" & v.TextBox1.Text
+                                        loaded = v.NumericUpDown5.Text & "|" & v.NumericUpDown6.Text & "|" & v.TextBox1.Text
                                         v.NumericUpDown5.Value = 80
                                         bmi = v.TextBox1.Text
                                         v.ITalk_Button_21.PerformClick()

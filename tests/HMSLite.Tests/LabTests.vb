@@ -378,8 +378,8 @@ Public Class LabTests
         Dim text As String = ""
         Dim shown = Lab(Sub(ls)
                 ls.MetroTextBox3.Text = "adjei"
-                ls.Button2.PerformClick()
-                Assert.Equal(1, ls.MetroGrid3.Rows.Count)
+                Dim m = Messages(Sub() ls.Button2.PerformClick())
+                Assert.True(1 = ls.MetroGrid3.Rows.Count, m)
                 Assert.Equal("V-9", ls.MetroGrid3.Rows(0).Cells(2).Value)
 
                 ' A right-click on the request opens its menu; Enter Results opens requested_test.

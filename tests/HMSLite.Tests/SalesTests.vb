@@ -147,7 +147,9 @@ Public Class SalesTests
         Assert.Equal(2, Count("select count(*) from sales where billno=@p0 and status='Processed' and employeename='admin'", bill))
         Assert.Equal(5D, CDec(Scalar("select sum(qty) from sales where billno=@p0", bill)))
         Assert.Equal(4, Count("select count(*) from journalposting where description like @p0", "%Bill No." & bill & ".%"))
-        Assert.Equal(20D, CDec(Scalar("select sum(debit) from journalposting where description like @p0", "%Bill No." & bill & ".%")))
+        For Each acc In {"000001-CASH ACCOUNT", "000003-SALES ACCOUNT", "000004-COST OF GOODS", "000002-INVENTORY ACCOUNT"}
+            Assert.Equal(20D, CDec(Scalar("select debit + credit from journalposting where accountname=@p0 and description like @p1", acc, "%Bill No." & bill & ".%")))
+        Next
         Dim receipt = PrintedPdf(started, "Transaction #:" & bill)
         Assert.Contains("Amoxil 500", receipt)
         Assert.Contains(Date.Now.ToString("ddMMyy") & bill, receipt.Replace(" ", "")) ' the EAN-13's digits
