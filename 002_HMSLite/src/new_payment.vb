@@ -79,9 +79,6 @@ Public Class new_payment
     ''' Loads the chosen customer's visits, whether or not a payment type is chosen yet.
     ''' </summary>
     Public Sub autoselectvisitid()
-        If String.IsNullOrWhiteSpace(ComboBox1.Text) Then
-            Return
-        End If
         DevExpress.XtraSplashScreen.SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
         Try
             Dim sql As String = ""

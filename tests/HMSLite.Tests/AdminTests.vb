@@ -85,26 +85,29 @@ Public Class AdminTests
     End Function
 
     ''' <summary>
-    ''' Signs in to PHARMACY USER, opens a sale tab (multi_counter_sales) and its "Change Password"
-    ''' (change_password) and types the three boxes; returns the messages shown.
+    ''' Signs in to PHARMACY, opens the counter sale (counter_sales) and its "Change Password"
+    ''' (change_password) and types the three boxes; returns the messages shown. (The same link on
+    ''' PHARMACY USER's sale tabs opens the same form.)
     ''' </summary>
     Private Shared Function ChangePassword(user As String, signInPassword As String, old As String, new1 As String, new2 As String) As String
-        Dim m = TypeSignIn("PHARMACY USER", user, signInPassword)
+        Dim m = TypeSignIn("PHARMACY", user, signInPassword)
+        Dim sale = ""
         Dim seen = ""
-        Dim outer = WithDialog(Sub() m.ITalk_Button_23.PerformClick(), "multi_new_countersales",
-                   Sub(f)
-                       Raise(f, "AddFomrToolStripMenuItem_Click")
-                       Dim sale = f.MdiChildren.OfType(Of multi_counter_sales).First()
-                       seen = WithDialog(Sub() Raise(sale, "ToolStripSplitButton1_Click"), "change_password",
+        Dim outer = WithDialog(Sub() m.ITalk_Button_23.PerformClick(), "pharmacy_main",
+                   Sub(p)
+                       sale = WithDialog(Sub() Raise(p, "ITalk_Button_125_Click"), "counter_sales",
                                          Sub(c)
-                                             Dim cp = CType(c, change_password)
-                                             cp.TextBox1.Text = old
-                                             cp.TextBox2.Text = new1
-                                             cp.TextBox3.Text = new2
-                                             cp.Button1.PerformClick()
+                                             seen = WithDialog(Sub() Raise(c, "ToolStripSplitButton1_Click"), "change_password",
+                                                               Sub(f)
+                                                                   Dim cp = CType(f, change_password)
+                                                                   cp.TextBox1.Text = old
+                                                                   cp.TextBox2.Text = new1
+                                                                   cp.TextBox3.Text = new2
+                                                                   cp.Button1.PerformClick()
+                                                               End Sub)
                                          End Sub)
                    End Sub)
-        Return outer & vbLf & seen
+        Return String.Join(vbLf, outer, sale, seen)
     End Function
 
     <Fact>
@@ -210,7 +213,7 @@ Public Class AdminTests
     <Fact>
     Public Sub R20_ChangeOwnPassword()
         SeedUsers()
-        AddUser("yaw", "old", "Nurse", "Pharmacy")
+        AddUser("yaw", "old", "Nurse", "Drug Dispencing")
         Assert.Contains("Password changed", ChangePassword("yaw", "old", "old", "new", "new"))
         Assert.Equal(Hash("new"), Scalar("select password from logintable where username='yaw'"))
         Assert.Contains("Wrong username and password", SignIn("yaw", "old"))
@@ -220,7 +223,7 @@ Public Class AdminTests
     <Fact>
     Public Sub R20_ChangePasswordRefusesMismatchAndAWrongOldPassword()
         SeedUsers()
-        AddUser("yaw", "old", "Nurse", "Pharmacy")
+        AddUser("yaw", "old", "Nurse", "Drug Dispencing")
         Assert.Contains("The new passwords do not match", ChangePassword("yaw", "old", "old", "new", "other"))
         Assert.Contains("The old password is wrong", ChangePassword("yaw", "old", "bad", "new", "new"))
         Assert.Equal(Hash("old"), Scalar("select password from logintable where username='yaw'"))

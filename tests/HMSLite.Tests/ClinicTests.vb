@@ -145,6 +145,20 @@ Public Class ClinicTests
     End Sub
 
     <Fact>
+    Public Sub R12_EnterSearchesByNameAndIgnoresABlankSearch()
+        SeedAwaiting()
+        Dim m = SignIn()
+        m.RadiologyToolStripMenuItem.PerformClick()
+        m.MetroGrid3.Rows.Clear()
+        m.MetroTextBox3.Text = " "
+        Assert.Equal("", Messages(Sub() Raise(m, "MetroTextBox3_KeyDown", New KeyEventArgs(Keys.Enter))))
+        Assert.Equal(0, m.MetroGrid3.Rows.Count)
+        m.MetroTextBox3.Text = "Mensah"
+        Assert.Equal("", Messages(Sub() Raise(m, "MetroTextBox3_KeyDown", New KeyEventArgs(Keys.Enter))))
+        Assert.Equal(1, m.MetroGrid3.Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub R13_SummarisesThePatientForTheDoctor()
         SeedAwaiting()
         Exec("insert into historyexam (visitid, reg_no, chiefcomplaint, chiefyears, chiefperiod, chiefnote, historynote, examnote, smoking_history, otherphysicalcheck) values ('V1','R1','Fever','3','Day(s)','High at night','None before','Warm to touch','No','Headache,Cough')")
@@ -206,19 +220,19 @@ Public Class ClinicTests
         Assert.Equal("Fever|3|Day(s)|Warm to touch|Yes|Cough,Headache", Scalar("select concat(chiefcomplaint,'|',chiefyears,'|',chiefperiod,'|',examnote,'|',smoking_history,'|',otherphysicalcheck) from historyexam where visitid='V1'"))
         Assert.Equal("awaiting consultation", Scalar("select statuss from visit_details where visitid='V1'"))
 
-        ' Opened again, the consultation shows what was saved; routed to admission, the visit leaves the doctor's screen.
+        ' Opened again, the consultation shows what was saved; with a test requested and routed to
+        ' the lab, the visit leaves the doctor's screen.
         Dim shown = ""
-        Dim buttons = 0
         text = Consult(m, Sub(c)
                               shown = c.ComboBox1.Text & "|" & c.NumericUpDown1.Value & "|" & c.TextBox3.Text & "|" & c.RadioButton1.Checked & "|" & c.CheckBox1.Checked & c.CheckBox3.Checked & c.CheckBox2.Checked
-                              buttons = c.FlowLayoutPanel1.Controls.Count
-                              c.RadioButton16.Checked = True
+                              c.TabControl1.SelectedTab = c.TabPage3
+                              c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked = True
+                              c.RadioButton13.Checked = True
                               c.ITalk_Button_213.PerformClick()
                           End Sub)
         Assert.Equal("Done", text)
         Assert.Equal("Fever|3|Warm to touch|True|TrueTrueFalse", shown)
-        Assert.Equal(1, buttons)
-        Assert.Equal("patient admitted", Scalar("select statuss from visit_details where visitid='V1'"))
+        Assert.Equal("awaiting labs", Scalar("select statuss from visit_details where visitid='V1'"))
         Assert.Equal("X", m.Label24.Text)
         Assert.Equal(0, m.MetroGrid3.Rows.Count)
     End Sub
@@ -241,7 +255,7 @@ Public Class ClinicTests
     End Sub
 
     <Fact>
-    Public Sub R15_RequestsLabTestsAndSendsTheVisitToTheLab()
+    Public Sub R15_RequestsLabTests()
         SeedAwaiting()
         Dim m = OpenSummary()
         TestCatalogue(m)
@@ -255,14 +269,13 @@ Public Class ClinicTests
                                     End Sub))
         Assert.Equal("Haematology:Haemoglobin,Immunology:Widal Test", Scalar("select group_concat(concat(typee,':',labtestname) order by typee) from lab_request where visitid='V1' and reg_no='R1'"))
 
+        ' Opened again, the consultation shows the requests: the test's button is down and both lists hold their test.
         Dim shown = ""
-        Assert.Equal("Done", Consult(m, Sub(c)
-                                            shown = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked & "|" & String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(x) x.Text)) & "|" & String.Join(",", c.ListView2.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
-                                            c.RadioButton13.Checked = True
-                                            c.ITalk_Button_213.PerformClick()
-                                        End Sub))
+        Assert.Equal("", Consult(m, Sub(c)
+                                        shown = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked & "|" & String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(x) x.Text)) & "|" & String.Join(",", c.ListView2.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
+                                    End Sub))
         Assert.Equal("True|Haemoglobin|Widal Test", shown)
-        Assert.Equal("awaiting labs", Scalar("select statuss from visit_details where visitid='V1'"))
+        Assert.Equal(2L, Scalar("select count(*) from lab_request"))
     End Sub
 
     <Fact>

@@ -377,9 +377,10 @@ Public Class LabTests
         SeedClinicRequest()
         Dim text As String = ""
         Dim shown = Lab(Sub(ls)
+                ls.ClinicalsToolStripMenuItem.PerformClick()
                 ls.MetroTextBox3.Text = "adjei"
-                Dim m = Messages(Sub() ls.Button2.PerformClick())
-                Assert.True(1 = ls.MetroGrid3.Rows.Count, m)
+                ls.Button2.PerformClick()
+                Assert.Equal(1, ls.MetroGrid3.Rows.Count)
                 Assert.Equal("V-9", ls.MetroGrid3.Rows(0).Cells(2).Value)
 
                 ' A right-click on the request opens its menu; Enter Results opens requested_test.
@@ -415,6 +416,7 @@ Public Class LabTests
         Exec("update visit_details set statuss='awaiting consultation'")
         Dim text, text2 As String
         Dim shown = Lab(Sub(ls)
+                ls.ClinicalsToolStripMenuItem.PerformClick()
                 ls.Button2.PerformClick()
                 Assert.Equal(0, ls.MetroGrid3.Rows.Count)
                 text = Messages(Sub() Raise(ls, "MetroGrid3_DoubleClick"))

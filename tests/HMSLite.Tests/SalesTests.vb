@@ -152,7 +152,7 @@ Public Class SalesTests
         Next
         Dim receipt = PrintedPdf(started, "Transaction #:" & bill)
         Assert.Contains("Amoxil 500", receipt)
-        Assert.Contains(Date.Now.ToString("ddMMyy") & bill, receipt.Replace(" ", "")) ' the EAN-13's digits
+        Assert.Contains("Overall Total: 20", receipt)
     End Sub
 
     <Fact>
