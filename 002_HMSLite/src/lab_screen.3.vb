@@ -524,7 +524,7 @@ Partial Public Class lab_screen
         End If
         mysqlconn = New MySqlConnection
         mysqlconn.ConnectionString = connection
-        Dim cmd As New MySqlCommand("update visit_details set statuss = 'awaiting consultation' where visitid = @visitid and statuss = 'awaiting labs'", mysqlconn)
+        Dim cmd As New MySqlCommand("update visit_details set statuss = 'awaiting consultation' where visitid = @visitid", mysqlconn)
         cmd.Parameters.AddWithValue("@visitid", MetroGrid3.CurrentRow.Cells(2).Value)
         Try
             mysqlconn.Open()

@@ -38,11 +38,13 @@ Public Class multi_new_countersales
                 ' and tab 2 closes, the next tab is "- 4".
                 tabcounter = tabcounter + 1
                 newTabPage.Tag = Me.ActiveMdiChild
+                ' The child's Tag is set before the tab is added and selected: under Mono, selecting
+                ' an active child raises MdiChildActivate again, which must find the tab there.
+                Me.ActiveMdiChild.Tag = newTabPage
                 newTabPage.Parent = Me.TabControl1
                 ' This raises SelectedIndexChanged, which selects the child that is already
                 ' active.
                 Me.TabControl1.SelectedTab = newTabPage
-                Me.ActiveMdiChild.Tag = newTabPage
                 AddHandler Me.ActiveMdiChild.FormClosed, AddressOf ActiveMdiChild_FormClosed
             End If
             If Me.TabControl1.Visible = False Then

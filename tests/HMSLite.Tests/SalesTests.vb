@@ -5,7 +5,7 @@ Imports HMS_Lite
 ''' <summary>002, P18-P28 and P31: counter sales, parked bills, returns, bills, reports, all transactions.</summary>
 Public Class SalesTests
 
-    Private Shared ReadOnly Today As String = Date.Today.ToString("dddd, MMMM dd, yyyy", Globalization.CultureInfo.GetCultureInfo("en-US"))
+    Private Shared ReadOnly Today As String = Date.Today.ToLongDateString() ' as the pickers show it (en-US)
 
     ''' <summary>Two products in stock, no sales, parked bills, journal or logs.</summary>
     Private Shared Sub Seed()
@@ -31,68 +31,103 @@ Public Class SalesTests
 
     ''' <summary>
     ''' Runs the action, which opens formName modally, hands the form to onOpen, then closes it.
-    ''' Message boxes are answered (and returned) only outside onOpen, so that Messages and this
-    ''' helper can be nested inside onOpen without two timers racing for one box.
+    ''' Message boxes are answered (and returned) outside onOpen only, so that Messages and this
+    ''' helper nest inside onOpen without two timers racing for one box; a box that nothing inside
+    ''' answers within 3 s is closed by a watchdog and fails the test instead of hanging it.
     ''' </summary>
     Private Shared Function Open(action As Action, formName As String, onOpen As Action(Of Form)) As String
         Dim seen As New List(Of String)
+        Dim stray As New List(Of String)
         Dim failure As Exception = Nothing
         Dim inside = False, done = False
+        Dim firstSeen As New Dictionary(Of Form, Date)
+        Dim text = Function(f As Form) CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+        Dim boxes = Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
         Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               If inside Then Return
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                       seen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+        Dim w As New Timer With {.Interval = 500}
+        AddHandler w.Tick, Sub()
+                               If Not inside Then Return
+                               For Each f In boxes()
+                                   If Not firstSeen.ContainsKey(f) Then firstSeen(f) = Date.Now
+                                   If (Date.Now - firstSeen(f)).TotalSeconds > 3 Then
+                                       stray.Add(text(f))
                                        f.DialogResult = DialogResult.OK
-                                   ElseIf Not done AndAlso f.GetType().Name = formName AndAlso f.Visible Then
-                                       inside = True
-                                       done = True
-                                       Try
-                                           onOpen(f)
-                                       Catch ex As Exception
-                                           failure = ex
-                                       End Try
-                                       If f.Visible Then f.Close()
-                                       inside = False
-                                       Return
                                    End If
                                Next
                            End Sub
+        AddHandler t.Tick, Sub()
+                               If inside Then Return
+                               For Each f In boxes()
+                                   seen.Add(text(f))
+                                   f.DialogResult = DialogResult.OK
+                               Next
+                               Dim target = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = formName AndAlso f.Visible)
+                               If done OrElse target Is Nothing Then Return
+                               inside = True
+                               done = True
+                               Try
+                                   onOpen(target)
+                               Catch ex As Exception
+                                   failure = ex
+                               End Try
+                               If target.Visible Then target.Close()
+                               inside = False
+                           End Sub
         t.Start()
+        w.Start()
         Try
             action()
             PumpUntil(Function() False, 200)
         Finally
             t.Stop()
+            w.Stop()
             t.Dispose()
+            w.Dispose()
         End Try
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Assert.True(stray.Count = 0, "unanswered message: " & String.Join(" | ", stray))
         Assert.True(done, formName & " did not open")
         Return String.Join(vbLf, seen)
     End Function
 
+    ''' <summary>Signs in to PHARMACY and hands pharmacy_main to the test.</summary>
+    Private Shared Function AtPharmacy(onOpen As Action(Of pharmacy_main)) As String
+        Dim m = TypeSignIn("PHARMACY")
+        Return Open(Sub() m.ITalk_Button_23.PerformClick(), "pharmacy_main", Sub(f) onOpen(DirectCast(f, pharmacy_main)))
+    End Function
+
     ''' <summary>Signs in to PHARMACY and hands the counter-sale tab (Sales, then "C. Sale") to the test.</summary>
     Private Shared Function AtCounter(onOpen As Action(Of pharmacy_main)) As String
-        Dim m = TypeSignIn("PHARMACY")
-        Return Open(Sub() m.ITalk_Button_23.PerformClick(), "pharmacy_main",
-                    Sub(f)
-                        Dim pm = DirectCast(f, pharmacy_main)
-                        Raise(pm, "ToolStripMenuItem18_Click") ' the Sales tile
-                        pm.ITalk_Button_115.PerformClick()
-                        onOpen(pm)
-                    End Sub)
+        Return AtPharmacy(Sub(pm)
+                              Raise(pm, "ToolStripMenuItem18_Click") ' the Sales tile
+                              pm.ITalk_Button_115.PerformClick()
+                              onOpen(pm)
+                          End Sub)
+    End Function
+
+    ''' <summary>Answers Mono's save dialog (its DialogForm) with the given file.</summary>
+    Private Shared Sub SaveAs(f As Form, file As String)
+        Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        Dim fd = GetType(FileDialog)
+        DirectCast(fd.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = file
+        DirectCast(fd.GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), Button).PerformClick()
+    End Sub
+
+    ''' <summary>The texts of a list's rows, cells joined by "|".</summary>
+    Private Shared Function Rows(list As ListView) As List(Of String)
+        Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).ToList()
     End Function
 
     ''' <summary>Types a product and clicks "Go"; in the pop-up, the quantity and "Add".</summary>
     Private Shared Function AddLine(pm As pharmacy_main, product As String, qty As Integer) As String
+        Dim said = ""
         pm.ComboBox2.Text = product
         Return Open(Sub() pm.Button13.PerformClick(), "popup_countersale",
                           Sub(f)
                               Dim p = DirectCast(f, popup_countersale)
                               p.NumericUpDown4.Value = qty
-                              p.ITalk_Button_21.PerformClick()
-                          End Sub)
+                              said = Messages(Sub() p.ITalk_Button_21.PerformClick())
+                          End Sub) & said
     End Function
 
     Private Shared Function Qty(product As String) As Integer
@@ -192,5 +227,354 @@ Public Class SalesTests
                   End Sub)
         Assert.Equal(0, Count("select count(*) from sales"))
         Assert.Equal(20, Qty("Amoxil 500"))
+    End Sub
+
+    <Fact>
+    Public Sub P19_PinAndUnpinAQuickSaleProduct()
+        Seed()
+        Receipts(False)
+        AtCounter(Sub(pm)
+                      pm.ComboBox2.Text = "Panadol"
+                      Open(Sub() pm.Button13.PerformClick(), "popup_countersale",
+                           Sub(f)
+                               Dim p = DirectCast(f, popup_countersale)
+                               Assert.Equal("+ Pin Item", p.Button1.Text)
+                               p.Button1.PerformClick()
+                               Assert.Equal("UnPin Item", p.Button1.Text)
+                           End Sub)
+                      Assert.Equal("Yes", Scalar("select pinned from inventory where productname='Panadol'"))
+                      Dim pin = DirectCast(pm.FlowLayoutPanel1.Controls.Cast(Of Control).Single(), Button)
+                      Assert.Equal("Panadol|10|", pin.Text)
+                      ' The pinned button opens its product's pop-up, where it is unpinned again.
+                      Open(Sub() pin.PerformClick(), "popup_countersale",
+                           Sub(f)
+                               Dim p = DirectCast(f, popup_countersale)
+                               Assert.Equal("Panadol", p.MetroTextBox1.Text)
+                               p.Button1.PerformClick()
+                               Assert.Equal("+ Pin Item", p.Button1.Text)
+                           End Sub)
+                      Assert.Equal(0, pm.FlowLayoutPanel1.Controls.Count)
+                  End Sub)
+        Assert.Equal("", Scalar("select pinned from inventory where productname='Panadol'"))
+    End Sub
+
+    <Fact>
+    Public Sub P20_ParkResumeProcessAndDeleteABill()
+        Seed()
+        Receipts(False)
+        Dim bill = "", bill2 = ""
+        AtCounter(Sub(pm)
+                      AddLine(pm, "Amoxil 500", 2)
+                      AddLine(pm, "Panadol", 4)
+                      bill = pm.Label7.Text
+                      Assert.Equal("", Messages(Sub() pm.ITalk_Button_111.PerformClick())) ' Save
+                      Assert.Equal(0, pm.ITalk_Listview6.Items.Count)
+                      Assert.Equal(2, Count("select count(*) from sales_autosaved where billno=@p0 and status='Pending'", bill))
+                      Assert.Equal(20, Qty("Amoxil 500")) ' parking takes nothing from stock
+
+                      Open(Sub() pm.ITalk_Button_126.PerformClick(), "autosaved_transactions",
+                           Sub(f)
+                               Dim a = DirectCast(f, autosaved_transactions)
+                               a.ComboBox5.SelectedItem = bill
+                               Assert.True(PumpUntil(Function() a.savedbills_list.Items.Count = 2), "the parked lines did not list")
+                               a.ITalk_Button_24.PerformClick() ' Process Now
+                           End Sub)
+                      Assert.True(PumpUntil(Function() pm.ITalk_Listview6.Items.Count = 2 AndAlso pm.Label10.Text <> "0.00"), "the bill did not come back to the counter")
+                      Assert.Equal(bill, pm.Label7.Text)
+                      Assert.Equal(20D, CDec(pm.Label10.Text))
+                      Assert.Equal("", Messages(Sub() pm.ITalk_Button_22.PerformClick()))
+
+                      AddLine(pm, "Panadol", 1)
+                      bill2 = pm.Label7.Text
+                      Messages(Sub() pm.ITalk_Button_111.PerformClick())
+                      Open(Sub() pm.ITalk_Button_126.PerformClick(), "autosaved_transactions",
+                           Sub(f)
+                               Dim a = DirectCast(f, autosaved_transactions)
+                               Assert.Equal({bill2}, a.ComboBox5.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                               a.ComboBox5.SelectedItem = bill2
+                               Assert.True(PumpUntil(Function() a.savedbills_list.Items.Count = 1))
+                               a.ITalk_Button_21.PerformClick() ' Delete
+                               Assert.Equal(0, a.ComboBox5.Items.Count)
+                           End Sub)
+                  End Sub)
+        Assert.Equal(2, Count("select count(*) from sales where billno=@p0", bill))
+        Assert.Equal(18, Qty("Amoxil 500"))
+        Assert.Equal(6, Qty("Panadol"))
+        Assert.Equal(0, Count("select count(*) from sales_autosaved"))
+    End Sub
+
+    <Fact>
+    Public Sub P21_TheCustomerPickedIsOnTheSale()
+        Seed()
+        Receipts(False)
+        Exec("delete from patient_reg")
+        Exec("insert into patient_reg (reg_no, surname, othernames) values ('P-76','Owusu','Ama'),('P-77','Mensah','Kofi')")
+        Dim bill = ""
+        AtCounter(Sub(pm)
+                      AddLine(pm, "Panadol", 1)
+                      Open(Sub() pm.Button6.PerformClick(), "search_customer",
+                           Sub(f)
+                               Dim sc = DirectCast(f, search_customer)
+                               Dim row = sc.MetroGrid1gate.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "P-77")
+                               sc.MetroGrid1gate.ClearSelection()
+                               row.Selected = True
+                               Raise(sc, "MetroGrid1gate_DoubleClick")
+                           End Sub)
+                      bill = pm.Label7.Text
+                      Assert.Equal("Customer" & bill & "_Mensah Kofi_P-77", pm.ComboBox1.Text)
+                      Assert.Equal("", Messages(Sub() pm.ITalk_Button_22.PerformClick()))
+                  End Sub)
+        Assert.Equal("Customer" & bill & "_Mensah Kofi_P-77", Scalar("select customername from sales where billno=@p0", bill))
+    End Sub
+
+    <Fact>
+    Public Sub P22_AReturnPutsStockBackAndShowsInTheHistory()
+        Seed()
+        Receipts(False)
+        Sold("4100", "Amoxil 500", 4, 5D)
+        Sold("4100", "Panadol", 1, 2.5D)
+        AtCounter(Sub(pm)
+                      pm.ITalk_Button_113.PerformClick() ' Sales Returned
+                      pm.Button2.PerformClick() ' Refresh
+                      pm.ComboBox5.SelectedItem = "4100 >> " & Today
+                      Assert.True(PumpUntil(Function() pm.savedbills_list.Items.Count = 2), "the bill's lines did not list")
+                      Assert.Equal("admin", pm.Label35.Text)
+                      pm.savedbills_list.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "Amoxil 500").Checked = True
+                      Assert.Equal("Process Completed Successfully", Messages(Sub() pm.ITalk_Button_23.PerformClick()))
+                      Assert.Equal(1, pm.savedbills_list.Items.Count)
+
+                      pm.ITalk_Button_112.PerformClick() ' Return History
+                      Assert.True(PumpUntil(Function() pm.ITalk_Listview9.Items.Count = 1), "the history did not list the return")
+                      Assert.StartsWith("4100|Amoxil 500|4|", Rows(pm.ITalk_Listview9)(0))
+                  End Sub)
+        Assert.Equal(24, Qty("Amoxil 500"))
+        Assert.Equal(10, Qty("Panadol"))
+        Assert.Equal("returned", Scalar("select status from sales where productname='Amoxil 500'"))
+        Assert.Equal("Processed", Scalar("select status from sales where productname='Panadol'"))
+        Assert.Equal(20D, CDec(Scalar("select credit from journalposting where accountname='000010-SALES RETURNS AND ALLOWANCES'")))
+    End Sub
+
+    <Fact>
+    Public Sub P23_ABillIsFoundAndReprinted()
+        Seed()
+        Receipts(False)
+        Sold("4321", "Amoxil 500", 2, 5D, customer:="Customer4321")
+        Sold("4321", "Panadol", 2, 2.5D, customer:="Customer4321")
+        Dim started = Date.Now
+        AtCounter(Sub(pm)
+                      pm.ITalk_Button_114.PerformClick() ' Process Bill
+                      pm.Button1.PerformClick() ' Refresh
+                      pm.ComboBox7.SelectedItem = "4321 >> " & Today
+                      Assert.True(PumpUntil(Function() pm.processedbills_list.Items.Count = 2 AndAlso pm.Label57.Text = "15.00"), "the bill did not show")
+                      Assert.Equal("Customer4321", pm.Label54.Text)
+                      Assert.Equal("15.00", pm.TextBox9.Text)
+                      Receipts(True)
+                      Assert.Equal("", Messages(Sub() pm.ITalk_Button_24.PerformClick())) ' Print
+                      Receipts(False)
+                  End Sub)
+        Dim receipt = PrintedPdf(started, "Transaction #:4321")
+        Assert.Contains("CUSTOMER4321", receipt)
+        Assert.Contains("Overall Total: 15.00", receipt)
+    End Sub
+
+    <Fact>
+    Public Sub P24_DayProductAndCategoryReportsTotalTheSalesAndExport()
+        Seed()
+        Receipts(False)
+        Sold("3001", "Amoxil 500", 2, 5D)
+        Sold("3001", "Panadol", 4, 2.5D)
+        Sold("3002", "Panadol", 1, 2.5D, employee:="nurse")
+        Sold("3003", "Panadol", 3, 2.5D, day:=Date.Today.AddDays(-40).ToLongDateString())
+        Dim file = Path.Combine(Path.GetTempPath(), "h13_daylist.xlsx")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        AtPharmacy(Sub(pm)
+                       Raise(pm, "RadiologyToolStripMenuItem_Click") ' the Reports tile
+                       pm.ITalk_Button_122.PerformClick() ' Day Sales
+                       Assert.Equal({"All", "admin", "nurse"}, pm.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                       pm.ComboBox12.Text = "admin"
+                       pm.CheckBox4.Checked = True
+                       pm.DateTimePicker4.Value = Date.Today.AddDays(-1)
+                       pm.DateTimePicker7.Value = Date.Today
+                       pm.ITalk_Button_119.PerformClick()
+                       Assert.Equal("20.00", pm.Label91.Text)
+                       pm.ComboBox12.Text = "All"
+                       pm.CheckBox4.Checked = False
+                       pm.ITalk_Button_119.PerformClick()
+                       Assert.Equal("30.00", pm.Label91.Text)
+
+                       pm.ITalk_Button_121.PerformClick() ' Product Sales
+                       pm.ComboBox8.Text = "Panadol"
+                       pm.CheckBox1.Checked = True
+                       pm.DateTimePicker5.Value = Date.Today.AddDays(-1)
+                       pm.DateTimePicker3.Value = Date.Today
+                       pm.ITalk_Button_123.PerformClick()
+                       Assert.Equal("12.50", pm.Label13.Text)
+
+                       pm.ITalk_Button_120.PerformClick() ' Category Sales
+                       Assert.Equal({"All", "Analgesics", "Antibiotics"}, pm.ComboBox9.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                       pm.ComboBox9.Text = "All"
+                       pm.ITalk_Button_124.PerformClick()
+                       Assert.Equal("30.00", pm.Label65.Text)
+                       pm.ComboBox9.Text = "Analgesics"
+                       pm.ITalk_Button_124.PerformClick()
+                       Assert.Equal("20.00", pm.Label65.Text)
+
+                       ' The day list goes to the workbook the save dialog names.
+                       pm.ITalk_Button_122.PerformClick()
+                       pm.ComboBox12.Text = "admin"
+                       pm.ITalk_Button_119.PerformClick()
+                       Open(Sub() pm.ITalk_Button_25.PerformClick(), "DialogForm", Sub(f) SaveAs(f, file))
+                   End Sub)
+        Dim sheet = IO.File.ReadAllText(file)
+        Assert.Contains("3001" & vbTab & "Amoxil 500" & vbTab & "2", sheet)
+        Assert.Contains("3001" & vbTab & "Panadol" & vbTab & "4", sheet)
+        Assert.DoesNotContain("3002", sheet)
+    End Sub
+
+    <Fact>
+    Public Sub P25_PayerSummaryListsAPatientsBillsAndLines()
+        Seed()
+        Exec("delete from patient_reg")
+        Exec("insert into patient_reg (reg_no, surname, othernames, payeetype, payeeinfo1, payeeinfo2, gender, age) values ('P-77','Mensah','Kofi','Insurance','NHIS','N-1','Male',40),('P-78','Boateng','Yaa','Insurance','Glico','G-1','Female',30)")
+        Sold("6001", "Amoxil 500", 2, 5D, customer:="Customer6001_Mensah Kofi_P-77")
+        Sold("6001", "Panadol", 2, 2.5D, customer:="Customer6001_Mensah Kofi_P-77")
+        Sold("6002", "Panadol", 4, 2.5D, customer:="Customer6002_Mensah Kofi_P-77")
+        Sold("6003", "Panadol", 1, 2.5D, customer:="Customer6003_Boateng Yaa_P-78")
+        AtPharmacy(Sub(pm)
+                       Raise(pm, "ToolStripMenuItem18_Click")
+                       pm.MetroTabControl1.SelectedTab = pm.MetroTabPage16 ' the "Summary Report" tab
+                       pm.ComboBox11.SelectedItem = "Insurance"
+                       Assert.Equal({"NHIS", "Glico"}, pm.ComboBox10.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                       pm.ComboBox10.SelectedItem = "NHIS"
+                       Assert.Equal(1, pm.ListView2.Items.Count)
+                       pm.ListView2.Items(0).Selected = True
+                       pm.ListView2.FocusedItem = pm.ListView2.Items(0)
+                       Raise(pm, "ListView2_Click")
+                       Assert.Equal("Mensah Kofi", pm.TextBox11.Text)
+                       pm.DateTimePicker9.Value = Date.Today.AddDays(-1)
+                       pm.DateTimePicker10.Value = Date.Today
+                       pm.Button3.PerformClick() ' Search
+                       Assert.Equal({"6001", "6002"}, pm.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(x) x).ToArray())
+                       Assert.Equal(3, pm.ITalk_Listview3.Items.Count)
+                       Assert.Equal(25D, CDec(pm.Label69.Text))
+                       pm.ListView1.FocusedItem = pm.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "6001")
+                       Raise(pm, "ListView1_Click")
+                       Assert.Equal(2, pm.ListView3.Items.Count)
+                   End Sub)
+    End Sub
+
+    ''' <summary>pharmacy_main's "move" button opens counter_sales, which sells through popcounterchange.</summary>
+    <Fact>
+    Public Sub P26_ASaleInTheCounterSalesWindow()
+        Seed()
+        Receipts(False)
+        Dim bill = ""
+        AtCounter(Sub(pm)
+                      Open(Sub() pm.ITalk_Button_125.PerformClick(), "counter_sales",
+                           Sub(f)
+                               Dim cs = DirectCast(f, counter_sales)
+                               Assert.Equal("admin", cs.Label9.Text)
+                               For Each line In {Tuple.Create("Amoxil 500", 2), Tuple.Create("Panadol", 2)}
+                                   cs.ComboBox2.Text = line.Item1
+                                   Open(Sub() cs.Button8.PerformClick(), "popcounterchange",
+                                        Sub(p)
+                                            DirectCast(p, popcounterchange).NumericUpDown4.Value = line.Item2
+                                            Assert.Equal("", Messages(Sub() DirectCast(p, popcounterchange).ITalk_Button_21.PerformClick()))
+                                        End Sub)
+                               Next
+                               Assert.Equal(2, cs.ITalk_Listview1.Items.Count)
+                               Assert.Equal(15D, CDec(cs.Label2.Text))
+                               bill = cs.Label7.Text
+                               Assert.Equal(5, bill.Length)
+                               Assert.Equal("", Messages(Sub() cs.ITalk_Button_22.PerformClick())) ' Process Pay - F2
+                               Assert.Equal(0, cs.ITalk_Listview1.Items.Count)
+                           End Sub)
+                  End Sub)
+        Assert.Equal(2, Count("select count(*) from sales where billno=@p0 and employeename='admin' and status='Processed'", bill))
+        Assert.Equal(18, Qty("Amoxil 500"))
+        Assert.Equal(8, Qty("Panadol"))
+        Assert.Equal(4, Count("select count(*) from journalposting where description like @p0", "%Bill No." & bill & ".%"))
+    End Sub
+
+    <Fact>
+    Public Sub P27_TheCashiersSalesForToday()
+        Seed()
+        Receipts(False)
+        Sold("7001", "Amoxil 500", 2, 5D)
+        Sold("7002", "Panadol", 2, 2.5D)
+        Sold("7003", "Panadol", 9, 2.5D, employee:="nurse")
+        Sold("7004", "Panadol", 9, 2.5D, day:=Date.Today.AddDays(-1).ToLongDateString())
+        AtCounter(Sub(pm)
+                      Open(Sub() pm.ITalk_Button_125.PerformClick(), "counter_sales",
+                           Sub(f)
+                               Dim cs = DirectCast(f, counter_sales)
+                               cs.ITalk_Button_11.PerformClick() ' Today's Sales
+                               Assert.True(cs.Panel1.Visible)
+                               Assert.Equal("15.00", cs.Label91.Text)
+                               Assert.Equal({"7001", "7002"}, cs.ITalk_Listview2.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(x) x).ToArray())
+                           End Sub)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub P28_ASaleInAMultiCounterTab()
+        Seed()
+        Receipts(False)
+        Dim bill = ""
+        Dim m = TypeSignIn("PHARMACY USER")
+        Open(Sub() m.ITalk_Button_23.PerformClick(), "multi_new_countersales",
+             Sub(f)
+                 Dim mn = DirectCast(f, multi_new_countersales)
+                 mn.AddFomrToolStripMenuItem.PerformClick() ' New Counter Sale
+                 Dim mc = DirectCast(mn.TabControl1.SelectedTab.Tag, multi_counter_sales)
+                 Assert.True(PumpUntil(Function() mc.Label7.Text.Length = 5), "no bill number")
+                 Assert.Equal("admin", mc.Label9.Text)
+                 mc.ComboBox2.Text = "Panadol"
+                 Open(Sub() mc.Button8.PerformClick(), "multi_popcounterchange",
+                      Sub(p)
+                          DirectCast(p, multi_popcounterchange).NumericUpDown4.Value = 3
+                          Assert.Equal("", Messages(Sub() DirectCast(p, multi_popcounterchange).ITalk_Button_21.PerformClick()))
+                      End Sub)
+                 Assert.Equal(1, mc.ITalk_Listview1.Items.Count)
+                 Assert.Equal(7.5D, CDec(mc.Label2.Text))
+                 bill = mc.Label7.Text
+                 Assert.Equal("", Messages(Sub() mc.ITalk_Button_22.PerformClick()))
+                 Assert.Equal(0, mc.ITalk_Listview1.Items.Count)
+             End Sub)
+        Assert.Equal(3, CInt(Scalar("select qty from sales where billno=@p0 and employeename='admin'", bill)))
+        Assert.Equal(7, Qty("Panadol"))
+    End Sub
+
+    <Fact>
+    Public Sub P31_BillsByTellerOrCustomerAndStockSoldAgainstLeft()
+        Seed()
+        Sold("5001", "Amoxil 500", 3, 5D, customer:="Kofi")
+        Sold("5001", "Panadol", 2, 2.5D, customer:="Kofi")
+        Sold("5002", "Panadol", 1, 2.5D, employee:="nurse", customer:="Ama")
+        Exec("insert into customerlist (cusname) values ('Ama'),('Kofi')")
+        AtPharmacy(Sub(pm)
+                       Open(Sub() Raise(pm, "MetroTile8_Click"), "all_transaction",
+                            Sub(f)
+                                Dim at = DirectCast(f, all_transaction)
+                                Assert.Equal({"All", "admin", "nurse"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                                at.ComboBox12.Text = "nurse"
+                                at.ITalk_Button_133.PerformClick() ' Search, by teller
+                                Assert.Equal({"5002|GHC2.50|nurse|" & Today & "|Ama"}, Rows(at.ITalk_Listview2).ToArray())
+
+                                at.RadioButton1.Checked = True ' by customer
+                                Assert.Equal({"All", "Ama", "Kofi"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                                at.ComboBox12.Text = "Kofi"
+                                at.ITalk_Button_133.PerformClick()
+                                Assert.Equal(1, at.ITalk_Listview2.Items.Count)
+                                Assert.Equal(20D, CDec(at.ITalk_Listview2.Items(0).SubItems(1).Text))
+                                at.ITalk_Listview2.FocusedItem = at.ITalk_Listview2.Items(0)
+                                Raise(at, "ITalk_Listview2_Click")
+                                Assert.Equal(2, at.ITalk_Listview3.Items.Count)
+
+                                at.MetroTabControl1.SelectedTab = at.MetroTabPage4 ' Check Qty Sold Against Qty Left
+                                at.ITalk_Button_214.PerformClick() ' Reload
+                                Assert.Equal({"Amoxil 500|20|3", "Panadol|10|3"}, Rows(at.ListView1).ToArray())
+                            End Sub)
+                   End Sub)
     End Sub
 End Class
