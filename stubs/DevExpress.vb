@@ -38,6 +38,9 @@ Namespace DevExpress.XtraSplashScreen
 
         Private Shared ReadOnly _lock As New Object
         Private Shared _form As Form
+        ' The parent given to ShowForm: its thread shows the form, so a close from another thread
+        ' goes there too (while Show is still creating the form, the form itself cannot tell).
+        Private Shared _owner As Control
         ' Bumped by every ShowForm and CloseForm, so a show still queued for the UI thread is
         ' dropped when a CloseForm came after it.
         Private Shared _request As Integer
@@ -70,6 +73,7 @@ Namespace DevExpress.XtraSplashScreen
                 _request += 1
                 request = _request
                 _description = Nothing
+                _owner = parentForm
             End SyncLock
             If parentForm IsNot Nothing AndAlso parentForm.InvokeRequired Then
                 parentForm.BeginInvoke(New Action(Sub() ShowNow(waitFormType, request)))
@@ -116,8 +120,9 @@ Namespace DevExpress.XtraSplashScreen
             If f Is Nothing OrElse f.IsDisposed Then
                 Return
             End If
-            If f.InvokeRequired Then
-                f.BeginInvoke(New Action(AddressOf f.Close))
+            Dim owner As Control = If(_owner, f)
+            If owner.InvokeRequired Then
+                owner.BeginInvoke(New Action(AddressOf f.Close))
             Else
                 f.Close()
             End If

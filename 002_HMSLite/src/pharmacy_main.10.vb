@@ -151,7 +151,7 @@ Partial Public Class pharmacy_main
         genereatebillid()
     End Sub
     ''' <summary>
-    ''' The choice is stored as "Yes" or "No"; pay and payautosaved print only on "Yes".
+    ''' The choice is stored as "Yes" or "No"; pay prints a receipt only on "Yes".
     ''' </summary>
     Private Sub MetroCheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles MetroCheckBox1.CheckedChanged
         If MetroCheckBox1.Checked = True Then

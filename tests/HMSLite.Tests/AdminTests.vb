@@ -150,8 +150,15 @@ Public Class AdminTests
         Assert.Equal("", SignIn("kofi", "pw2"))
         Assert.True(m.RadiologyToolStripMenuItem.Visible)
 
-        ' Delete.
+        ' Add User after an Edit opens a fresh form.
         m = UsersTab()
+        WithDialog(Sub() Raise(m, "ITalk_Button_25_Click"), "add_login",
+                   Sub(f)
+                       Dim a = CType(f, add_login)
+                       Assert.Equal("Save|True|", a.ITalk_Button_11.Text & "|" & a.TextBox2.Enabled & "|" & a.TextBox2.Text)
+                   End Sub)
+
+        ' Delete.
         Pick(m, "kofi")
         Assert.Equal("Deleted Successfully", Messages(Sub() m.ToolStripMenuItem13.PerformClick()))
         Assert.Equal(0L, Scalar("select count(*) from logintable where username='kofi'"))
@@ -323,7 +330,8 @@ Public Class AdminTests
             SignInTo("PHARMACY", "pharmacy_main",
                      Sub(p)
                          Dim pm = CType(p, pharmacy_main)
-                         WithDialog(Sub() pm.ToolStripMenuItem1.PerformClick(), "settings",
+                         ' Clear puts the blank logo in the logo file; Browse then saves the picked image there.
+                         Assert.Equal("", WithDialog(Sub() pm.ToolStripMenuItem1.PerformClick(), "settings",
                                     Sub(f)
                                         Dim st = CType(f, settings)
                                         st.ITalk_TextBox_Big1.Text = "H15 Chemists"
@@ -340,8 +348,10 @@ Public Class AdminTests
                                         st.RadioButton2.Checked = True
                                         st.RadioButton4.Checked = True
                                         st.CheckBox16.Checked = True
-                                        WithFile(picked, Sub() Raise(st, "ITalk_Button_12_Click"))
-                                    End Sub)
+                                        st.ITalk_Button_21.PerformClick()
+                                        Assert.True(File.Exists(logo))
+                                        WithFile(picked, Sub() st.ITalk_Button_12.PerformClick())
+                                    End Sub))
                          ' Closing settings saved them and had pharmacy_main load the logo.
                          Assert.True(File.Exists(logo))
                          Assert.Equal(Color.FromArgb(255, 200, 30, 60).ToArgb(), CType(pharmacy_main.logome, Bitmap).GetPixel(300, 50).ToArgb())
@@ -409,12 +419,14 @@ Public Class AdminTests
         Try
             Dim shown = InSettings(Sub(st)
                            ' Backup to a file.
-                           WithFile(backup, Sub() Raise(st, "Button18_Click"))
+                           st.ITalk_TabControl1.SelectedTab = st.TabPage5
+                           WithFile(backup, Sub() st.Button18.PerformClick())
                            Assert.Contains("'H15 Backup Drug'", File.ReadAllText(backup))
 
                            ' Wipe the returned items only, then stock, sales, journal and logs.
+                           st.ITalk_TabControl1.SelectedTab = st.TabPage4
                            st.CheckBox18.Checked = True
-                           Raise(st, "ITalk_Button_11_Click")
+                           st.ITalk_Button_11.PerformClick()
                            Assert.Equal("Processed", Scalar("select group_concat(status) from sales"))
                            Assert.Equal(1L, Count("inventory"))
                            st.CheckBox18.Checked = False
@@ -422,7 +434,7 @@ Public Class AdminTests
                            st.CheckBox5.Checked = True
                            st.CheckBox15.Checked = True
                            st.CheckBox19.Checked = True
-                           Raise(st, "ITalk_Button_11_Click")
+                           st.ITalk_Button_11.PerformClick()
                            For Each t In {"inventory", "stocktrail", "stockupdates", "stockreceived", "sales", "sales_autosaved", "journalposting"}
                                Assert.Equal(0L, Count(t))
                            Next
@@ -431,7 +443,8 @@ Public Class AdminTests
                            Assert.Contains("truncate table inventory", CStr(Scalar("select action from userlogs")))
 
                            ' Restore from the file brings the rows back.
-                           WithFile(backup, Sub() Raise(st, "Button1_Click"))
+                           st.ITalk_TabControl1.SelectedTab = st.TabPage5
+                           WithFile(backup, Sub() st.Button1.PerformClick())
                        End Sub)
             Assert.Contains("Delete will delete all stock", shown)
             Assert.Contains("Restoring a Database Backup will drop all current records", shown)
@@ -455,17 +468,19 @@ Public Class AdminTests
         Dim st As New settings
         st.Show()
         Try
+            st.ITalk_TabControl1.SelectedTab = st.TabPage4
             st.CheckBox2.Checked = True
-            Assert.Contains("Delete will delete all stock", Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.No))
+            Assert.Contains("Delete will delete all stock", Messages(Sub() st.ITalk_Button_11.PerformClick(), DialogResult.No))
             Assert.Equal(1L, Count("inventory"))
             st.CheckBox2.Checked = False
-            Messages(Sub() Raise(st, "ITalk_Button_11_Click"), DialogResult.Yes)
+            Messages(Sub() st.ITalk_Button_11.PerformClick(), DialogResult.Yes)
             Assert.Equal(1L, Count("inventory"))
             Assert.Equal(1L, Count("userlogs"))
-            Assert.Contains("Restoring a Database Backup", Messages(Sub() Raise(st, "Button1_Click"), DialogResult.No))
+            st.ITalk_TabControl1.SelectedTab = st.TabPage5
+            Assert.Contains("Restoring a Database Backup", Messages(Sub() st.Button1.PerformClick(), DialogResult.No))
             Assert.Equal(2L, Count("sales"))
         Finally
-            st.Close()
+            Messages(Sub() st.Close())
             PutBack(kept)
         End Try
     End Sub

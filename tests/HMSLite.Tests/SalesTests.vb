@@ -166,16 +166,17 @@ Public Class SalesTests
                       AddLine(pm, "Amoxil 500", 3)
                       pm.ComboBox2.Text = "Panadol" ' the other way in: Enter in the product box
                       Open(Sub() Raise(pm, "ComboBox2_KeyDown", New KeyEventArgs(Keys.Enter)), "popup_countersale",
-                                 Sub(f)
-                                     DirectCast(f, popup_countersale).NumericUpDown4.Value = 2
-                                     DirectCast(f, popup_countersale).ITalk_Button_21.PerformClick()
-                                 End Sub)
+                           Sub(f)
+                               DirectCast(f, popup_countersale).NumericUpDown4.Value = 2
+                               DirectCast(f, popup_countersale).ITalk_Button_21.PerformClick()
+                           End Sub)
                       Assert.Equal(2, pm.ITalk_Listview6.Items.Count)
-                      Assert.True(20D = CDec(pm.Label10.Text), String.Join("; ", pm.ITalk_Listview6.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(",", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(x) x.Text)))) & " total " & pm.Label10.Text & " disc " & pm.TextBox26.Text & "/" & pm.TextBox4.Text) ' 3 x 5.00 + 2 x 2.50
+                      Assert.Equal(20D, CDec(pm.Label10.Text)) ' 3 x 5.00 + 2 x 2.50
                       bill = pm.Label7.Text
                       Assert.Equal("", Messages(Sub() pm.ITalk_Button_22.PerformClick()))
                       Assert.Equal(0, pm.ITalk_Listview6.Items.Count)
                       Assert.NotEqual(bill, pm.Label7.Text)
+                      Receipts(False)
                   End Sub)
         Assert.Equal(17, Qty("Amoxil 500"))
         Assert.Equal(8, Qty("Panadol"))
@@ -351,7 +352,7 @@ Public Class SalesTests
         Assert.Equal(10, Qty("Panadol"))
         Assert.Equal("returned", Scalar("select status from sales where productname='Amoxil 500'"))
         Assert.Equal("Processed", Scalar("select status from sales where productname='Panadol'"))
-        Assert.Equal(20D, CDec(Scalar("select credit from journalposting where accountname='000010-SALES RETURNS AND ALLOWANCES'")))
+        Assert.Equal(20D, CDec(Scalar("select debit from journalposting where accountname='000010-SALES RETURNS AND ALLOWANCES'")))
     End Sub
 
     <Fact>
@@ -457,6 +458,7 @@ Public Class SalesTests
                        Assert.Equal({"6001", "6002"}, pm.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(x) x).ToArray())
                        Assert.Equal(3, pm.ITalk_Listview3.Items.Count)
                        Assert.Equal(25D, CDec(pm.Label69.Text))
+                       pm.ITalk_TabControl1.SelectedTab = pm.TabPage2 ' BILLS
                        pm.ListView1.FocusedItem = pm.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "6001")
                        Raise(pm, "ListView1_Click")
                        Assert.Equal(2, pm.ListView3.Items.Count)

@@ -680,22 +680,4 @@ Public Class StockTests
                         Assert.True(PumpUntil(Function() Not pm.stockmanualupdates.IsBusy AndAlso pm.ITalk_Listview5.Items.Count = 2), "reload did not come")
                     End Sub)
     End Sub
-    <Fact>
-    Public Sub ZZDiag()
-        Seed()
-        Exec("insert into stocktrail (itemcode, productname, genericname, qty, invoiceno, stockvalue, sellingprice, costprice, addedby, dateadded, expiringdate, supplier) values ('A1','Amoxil 500','amoxicillin',10,'INV-9',50,5,2,'admin','2024-01-05 09:00:00 AM','n/a','MedSupply')")
-        Dim info = ""
-        AtInventory(Sub(pm)
-                        pm.ITalk_Button_11.PerformClick()
-                        Dim lv = pm.receivestock_list
-                        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-                        Dim hs = CType(GetType(ListView).GetField("h_scroll", flags).GetValue(lv), Control)
-                        Dim vs = CType(GetType(ListView).GetField("v_scroll", flags).GetValue(lv), Control)
-                        info &= "before h:" & hs.IsHandleCreated & " v:" & vs.IsHandleCreated & " items:" & lv.Items.Count & ";"
-                        pm.ComboBox3.SelectedItem = "INV-9"
-                        PumpUntil(Function() Not pm.BackgroundWorker1.IsBusy AndAlso pm.Label24.Text = "1")
-                        info &= "after h:" & hs.IsHandleCreated & "/" & hs.InvokeRequired & " v:" & vs.IsHandleCreated & "/" & vs.InvokeRequired & ";"
-                    End Sub)
-        Assert.True(False, info)
-    End Sub
 End Class
