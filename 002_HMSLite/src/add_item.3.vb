@@ -426,8 +426,8 @@ Partial Public Class add_item
             ' A NumericUpDown throws ArgumentOutOfRangeException if the stored value is outside
             ' its Minimum to Maximum range.
             NumericUpDown1.Value = data_rdr.Item("reorderlevel")
-            NumericUpDown2.Value = data_rdr.Item("maxlevel")
-            NumericUpDown3.Value = data_rdr.Item("minilevel")
+            NumericUpDown2.Value = data_rdr.Item("minilevel")
+            NumericUpDown3.Value = data_rdr.Item("maxlevel")
             NumericUpDown4.Value = 0
             NumericUpDown5.Value = data_rdr.Item("costprice")
             NumericUpDown6.Value = data_rdr.Item("sellingprice")
@@ -488,8 +488,8 @@ Partial Public Class add_item
             ComboBox5.Text = data_rdr.Item("uom")
             MetroTextBox6.Text = data_rdr.Item("barcode")
             NumericUpDown1.Value = data_rdr.Item("reorderlevel")
-            NumericUpDown2.Value = data_rdr.Item("maxlevel")
-            NumericUpDown3.Value = data_rdr.Item("minilevel")
+            NumericUpDown2.Value = data_rdr.Item("minilevel")
+            NumericUpDown3.Value = data_rdr.Item("maxlevel")
             NumericUpDown4.Value = 0
             NumericUpDown5.Value = data_rdr.Item("costprice")
             NumericUpDown6.Value = data_rdr.Item("sellingprice")

@@ -286,6 +286,7 @@ Public Class StockTests
                         Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
                         Assert.Equal(3, a.ListView1.Items.Count)
                         RightClick(a.ListView1, Row(a.ListView1, "X9"))
+                        Assert.True(a.ContextMenuStrip1.Visible)
                         a.RemoveToolStripMenuItem.PerformClick()
                         a.ContextMenuStrip1.Close()
                         ' Edit: the first line's quantity becomes 12.
@@ -312,6 +313,7 @@ Public Class StockTests
         Assert.Equal(25, Num("select qty from inventory where itemcode='A1'"))
         Assert.Equal(6D, Num("select sellingprice from inventory where itemcode='A1'"))
         Assert.Equal(5D, Num("select oldsp from inventory where itemcode='A1'"))
+        Assert.Equal("1:10:5", Scalar("select concat(minilevel,':',maxlevel,':',reorderlevel) from inventory where itemcode='A1'"))
         Assert.Equal(0, Num("select count(*) from inventory where itemcode='X9'"))
         Assert.Equal(2, Num("select count(*) from stocktrail where invoiceno='INV-77' and supplier='MedSupply' and batchno='B-1'"))
         Assert.Equal(42D, Num("select stockvalue from stocktrail where itemcode='N1'"))
@@ -516,6 +518,7 @@ Public Class StockTests
         AtInventory(Sub(pm)
                         StockList(pm)
                         RightClick(pm.inventory_list, Row(pm.inventory_list, "A1"))
+                        Assert.True(pm.inventory_cms.Visible)
                         Dialog(Sub() pm.ViewStockTrailOfProductToolStripMenuItem.PerformClick(), "stock_trail_product",
                                    Sub(f)
                                        Dim t = DirectCast(f, stock_trail_product)
