@@ -140,6 +140,22 @@ Namespace MetroFramework.Controls
         Public Property UseCustomForeColor As Boolean
         Public Property UseSelectable As Boolean
         Public Property UseStyleColors As Boolean
+
+        ' MetroListView draws its own rows when OwnerDraw is on; the stand-in draws them as ListView does.
+        Protected Overrides Sub OnDrawColumnHeader(e As DrawListViewColumnHeaderEventArgs)
+            e.DrawDefault = True
+            MyBase.OnDrawColumnHeader(e)
+        End Sub
+
+        Protected Overrides Sub OnDrawItem(e As DrawListViewItemEventArgs)
+            e.DrawDefault = True
+            MyBase.OnDrawItem(e)
+        End Sub
+
+        Protected Overrides Sub OnDrawSubItem(e As DrawListViewSubItemEventArgs)
+            e.DrawDefault = True
+            MyBase.OnDrawSubItem(e)
+        End Sub
     End Class
 
     Public Class MetroPanel

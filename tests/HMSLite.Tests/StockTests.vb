@@ -271,39 +271,39 @@ Public Class StockTests
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
         Dim text = AtReceiving(Sub(a)
-                        a.MetroTextBox4.Text = "INV-77"
-                        a.MetroTextBox1.Text = "MedSupply"
-                        a.MetroTextBox2.Text = "B-1"
-                        ' A new item, then the known one picked by its code with a new selling price.
-                        Line(a, "N1", "Cipro 500", "ciprofloxacin", 10, 2D, 3.5D)
-                        a.ComboBox1.Text = "A1"
-                        Enter(a.ComboBox1)
-                        Assert.Equal("Amoxil 500", a.ComboBox2.Text)
-                        a.NumericUpDown4.Value = 5
-                        a.NumericUpDown6.Value = 6
-                        Dialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
-                        ' A third line, taken out again from the cart's menu.
-                        Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
-                        Assert.Equal(3, a.ListView1.Items.Count)
-                        RightClick(a.ListView1, Row(a.ListView1, "X9"))
-                        Assert.True(a.ContextMenuStrip1.Visible)
-                        a.RemoveToolStripMenuItem.PerformClick()
-                        a.ContextMenuStrip1.Close()
-                        ' Edit: the first line's quantity becomes 12.
-                        RightClick(a.ListView1, Row(a.ListView1, "N1"))
-                        Dialog(Sub() a.EditToolStripMenuItem.PerformClick(), "receive_stock_edit",
-                                   Sub(f)
-                                       Dim ed = DirectCast(f, receive_stock_edit)
-                                       ed.NumericUpDown4.Value = 12
-                                       ed.Button1.PerformClick()
-                                   End Sub)
-                        a.ContextMenuStrip1.Close()
-                        Assert.Equal("12", Row(a.ListView1, "N1").SubItems(6).Text)
-                        Assert.Equal(CStr(12 * 2 + 5 * 3), a.MetroTextBox3.Text.Replace(".00", ""))
+                                   a.MetroTextBox4.Text = "INV-77"
+                                   a.MetroTextBox1.Text = "MedSupply"
+                                   a.MetroTextBox2.Text = "B-1"
+                                   ' A new item, then the known one picked by its code with a new selling price.
+                                   Line(a, "N1", "Cipro 500", "ciprofloxacin", 10, 2D, 3.5D)
+                                   a.ComboBox1.Text = "A1"
+                                   Enter(a.ComboBox1)
+                                   Assert.Equal("Amoxil 500", a.ComboBox2.Text)
+                                   a.NumericUpDown4.Value = 5
+                                   a.NumericUpDown6.Value = 6
+                                   Dialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
+                                   ' A third line, taken out again from the cart's menu.
+                                   Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
+                                   Assert.Equal(3, a.ListView1.Items.Count)
+                                   RightClick(a.ListView1, Row(a.ListView1, "X9"))
+                                   Assert.True(a.ContextMenuStrip1.Visible)
+                                   a.RemoveToolStripMenuItem.PerformClick()
+                                   a.ContextMenuStrip1.Close()
+                                   ' Edit: the first line's quantity becomes 12.
+                                   RightClick(a.ListView1, Row(a.ListView1, "N1"))
+                                   Dialog(Sub() a.EditToolStripMenuItem.PerformClick(), "receive_stock_edit",
+                                              Sub(f)
+                                                  Dim ed = DirectCast(f, receive_stock_edit)
+                                                  ed.NumericUpDown4.Value = 12
+                                                  ed.Button1.PerformClick()
+                                              End Sub)
+                                   a.ContextMenuStrip1.Close()
+                                   Assert.Equal("12", Row(a.ListView1, "N1").SubItems(6).Text)
+                                   Assert.Equal(CStr(12 * 2 + 5 * 3), a.MetroTextBox3.Text.Replace(".00", ""))
 
-                        a.ITalk_Button_21.PerformClick()
-                        Assert.Equal(0, a.ListView1.Items.Count)
-                    End Sub).Split(ControlChars.Lf)
+                                   a.ITalk_Button_21.PerformClick()
+                                   Assert.Equal(0, a.ListView1.Items.Count)
+                               End Sub).Split(ControlChars.Lf)
         Assert.Equal(2, text.Length)
         Assert.StartsWith("Selling price changed from 5.00 to 6", text(0))
         Assert.Equal("Stock successfully been received into shop", text(1))
@@ -372,10 +372,10 @@ Public Class StockTests
         Dim before = If(Directory.Exists(desktop), Directory.GetFiles(desktop, "template_*.xlsx"), New String() {})
         Dim saved As String() = {}
         Dim text = AtReceiving(Sub(a)
-                        a.ITalk_Button_22.PerformClick()
-                        Assert.True(a.Enabled)
-                        saved = Directory.GetFiles(desktop, "template_*.xlsx").Except(before).ToArray()
-                    End Sub)
+                                   a.ITalk_Button_22.PerformClick()
+                                   Assert.True(a.Enabled)
+                                   saved = Directory.GetFiles(desktop, "template_*.xlsx").Except(before).ToArray()
+                               End Sub)
         Try
             Assert.Equal("", text)
             Dim lines = File.ReadAllLines(saved.Single())
@@ -395,12 +395,12 @@ Public Class StockTests
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
         Item("B2", "Panadol", "paracetamol", 10, 1D, 2.5D)
         Dim text = AtReceiving(Sub(a)
-                        a.ComboBox1.Text = "A1"
-                        Enter(a.ComboBox1)
-                        a.ITalk_Button_12.PerformClick()
-                        Assert.Equal("", a.ComboBox2.Text)
-                        PumpUntil(Function() Not a.automa.IsBusy)
-                    End Sub)
+                                   a.ComboBox1.Text = "A1"
+                                   Enter(a.ComboBox1)
+                                   a.ITalk_Button_12.PerformClick()
+                                   Assert.Equal("", a.ComboBox2.Text)
+                                   PumpUntil(Function() Not a.automa.IsBusy)
+                               End Sub)
         Assert.Equal("Product Deleted Successful", text)
         Assert.Equal(0, Num("select count(*) from inventory where itemcode='A1'"))
         Assert.Equal(1, Num("select count(*) from inventory"))
@@ -425,12 +425,12 @@ Public Class StockTests
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
         Dim text = AtQuickAdd(Sub(q)
-                       q.ComboBox1.Text = "A1"
-                       Enter(q.ComboBox1)
-                       Assert.Equal("Amoxil 500", q.ComboBox2.Text)
-                       q.NumericUpDown4.Value = 6
-                       q.ITalk_Button_21.PerformClick()
-                   End Sub)
+                                  q.ComboBox1.Text = "A1"
+                                  Enter(q.ComboBox1)
+                                  Assert.Equal("Amoxil 500", q.ComboBox2.Text)
+                                  q.NumericUpDown4.Value = 6
+                                  q.ITalk_Button_21.PerformClick()
+                              End Sub)
         Assert.Equal("Stock successfully been received into shop", text)
         Assert.Equal(26, Num("select qty from inventory where itemcode='A1'"))
         Assert.Equal(6, Num("select qty from stocktrail where itemcode='A1' and invoiceno like 'Quick Add - %'"))
@@ -443,11 +443,11 @@ Public Class StockTests
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
         Dim text = AtQuickAdd(Sub(q)
-                       q.ComboBox1.Text = "A1"
-                       Enter(q.ComboBox1)
-                       q.NumericUpDown4.Value = 0
-                       q.ITalk_Button_21.PerformClick()
-                   End Sub)
+                                  q.ComboBox1.Text = "A1"
+                                  Enter(q.ComboBox1)
+                                  q.NumericUpDown4.Value = 0
+                                  q.ITalk_Button_21.PerformClick()
+                              End Sub)
         Assert.Equal("", text)
         Assert.Equal(20, Num("select qty from inventory where itemcode='A1'"))
         Assert.Equal(0, Num("select count(*) from stocktrail"))
@@ -490,13 +490,13 @@ Public Class StockTests
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 4, 2D, 5D)
         Dim text = AtInventory(Sub(pm)
-                        StockList(pm)
-                        Adjust(pm, "A1", Sub(u)
-                                                    u.RadioButton2.Checked = True
-                                                    u.NumericUpDown4.Value = 5
-                                                    u.ITalk_Button_11.PerformClick()
-                                                End Sub)
-                    End Sub)
+                                   StockList(pm)
+                                   Adjust(pm, "A1", Sub(u)
+                                                        u.RadioButton2.Checked = True
+                                                        u.NumericUpDown4.Value = 5
+                                                        u.ITalk_Button_11.PerformClick()
+                                                    End Sub)
+                               End Sub)
         Assert.Equal("Adjusting Out will make the total a negative", text)
         Assert.Equal(4, Num("select qty from inventory where itemcode='A1'"))
         Assert.Equal(0, Num("select count(*) from stockupdates"))
@@ -541,15 +541,15 @@ Public Class StockTests
         SeedTrail()
         Dim row As String() = {}
         Dim text = AtStockTake(Sub(sc)
-                        sc.ITalk_TabControl1.SelectedTab = sc.TabPage1
-                        sc.ITalk_Button_11.PerformClick()
-                        row = sc.ListView1.Items.Cast(Of ListViewItem).Single().SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
-                        sc.MetroTextBox6.Text = "Amoxil 500"
-                        Enter(sc.MetroTextBox6)
-                        Assert.True(sc.ListView1.Items(0).Selected)
-                        sc.MetroTextBox6.Text = ""
-                        Enter(sc.MetroTextBox6)
-                    End Sub)
+                                   sc.ITalk_TabControl1.SelectedTab = sc.TabPage1
+                                   sc.ITalk_Button_11.PerformClick()
+                                   row = sc.ListView1.Items.Cast(Of ListViewItem).Single().SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
+                                   sc.MetroTextBox6.Text = "Amoxil 500"
+                                   Enter(sc.MetroTextBox6)
+                                   Assert.True(sc.ListView1.Items(0).Selected)
+                                   sc.MetroTextBox6.Text = ""
+                                   Enter(sc.MetroTextBox6)
+                               End Sub)
         Assert.Equal({"Amoxil 500", "amoxicillin", "10", "2", "3", "5"}, row)
         Assert.Equal("Please enter search text.", text)
     End Sub
@@ -583,16 +583,16 @@ Public Class StockTests
         Item("B2", "Panadol", "paracetamol", 8, 1D, 2.5D)
         Dim sheet = Fresh("stocktake.xlsx")
         Dim text = AtStockTake(Sub(sc)
-                        sc.ITalk_TabControl1.SelectedTab = sc.TabPage2
-                        Assert.Equal(2, sc.MetroGrid1.Rows.Count)
-                        WithFile(Sub() sc.ITalk_Button_213.PerformClick(), sheet)
-                        sc.MetroGrid1.Rows(0).Cells(4).Value = "14"
-                        sc.MetroGrid1.Rows(1).Cells(4).Value = "6"
-                        sc.MetroGrid1.Rows(1).Cells(7).Value = "3.00"
-                        sc.ITalk_Button_21.PerformClick()
-                        PumpUntil(Function() Not sc.BackgroundWorker1.IsBusy)
-                        PumpUntil(Function() False, 300)
-                    End Sub)
+                                   sc.ITalk_TabControl1.SelectedTab = sc.TabPage2
+                                   Assert.Equal(2, sc.MetroGrid1.Rows.Count)
+                                   WithFile(Sub() sc.ITalk_Button_213.PerformClick(), sheet)
+                                   sc.MetroGrid1.Rows(0).Cells(4).Value = "14"
+                                   sc.MetroGrid1.Rows(1).Cells(4).Value = "6"
+                                   sc.MetroGrid1.Rows(1).Cells(7).Value = "3.00"
+                                   sc.ITalk_Button_21.PerformClick()
+                                   PumpUntil(Function() Not sc.BackgroundWorker1.IsBusy)
+                                   PumpUntil(Function() False, 300)
+                               End Sub)
         Dim lines = File.ReadAllLines(sheet)
         Assert.StartsWith("[StockTake-", lines(0))
         Assert.Equal("1" & vbTab & "A1" & vbTab & "Amoxil 500" & vbTab & "10" & vbTab & "10" & vbTab & "Tab" & vbTab & "2.00" & vbTab & "5.00" & vbTab & "n/a", lines(2))
@@ -609,14 +609,14 @@ Public Class StockTests
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 10, 2D, 5D)
         Dim text = AtStockTake(Sub(sc)
-                        sc.ITalk_TabControl1.SelectedTab = sc.TabPage2
-                        sc.MetroGrid1.Rows(0).Cells(8).Value = "2027-01"
-                        sc.ITalk_Button_21.PerformClick()
-                        sc.MetroGrid1.Rows(0).Cells(8).Value = "01/27"
-                        sc.MetroGrid1.Rows(0).Cells(4).Value = "ten"
-                        sc.ITalk_Button_21.PerformClick()
-                        Assert.Equal(Color.OrangeRed, sc.MetroGrid1.Rows(0).DefaultCellStyle.BackColor)
-                    End Sub)
+                                   sc.ITalk_TabControl1.SelectedTab = sc.TabPage2
+                                   sc.MetroGrid1.Rows(0).Cells(8).Value = "2027-01"
+                                   sc.ITalk_Button_21.PerformClick()
+                                   sc.MetroGrid1.Rows(0).Cells(8).Value = "01/27"
+                                   sc.MetroGrid1.Rows(0).Cells(4).Value = "ten"
+                                   sc.ITalk_Button_21.PerformClick()
+                                   Assert.Equal(Color.OrangeRed, sc.MetroGrid1.Rows(0).DefaultCellStyle.BackColor)
+                               End Sub)
         Assert.Equal("Some Expiring Dates are not in the right format" & vbLf & "Some quantities are not in the right format", text)
         Assert.Equal("n/a", Scalar("select expiringdate from inventory where itemcode='A1'"))
         Assert.Equal(0, Num("select count(*) from stockupdates"))
