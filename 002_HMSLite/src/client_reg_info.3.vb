@@ -376,12 +376,12 @@ Partial Public Class client_reg_info
 
     Private Sub SplitButton2_Click(sender As Object, e As EventArgs) Handles SplitButton2.Click
         ' Closing first lets the print form be shown again as a fresh dialog. "Print Supplementary
-        ' Sheet" prints the patient's details as the registration card does.
+        ' Sheet" keeps whatever whichtypee was set last.
         printss.Close()
         If SplitButton2.Text = "Print Registration Card" Then
             printss.whichtypee = "generatecard"
         ElseIf SplitButton2.Text = "Print Supplementary Sheet" Then
-            printss.whichtypee = "generatecard"
+
         ElseIf SplitButton2.Text = "Barcode Card Print" Then
             printss.whichtypee = "generatecardbarcode"
         End If

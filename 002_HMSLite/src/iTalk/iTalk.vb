@@ -464,28 +464,9 @@ End Class
 ''' As iTalk_TextBox_Small, with an Image the designer can set (kept, not drawn).
 ''' </summary>
 Public Class iTalk_TextBox_Big
-    Inherits TextBox
+    Inherits iTalk_TextBox_Small
 
     Public Property Image As Image
-
-    Public Overrides Property BackColor As Color
-        Get
-            Return MyBase.BackColor
-        End Get
-        Set(ByVal value As Color)
-            ' A text box cannot show the Transparent the designer sets; it keeps its own colour.
-            If value.A = 255 Then MyBase.BackColor = value
-        End Set
-    End Property
-
-    Public Property TextAlignment As HorizontalAlignment
-        Get
-            Return TextAlign
-        End Get
-        Set(ByVal value As HorizontalAlignment)
-            TextAlign = value
-        End Set
-    End Property
 
 End Class
 End Namespace
