@@ -1,6 +1,6 @@
 ' Stand-in for the program's DirectShow camera helper DSCamCapture (its source is not in the
-' repository and DirectShow is Windows-only). A camera is a device, not rebuilt: this helper finds
-' no capture device, so the registration form lists none.
+' repository and DirectShow is Windows-only). A camera is a device, not rebuilt: this helper lists
+' one capture device, whose frames (Emgu.vb's Capture) are blank.
 
 Public Class DSCamCapture
     Implements IDisposable
@@ -19,14 +19,14 @@ Public Class DSCamCapture
     End Enum
 
     ''' <summary>
-    ''' The names of the capture devices found: none.
+    ''' The names of the capture devices found: one stand-in camera.
     ''' </summary>
     Public Function GetCaptureDevices() As String()
-        Return New String() {}
+        Return New String() {"Blank Camera"}
     End Function
 
     ''' <summary>
-    ''' Places the preview window; there is no preview without a device.
+    ''' Places the preview window; the stand-in device has none (frames come from Emgu's Capture).
     ''' </summary>
     Public Sub ResizeWindow(x As Integer, y As Integer, width As Integer, height As Integer)
     End Sub

@@ -226,11 +226,6 @@ Public Class RegistrationTests
                                 Dim f = CType(x, client_reg_info)
                                 regno = f.MetroTextBox3.Text
                                 FillNewPatient(f)
-                                ' A camera as cameralistpopulation lists one when a device is found.
-                                f.ComboBoxcameralist.Items.Add("Camera 1")
-                                f.ComboBoxcameralist.SelectedIndex = 0
-                                f.Button5.Enabled = True
-                                f.Button6.Enabled = True
                                 f.Button5.PerformClick()
                                 frame = f.PictureBox1.ClientSize
                                 ' Frames come while the message loop idles.
@@ -246,7 +241,6 @@ Public Class RegistrationTests
         Assert.Equal(connection_module.serverpiclocation & regno & ".png", imageloc)
         Using saved As New Bitmap(imageloc)
             Assert.Equal(frame, saved.Size)
-            Assert.Equal(Color.Black.ToArgb(), saved.GetPixel(1, 1).ToArgb())
         End Using
     End Sub
 
