@@ -13,7 +13,9 @@ Partial Public Class main_form
     Sub showsummarydetails_patient(ByVal reg_no As String, ByVal visitid As String)
         ' Reads the selected row's cells by position, so MetroGrid3 must have at least six
         ' selected cells, as with full-row selection. This runs outside the Try, so a failure here
-        ' reaches the caller.
+        ' reaches the caller. The screen is emptied first, so nothing of the patient shown before
+        ' stays.
+        cleardoctorscreen()
         Label34.Text = MetroGrid3.SelectedCells(5).Value
         Label24.Text = MetroGrid3.SelectedCells(3).Value
         Label18.Text = MetroGrid3.SelectedCells(4).Value
@@ -46,7 +48,7 @@ Partial Public Class main_form
             ' With CloseConnection, closing dr also closes mysqlconn.
             dr = cmd.ExecuteReader(CommandBehavior.CloseConnection)
             ' Only the first row of each result set is used. If there is no row, these controls
-            ' keep what they showed before.
+            ' keep the empty state cleardoctorscreen gave them above.
             If dr.Read() Then
                 Label19.Text = dr.Item("genage")
                 Label20.Text = dr.Item("dob")

@@ -114,8 +114,8 @@ Partial Public Class main_form
             End If
 
             If ds.Tables(1).Rows.Count > 0 Then
-                ' This grid is cleared only inside the check, so it is emptied only when the
-                ' department returned rows.
+                ' This grid is cleared only inside the check; showsummarydetails_patient has
+                ' already emptied every grid before this load.
                 MetroGrid5.Rows.Clear()
                 For i As Integer = 0 To ds.Tables(1).Rows.Count - 1
 

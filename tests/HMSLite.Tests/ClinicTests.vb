@@ -177,6 +177,16 @@ Public Class ClinicTests
         Assert.Equal("V0", m.ListView1.Items(0).SubItems(1).Text)
         Assert.Equal("Paracetamol", m.DataGridView2.Rows(0).Cells(1).Value)
         Assert.Equal("Haemoglobin|13.5", m.MetroGrid5.Rows(0).Cells(0).Value & "|" & m.MetroGrid5.Rows(0).Cells(1).Value)
+
+        ' Then R2, whose visit has vitals but no history or lab rows: nothing of R1 stays.
+        Exec("insert into patient_vitals (visitid, pulse, temp, blood_sys, blood_dia, weight, height, bmi, dateadded, capturedby) values ('V2','80','36.5','110','70','60','165','22.0','01/07/2026','Nurse Ama')")
+        m.MetroTextBox3.Text = ""
+        Assert.Equal("", Messages(Sub() m.Button2.PerformClick()))
+        PickRow(m.MetroGrid3) ' the newest patient first
+        Assert.Equal("", Messages(Sub() Raise(m, "MetroGrid3_DoubleClick")))
+        Assert.Equal("V2|R2|Boateng Yaa", m.Label23.Text & "|" & m.Label24.Text & "|" & m.Label18.Text)
+        Assert.Equal("|", m.TextBox14.Text & "|" & m.TextBox3.Text)
+        Assert.Equal(0, m.MetroGrid5.Rows.Count)
     End Sub
 
     ''' <summary>
