@@ -347,7 +347,7 @@ Partial Public Class consultation
             allergyitem.SubItems.Add(RadioButton12.Text)
         End If
         allergyitem.SubItems.Add(TextBox6.Text)
-        Dim severit As String = Nothing
+        Dim severit As String = ""
         If RadioButton11.Checked Then
             severit = RadioButton11.Text
         ElseIf RadioButton8.Checked Then

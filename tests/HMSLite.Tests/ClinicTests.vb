@@ -419,9 +419,20 @@ Public Class ClinicTests
                                     End Sub))
         Assert.Equal("R1|V1|Penicillins|Hives|Severe|Within an hour", Scalar("select concat_ws('|',reg_no,visitid,allergy,reaction,severity,comment) from allergy"))
 
-        ' The doctor's screen lists the patient's allergies.
-        Raise(m, "MetroGrid3_DoubleClick")
-        Assert.Equal("Penicillins|Hives|Severe", String.Join("|", {1, 2, 3}.Select(Function(i) m.DataGridView1.Rows(0).Cells(i).Value)))
+        ' A second allergy, saved with no severity chosen.
+        Assert.Equal("", Consult(m, Sub(c)
+                                        c.ITalk_TabControl1.SelectedTab = c.TabPage14
+                                        c.ComboBox18.Text = "Peanuts"
+                                        c.ComboBox19.Text = "Swelling"
+                                        c.ITalk_Button_211.PerformClick()
+                                    End Sub))
+
+        ' The doctor's screen and the consultation list the patient's allergies.
+        Assert.Equal("", Messages(Sub() Raise(m, "MetroGrid3_DoubleClick")))
+        Assert.Equal("Penicillins|Hives|Severe,Peanuts|Swelling|", String.Join(",", m.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("|", {1, 2, 3}.Select(Function(i) r.Cells(i).Value)))))
+        Dim listed = ""
+        Assert.Equal("", Consult(m, Sub(c) listed = String.Join(",", c.ListView11.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))))
+        Assert.Equal("Penicillins,Peanuts", listed)
     End Sub
 
     <Fact>
