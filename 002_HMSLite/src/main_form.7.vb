@@ -215,7 +215,9 @@ Partial Public Class main_form
 
     End Sub
 
-    Private Sub loaduserlogins_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles loaduserlogins.DoWork
+    ' Runs once the worker completes, on the UI thread that paints MetroListView4, so the list is
+    ' never cleared or filled while it is being drawn.
+    Private Sub loaduserlogins_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles loaduserlogins.RunWorkerCompleted
         Dim connection As New MySqlConnection
         connection.ConnectionString = connection_module.connection
 

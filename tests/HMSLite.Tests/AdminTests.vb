@@ -181,6 +181,21 @@ Public Class AdminTests
         Raise(m, "ITalk_Button_26_Click")
         Assert.Equal("Nurses Station,Visit History,Drug Dispencing", Scalar("select modulesgranted from logintable where username='esi'"))
         Assert.True(PumpUntil(Function() Not m.loaduserlogins.IsBusy))
+        ' Update and Reload again and again, each after a user was added. The list is refilled on
+        ' this (the UI) thread once the worker is done: while this thread paints it and handles no
+        ' message, no other thread changes it (Mono closed the program on a list changed mid-paint).
+        For round = 1 To 4
+            AddUser("nurse" & round, "pw", "Nurse", "Registration")
+            Dim listed = m.MetroListView4.Items.Count
+            If round Mod 2 = 1 Then m.ITalk_Button_26.PerformClick() Else m.ITalk_Button_15.PerformClick()
+            Dim painting = Stopwatch.StartNew()
+            Do While painting.ElapsedMilliseconds < 500
+                m.MetroListView4.Refresh()
+            Loop
+            Assert.Equal(listed, m.MetroListView4.Items.Count)
+            Assert.True(PumpUntil(Function() Not m.loaduserlogins.IsBusy))
+            Assert.Equal(listed + 1, m.MetroListView4.Items.Count)
+        Next
         Assert.Equal("", SignIn("esi", "pw"))
         Assert.False(m.HomeToolStripMenuItem.Visible)
         Assert.True(m.VisitHistoryToolStripMenuItem.Visible)
