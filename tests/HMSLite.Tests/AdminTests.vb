@@ -333,7 +333,7 @@ Public Class AdminTests
         Dim kept = KeepSettings()
         Dim logo = Path.Combine(Application.StartupPath, "poslite_comlogo", "companylogo.png")
         Dim keptLogo As Byte() = If(File.Exists(logo), File.ReadAllBytes(logo), Nothing)
-        Dim picked = Path.Combine(Path.GetTempPath(), "h15_logo_" & Guid.NewGuid().ToString("N") & ".png")
+        Dim picked = Path.Combine(Path.GetTempPath(), "picked_logo_" & Guid.NewGuid().ToString("N") & ".png")
         Try
             Using b As New Bitmap(40, 40)
                 Using g = Graphics.FromImage(b)
@@ -349,16 +349,16 @@ Public Class AdminTests
                          Assert.Equal("", WithDialog(Sub() pm.ToolStripMenuItem1.PerformClick(), "settings",
                                     Sub(f)
                                         Dim st = CType(f, settings)
-                                        st.ITalk_TextBox_Big1.Text = "H15 Chemists"
+                                        st.ITalk_TextBox_Big1.Text = "Palm Chemists"
                                         st.ITalk_TextBox_Small1.Text = "1 Main Street"
                                         st.ITalk_TextBox_Big2.Text = "0244 000 111"
-                                        st.ITalk_TextBox_Big3.Text = "shop@h15.test"
+                                        st.ITalk_TextBox_Big3.Text = "shop@palmchemists.test"
                                         st.ITalk_TextBox_Big4.Text = "Ama Boateng"
-                                        st.TextBox1.Text = "KEY15"
-                                        st.TextBox2.Text = "H15SHOP"
-                                        st.TextBox4.Text = "mail@h15.test"
+                                        st.TextBox1.Text = "SMSKEY1"
+                                        st.TextBox2.Text = "PALMSHOP"
+                                        st.TextBox4.Text = "mail@palmchemists.test"
                                         st.TextBox3.Text = "secret"
-                                        st.ComboBox1.Text = "H15 Printer"
+                                        st.ComboBox1.Text = "Counter Printer"
                                         st.CheckBox1.Checked = True
                                         st.RadioButton2.Checked = True
                                         st.RadioButton4.Checked = True
@@ -373,13 +373,13 @@ Public Class AdminTests
                          WithDialog(Sub() pm.ToolStripMenuItem1.PerformClick(), "settings",
                                     Sub(f)
                                         Dim st = CType(f, settings)
-                                        Assert.Equal("H15 Chemists", st.ITalk_TextBox_Big1.Text)
+                                        Assert.Equal("Palm Chemists", st.ITalk_TextBox_Big1.Text)
                                         Assert.Equal("1 Main Street", st.ITalk_TextBox_Small1.Text)
                                         Assert.Equal("0244 000 111", st.ITalk_TextBox_Big2.Text)
-                                        Assert.Equal("shop@h15.test", st.ITalk_TextBox_Big3.Text)
+                                        Assert.Equal("shop@palmchemists.test", st.ITalk_TextBox_Big3.Text)
                                         Assert.Equal("Ama Boateng", st.ITalk_TextBox_Big4.Text)
-                                        Assert.Equal("KEY15|H15SHOP|mail@h15.test|secret", String.Join("|", st.TextBox1.Text, st.TextBox2.Text, st.TextBox4.Text, st.TextBox3.Text))
-                                        Assert.Equal("H15 Printer", st.ComboBox1.Text)
+                                        Assert.Equal("SMSKEY1|PALMSHOP|mail@palmchemists.test|secret", String.Join("|", st.TextBox1.Text, st.TextBox2.Text, st.TextBox4.Text, st.TextBox3.Text))
+                                        Assert.Equal("Counter Printer", st.ComboBox1.Text)
                                         Assert.True(st.CheckBox1.Checked)
                                         Assert.True(st.RadioButton2.Checked)
                                         Assert.True(st.RadioButton4.Checked)
@@ -387,9 +387,9 @@ Public Class AdminTests
                                         Assert.Equal(Color.FromArgb(255, 200, 30, 60).ToArgb(), CType(st.PictureBox1.Image, Bitmap).GetPixel(20, 20).ToArgb())
                                     End Sub)
                      End Sub)
-            Assert.Equal("H15 Chemists|1 Main Street|0244 000 111|shop@h15.test|Ama Boateng", String.Join("|", s.companyname, s.companyaddress, s.shoptelno, s.shopemail, s.contactperson))
-            Assert.Equal("KEY15|H15SHOP|mail@h15.test|secret", String.Join("|", s.key, s.senderid, s.email, s.password))
-            Assert.Equal("H15 Printer|Yes|A4|Super Market/Mini Mart|Yes", String.Join("|", s.printername, s.printreceipt, s.whatprint, s.shoptype, s.barcodemode))
+            Assert.Equal("Palm Chemists|1 Main Street|0244 000 111|shop@palmchemists.test|Ama Boateng", String.Join("|", s.companyname, s.companyaddress, s.shoptelno, s.shopemail, s.contactperson))
+            Assert.Equal("SMSKEY1|PALMSHOP|mail@palmchemists.test|secret", String.Join("|", s.key, s.senderid, s.email, s.password))
+            Assert.Equal("Counter Printer|Yes|A4|Super Market/Mini Mart|Yes", String.Join("|", s.printername, s.printreceipt, s.whatprint, s.shoptype, s.barcodemode))
         Finally
             PutBack(kept)
             If keptLogo IsNot Nothing Then File.WriteAllBytes(logo, keptLogo) Else If File.Exists(logo) Then File.Delete(logo)
@@ -401,14 +401,14 @@ Public Class AdminTests
         For Each t In {"inventory", "stocktrail", "stockupdates", "stockreceived", "sales", "sales_autosaved", "journalposting", "userlogs"}
             Exec("delete from " & t)
         Next
-        Exec("insert into inventory (productname, qty) values ('H15 Backup Drug', 7)")
-        Exec("insert into stocktrail (productname, qty) values ('H15 Backup Drug', 7)")
-        Exec("insert into stockupdates (productname) values ('H15 Backup Drug')")
-        Exec("insert into stockreceived (supplier) values ('H15 Supplier')")
-        Exec("insert into sales (billno, productname, status) values ('B1','H15 Backup Drug','Processed'),('B2','H15 Backup Drug','returned')")
-        Exec("insert into sales_autosaved (billno, productname) values ('B3','H15 Backup Drug')")
+        Exec("insert into inventory (productname, qty) values ('Paracetamol 500mg', 7)")
+        Exec("insert into stocktrail (productname, qty) values ('Paracetamol 500mg', 7)")
+        Exec("insert into stockupdates (productname) values ('Paracetamol 500mg')")
+        Exec("insert into stockreceived (supplier) values ('Palm Supplies')")
+        Exec("insert into sales (billno, productname, status) values ('B1','Paracetamol 500mg','Processed'),('B2','Paracetamol 500mg','returned')")
+        Exec("insert into sales_autosaved (billno, productname) values ('B3','Paracetamol 500mg')")
         Exec("insert into journalposting (referenceid, accountname, debit) values ('B1','000001-CASH ACCOUNT', 5)")
-        Exec("insert into userlogs (namee, username, action) values ('X','x','H15 earlier action')")
+        Exec("insert into userlogs (namee, username, action) values ('X','x','Action before the backup')")
     End Sub
 
     Private Shared Function Count(table As String) As Long
@@ -430,13 +430,13 @@ Public Class AdminTests
     <Fact>
     Public Sub P30_BackupWipeAndRestoreFromSettings()
         SeedStock()
-        Dim backup = Path.Combine(Path.GetTempPath(), "h15_backup_" & Guid.NewGuid().ToString("N") & ".sql")
+        Dim backup = Path.Combine(Path.GetTempPath(), "hms_lite_backup_" & Guid.NewGuid().ToString("N") & ".sql")
         Try
             Dim shown = InSettings(Sub(st)
                            ' Backup to a file.
                            st.ITalk_TabControl1.SelectedTab = st.TabPage5
                            WithFile(backup, Sub() st.Button18.PerformClick())
-                           Assert.Contains("'H15 Backup Drug'", File.ReadAllText(backup))
+                           Assert.Contains("'Paracetamol 500mg'", File.ReadAllText(backup))
 
                            ' Wipe the returned items only, then stock, sales, journal and logs.
                            st.ITalk_TabControl1.SelectedTab = st.TabPage4
@@ -463,12 +463,12 @@ Public Class AdminTests
                        End Sub)
             Assert.Contains("Delete will delete all stock", shown)
             Assert.Contains("Restoring a Database Backup will drop all current records", shown)
-            Assert.Equal("H15 Backup Drug", Scalar("select productname from inventory where qty=7"))
+            Assert.Equal("Paracetamol 500mg", Scalar("select productname from inventory where qty=7"))
             Assert.Equal(1L, Count("stocktrail"))
             Assert.Equal(1L, Count("stockreceived"))
             Assert.Equal("Processed,returned", Scalar("select group_concat(status order by id) from sales"))
             Assert.Equal(1L, Count("journalposting"))
-            Assert.Equal(1L, Scalar("select count(*) from userlogs where action='H15 earlier action'"))
+            Assert.Equal(1L, Scalar("select count(*) from userlogs where action='Action before the backup'"))
         Finally
             If File.Exists(backup) Then File.Delete(backup)
             Reseed()
