@@ -189,21 +189,6 @@ Public Class ClinicTests
         Assert.Equal(0, m.MetroGrid5.Rows.Count)
     End Sub
 
-    ''' <summary>
-    ''' One test per department in testranges, loaded into the catalogue main_form keeps for the
-    ''' consultation's test buttons (main_form loads it when first shown).
-    ''' </summary>
-    Private Shared Sub TestCatalogue(m As main_form)
-        Exec("delete from testranges")
-        Exec("insert into testranges (testname, ranges, type, amount) values ('Haemoglobin','12.0 - 17.5 g/dL','Haematology',20),('Widal Test','Titre < 1:80','Immunology',25)," &
-             "('Fasting Blood Sugar','3.9 - 5.5 mmol/L','Clinical Pathology',15),('TSH','0.4 - 4.0 mIU/L','Endocrinology',60),('Pap Smear','Negative','Histology',80)," &
-             "('Urine Culture','No growth','Microbiology',50),('Pelvic Ultrasound','Normal study','Ultrasound',120)")
-        For Each type In {"Haematology", "Immunology", "Clinical Pathology", "Endocrinology", "Histology", "Microbiology", "Ultrasound"}
-            If Not connection_module.testranges.Tables.Contains(type) Then connection_module.testranges.Tables.Add(type)
-            m.create_test_template(type, type)
-        Next
-    End Sub
-
     ''' <summary>Opens the consultation from the doctor's screen ("Consultation") and hands it to onOpen.</summary>
     Private Shared Function Consult(m As main_form, onOpen As Action(Of consultation)) As String
         Return WithDialog(Sub() m.ITalk_Button_22.PerformClick(), "consultation", Sub(f) onOpen(CType(f, consultation)))
@@ -213,7 +198,6 @@ Public Class ClinicTests
     Public Sub R14_SavesHistoryAndExaminationThenRoutesTheVisit()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim text = Consult(m, Sub(c)
                                   c.ComboBox1.Text = "Fever"
                                   c.NumericUpDown1.Value = 3
@@ -236,7 +220,7 @@ Public Class ClinicTests
         text = Consult(m, Sub(c)
                               shown = c.ComboBox1.Text & "|" & c.NumericUpDown1.Value & "|" & c.TextBox3.Text & "|" & c.RadioButton1.Checked & "|" & c.CheckBox1.Checked & c.CheckBox3.Checked & c.CheckBox2.Checked
                               c.TabControl1.SelectedTab = c.TabPage3
-                              c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked = True
+                              c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin").Checked = True
                               c.RadioButton13.Checked = True
                               c.ITalk_Button_213.PerformClick()
                           End Sub)
@@ -251,7 +235,6 @@ Public Class ClinicTests
     Public Sub R14_RoutingToLabOrPharmacyNeedsARequestFirst()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim text = Consult(m, Sub(c)
                                   c.ComboBox1.Text = "Fever"
                                   c.RadioButton13.Checked = True
@@ -268,10 +251,9 @@ Public Class ClinicTests
     Public Sub R15_RequestsLabTests()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage3
-                                        Dim haemoglobin = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single(Function(x) x.Text = "Haemoglobin")
+                                        Dim haemoglobin = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin")
                                         haemoglobin.Checked = True
                                         c.ITalk_TabControl2.SelectedTab = c.TabPage8
                                         c.ComboBox4.Text = "Widal Test"
@@ -282,7 +264,7 @@ Public Class ClinicTests
         ' Opened again, the consultation shows the requests: the test's button is down and both lists hold their test.
         Dim shown = ""
         Assert.Equal("", Consult(m, Sub(c)
-                                        shown = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked & "|" & String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(x) x.Text)) & "|" & String.Join(",", c.ListView2.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
+                                        shown = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin").Checked & "|" & String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(x) x.Text)) & "|" & String.Join(",", c.ListView2.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
                                     End Sub))
         Assert.Equal("True|Haemoglobin|Widal Test", shown)
         Assert.Equal(2L, Scalar("select count(*) from lab_request"))
@@ -292,11 +274,10 @@ Public Class ClinicTests
     Public Sub R15_ATestIsRequestedOnceAndABlankNameIsIgnored()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = 0
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage3
-                                        c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked = True
+                                        c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin").Checked = True
                                         c.ComboBox3.Text = "Haemoglobin"
                                         c.ITalk_Button_21.PerformClick()
                                         c.ComboBox3.Text = "  "
@@ -311,7 +292,6 @@ Public Class ClinicTests
     Public Sub R16_RecordsADiagnosisAndACondition()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage2
                                         c.ComboBox16.Text = "Malaria"
@@ -339,7 +319,6 @@ Public Class ClinicTests
     Public Sub R16_ADiagnosisIsStoredOncePerVisit()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = 0
         Consult(m, Sub(c)
                        c.TabControl1.SelectedTab = c.TabPage2
@@ -359,7 +338,6 @@ Public Class ClinicTests
     Public Sub R17_PrescribesATreatmentAndSendsTheVisitToThePharmacy()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim cleared = ""
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage4
@@ -392,7 +370,6 @@ Public Class ClinicTests
     Public Sub R17_ABlankDrugIsIgnored()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = -1
         Consult(m, Sub(c)
                        c.TabControl1.SelectedTab = c.TabPage4
@@ -408,7 +385,6 @@ Public Class ClinicTests
     Public Sub R18_RecordsAnAllergy()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Assert.Equal("", Consult(m, Sub(c)
                                         c.ITalk_TabControl1.SelectedTab = c.TabPage14
                                         c.ComboBox18.Text = "Penicillins"
@@ -439,7 +415,6 @@ Public Class ClinicTests
     Public Sub R18_AnAllergyIsStoredOncePerVisit()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = 0
         Consult(m, Sub(c)
                        c.ITalk_TabControl1.SelectedTab = c.TabPage14
