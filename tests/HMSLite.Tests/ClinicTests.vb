@@ -177,21 +177,16 @@ Public Class ClinicTests
         Assert.Equal("V0", m.ListView1.Items(0).SubItems(1).Text)
         Assert.Equal("Paracetamol", m.DataGridView2.Rows(0).Cells(1).Value)
         Assert.Equal("Haemoglobin|13.5", m.MetroGrid5.Rows(0).Cells(0).Value & "|" & m.MetroGrid5.Rows(0).Cells(1).Value)
-    End Sub
 
-    ''' <summary>
-    ''' One test per department in testranges, loaded into the catalogue main_form keeps for the
-    ''' consultation's test buttons (main_form loads it when first shown).
-    ''' </summary>
-    Private Shared Sub TestCatalogue(m As main_form)
-        Exec("delete from testranges")
-        Exec("insert into testranges (testname, ranges, type, amount) values ('Haemoglobin','12.0 - 17.5 g/dL','Haematology',20),('Widal Test','Titre < 1:80','Immunology',25)," &
-             "('Fasting Blood Sugar','3.9 - 5.5 mmol/L','Clinical Pathology',15),('TSH','0.4 - 4.0 mIU/L','Endocrinology',60),('Pap Smear','Negative','Histology',80)," &
-             "('Urine Culture','No growth','Microbiology',50),('Pelvic Ultrasound','Normal study','Ultrasound',120)")
-        For Each type In {"Haematology", "Immunology", "Clinical Pathology", "Endocrinology", "Histology", "Microbiology", "Ultrasound"}
-            If Not connection_module.testranges.Tables.Contains(type) Then connection_module.testranges.Tables.Add(type)
-            m.create_test_template(type, type)
-        Next
+        ' Then R2, whose visit has vitals but no history or lab rows: nothing of R1 stays.
+        Exec("insert into patient_vitals (visitid, pulse, temp, blood_sys, blood_dia, weight, height, bmi, dateadded, capturedby) values ('V2','80','36.5','110','70','60','165','22.0','01/07/2026','Nurse Ama')")
+        m.MetroTextBox3.Text = ""
+        Assert.Equal("", Messages(Sub() m.Button2.PerformClick()))
+        PickRow(m.MetroGrid3) ' the newest patient first
+        Assert.Equal("", Messages(Sub() Raise(m, "MetroGrid3_DoubleClick")))
+        Assert.Equal("V2|R2|Boateng Yaa", m.Label23.Text & "|" & m.Label24.Text & "|" & m.Label18.Text)
+        Assert.Equal("|", m.TextBox14.Text & "|" & m.TextBox3.Text)
+        Assert.Equal(0, m.MetroGrid5.Rows.Count)
     End Sub
 
     ''' <summary>Opens the consultation from the doctor's screen ("Consultation") and hands it to onOpen.</summary>
@@ -203,7 +198,6 @@ Public Class ClinicTests
     Public Sub R14_SavesHistoryAndExaminationThenRoutesTheVisit()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim text = Consult(m, Sub(c)
                                   c.ComboBox1.Text = "Fever"
                                   c.NumericUpDown1.Value = 3
@@ -226,7 +220,7 @@ Public Class ClinicTests
         text = Consult(m, Sub(c)
                               shown = c.ComboBox1.Text & "|" & c.NumericUpDown1.Value & "|" & c.TextBox3.Text & "|" & c.RadioButton1.Checked & "|" & c.CheckBox1.Checked & c.CheckBox3.Checked & c.CheckBox2.Checked
                               c.TabControl1.SelectedTab = c.TabPage3
-                              c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked = True
+                              c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin").Checked = True
                               c.RadioButton13.Checked = True
                               c.ITalk_Button_213.PerformClick()
                           End Sub)
@@ -241,7 +235,6 @@ Public Class ClinicTests
     Public Sub R14_RoutingToLabOrPharmacyNeedsARequestFirst()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim text = Consult(m, Sub(c)
                                   c.ComboBox1.Text = "Fever"
                                   c.RadioButton13.Checked = True
@@ -258,10 +251,9 @@ Public Class ClinicTests
     Public Sub R15_RequestsLabTests()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage3
-                                        Dim haemoglobin = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single(Function(x) x.Text = "Haemoglobin")
+                                        Dim haemoglobin = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin")
                                         haemoglobin.Checked = True
                                         c.ITalk_TabControl2.SelectedTab = c.TabPage8
                                         c.ComboBox4.Text = "Widal Test"
@@ -272,7 +264,7 @@ Public Class ClinicTests
         ' Opened again, the consultation shows the requests: the test's button is down and both lists hold their test.
         Dim shown = ""
         Assert.Equal("", Consult(m, Sub(c)
-                                        shown = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked & "|" & String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(x) x.Text)) & "|" & String.Join(",", c.ListView2.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
+                                        shown = c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin").Checked & "|" & String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(x) x.Text)) & "|" & String.Join(",", c.ListView2.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))
                                     End Sub))
         Assert.Equal("True|Haemoglobin|Widal Test", shown)
         Assert.Equal(2L, Scalar("select count(*) from lab_request"))
@@ -282,11 +274,10 @@ Public Class ClinicTests
     Public Sub R15_ATestIsRequestedOnceAndABlankNameIsIgnored()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = 0
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage3
-                                        c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).Single().Checked = True
+                                        c.FlowLayoutPanel1.Controls.Cast(Of CheckBox).First(Function(x) x.Text = "Haemoglobin").Checked = True
                                         c.ComboBox3.Text = "Haemoglobin"
                                         c.ITalk_Button_21.PerformClick()
                                         c.ComboBox3.Text = "  "
@@ -301,7 +292,6 @@ Public Class ClinicTests
     Public Sub R16_RecordsADiagnosisAndACondition()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage2
                                         c.ComboBox16.Text = "Malaria"
@@ -329,7 +319,6 @@ Public Class ClinicTests
     Public Sub R16_ADiagnosisIsStoredOncePerVisit()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = 0
         Consult(m, Sub(c)
                        c.TabControl1.SelectedTab = c.TabPage2
@@ -349,7 +338,6 @@ Public Class ClinicTests
     Public Sub R17_PrescribesATreatmentAndSendsTheVisitToThePharmacy()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim cleared = ""
         Assert.Equal("", Consult(m, Sub(c)
                                         c.TabControl1.SelectedTab = c.TabPage4
@@ -382,7 +370,6 @@ Public Class ClinicTests
     Public Sub R17_ABlankDrugIsIgnored()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = -1
         Consult(m, Sub(c)
                        c.TabControl1.SelectedTab = c.TabPage4
@@ -398,7 +385,6 @@ Public Class ClinicTests
     Public Sub R18_RecordsAnAllergy()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Assert.Equal("", Consult(m, Sub(c)
                                         c.ITalk_TabControl1.SelectedTab = c.TabPage14
                                         c.ComboBox18.Text = "Penicillins"
@@ -409,16 +395,26 @@ Public Class ClinicTests
                                     End Sub))
         Assert.Equal("R1|V1|Penicillins|Hives|Severe|Within an hour", Scalar("select concat_ws('|',reg_no,visitid,allergy,reaction,severity,comment) from allergy"))
 
-        ' The doctor's screen lists the patient's allergies.
-        Raise(m, "MetroGrid3_DoubleClick")
-        Assert.Equal("Penicillins|Hives|Severe", String.Join("|", {1, 2, 3}.Select(Function(i) m.DataGridView1.Rows(0).Cells(i).Value)))
+        ' A second allergy, saved with no severity chosen.
+        Assert.Equal("", Consult(m, Sub(c)
+                                        c.ITalk_TabControl1.SelectedTab = c.TabPage14
+                                        c.ComboBox18.Text = "Peanuts"
+                                        c.ComboBox19.Text = "Swelling"
+                                        c.ITalk_Button_211.PerformClick()
+                                    End Sub))
+
+        ' The doctor's screen and the consultation list the patient's allergies.
+        Assert.Equal("", Messages(Sub() Raise(m, "MetroGrid3_DoubleClick")))
+        Assert.Equal("Penicillins|Hives|Severe,Peanuts|Swelling|", String.Join(",", m.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("|", {1, 2, 3}.Select(Function(i) r.Cells(i).Value)))))
+        Dim listed = ""
+        Assert.Equal("", Consult(m, Sub(c) listed = String.Join(",", c.ListView11.Items.Cast(Of ListViewItem).Select(Function(x) x.Text))))
+        Assert.Equal("Penicillins,Peanuts", listed)
     End Sub
 
     <Fact>
     Public Sub R18_AnAllergyIsStoredOncePerVisit()
         SeedAwaiting()
         Dim m = OpenSummary()
-        TestCatalogue(m)
         Dim listed = 0
         Consult(m, Sub(c)
                        c.ITalk_TabControl1.SelectedTab = c.TabPage14
