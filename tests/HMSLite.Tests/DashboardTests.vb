@@ -59,6 +59,15 @@ Public Class DashboardTests
             Assert.Equal(1, f.MetroTile6.TileCount) ' birthday today
             Assert.Equal("1", f.ToolStripStatusLabel2.Text)
             Assert.Equal("1", f.ToolStripStatusLabel4.Text)
+
+            ' On a 1366x768 screen init makes the panel 768 - 38 high; the status labels that open
+            ' their quick views must still be the topmost control where they are drawn.
+            f.Height = 768 - 38
+            PumpUntil(Function() False, 200)
+            For Each label In {f.ToolStripStatusLabel1, f.ToolStripStatusLabel3}
+                Dim centre = f.StatusStrip1.Location + New Size(label.Bounds.X + label.Width \ 2, label.Bounds.Y + label.Height \ 2)
+                Assert.Same(f.StatusStrip1, f.GetChildAtPoint(centre))
+            Next
         Finally
             f.Close()
         End Try
