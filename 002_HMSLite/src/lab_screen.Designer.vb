@@ -511,6 +511,8 @@ Partial Class lab_screen
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Text = "Only on date:"
         Me.CheckBox1.TabIndex = 1
+        Me.DateTimePicker1.CustomFormat = "dddd, MMMM dd, yyyy"
+        Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(540, 10)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(240, 22)

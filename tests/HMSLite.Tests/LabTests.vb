@@ -7,8 +7,9 @@ Imports HMS_Lite
 ''' </summary>
 Public Class LabTests
 
-    ' The lab stores dates as its pickers show them (long dates).
-    Private Shared ReadOnly Today As String = Date.Today.ToLongDateString()
+    ' The lab stores dates as its pickers show them (long dates, two-digit day).
+    Private Const LabDate As String = "dddd, MMMM dd, yyyy"
+    Private Shared ReadOnly Today As String = Date.Today.ToString(LabDate)
 
     ''' <summary>
     ''' Clears the lab tables and adds the records, each (recordid, clientid, name, surname, testcat,
@@ -108,17 +109,22 @@ Public Class LabTests
     Public Sub L2_SearchByNameOrRecordIdAndDate()
         SeedRecords({"LABS-2001", "C1", "Kofi", "Mensah", "Haematology", "Pending", 10},
                     {"LABS-2002", "C2", "Kwame", "Mensah", "Haematology", "Completed", 20, Date.Today.AddDays(-2).ToLongDateString()},
-                    {"LABS-2003", "C3", "Ama", "Owusu", "Immunology", "Pending", 30})
+                    {"LABS-2003", "C3", "Ama", "Owusu", "Immunology", "Pending", 30},
+                    {"LABS-2004", "C4", "Kojo", "Mensah", "Histology", "Pending", 40, New Date(2024, 3, 5).ToString(LabDate)})
         Lab(Sub(ls)
                 ls.MetroTextBox2.Text = "mensah"
                 Raise(ls, "MetroTextBox2_KeyDown", New KeyEventArgs(Keys.Enter))
-                Assert.Equal({"LABS-2002", "LABS-2001"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
-                Assert.Equal("2/1/1/0", Counters(ls))
+                Assert.Equal({"LABS-2004", "LABS-2002", "LABS-2001"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
+                Assert.Equal("3/2/1/0", Counters(ls))
 
                 ls.CheckBox1.Checked = True
                 ls.DateTimePicker1.Value = Date.Today
                 Raise(ls, "MetroTextBox2_KeyDown", New KeyEventArgs(Keys.Enter))
                 Assert.Equal({"LABS-2001"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
+                ' A record of day 1 to 9 of a month is found on its date too.
+                ls.DateTimePicker1.Value = New Date(2024, 3, 5)
+                Raise(ls, "MetroTextBox2_KeyDown", New KeyEventArgs(Keys.Enter))
+                Assert.Equal({"LABS-2004"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
 
                 ls.CheckBox1.Checked = False
                 ls.MetroTextBox2.Text = "LABS-2003"
