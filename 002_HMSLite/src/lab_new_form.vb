@@ -773,7 +773,7 @@ Public Class lab_new_form
                 ' patient_reg holds dob as text in MM/dd/yyyy. Any other form leaves
                 ' DateTimePicker2 unchanged.
                 If DateTime.TryParseExact(dr.Item("dob"), "MM/dd/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then
-                    DateTimePicker2.Text = d
+                    DateTimePicker2.Value = d
                 Else
                 End If
                 TextBox4.Text = dr("tel")
@@ -789,8 +789,9 @@ Public Class lab_new_form
             End If
             dr.NextResult()
             ' The newest visit that has not ended supplies the record ID. Without one, a fresh
-            ' LABS- record ID is generated.
-            If dr.Read Then
+            ' LABS- record ID is generated. An update keeps the record ID it opened.
+            If Button2.Text = "Update Record" Then
+            ElseIf dr.Read Then
                 TextBox1.Text = dr("visitid")
             Else
                 genereateidonlyrecord()

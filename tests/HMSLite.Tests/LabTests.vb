@@ -133,9 +133,22 @@ Public Class LabTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Kofi Mensah registered as regNo (insured, born 03/04/1990), with an ended visit and the open
+    ''' visit "V-" & regNo.
+    ''' </summary>
+    Private Shared Sub SeedRegisteredPatient(regNo As String)
+        Exec("delete from visit_details")
+        Exec("delete from patient_reg")
+        Exec("insert into patient_reg (reg_no, surname, othernames, gender, age, dob, tel, email, payeetype, payeeinfo2) " &
+             "values (@p0,'Mensah','Kofi','Male',34,'03/04/1990','0241111111','kofi@reg.test','Insurance','NHIS-3')", regNo)
+        Exec("insert into visit_details (visitid, reg_no, statuss) values (@p1,@p0,'visit ended'),(@p2,@p0,'awaiting labs')", regNo, "V-" & regNo & "-OLD", "V-" & regNo)
+    End Sub
+
     <Fact>
     Public Sub L3_NewRecordPrefilledFromTheClientsLastRecord()
         SeedRecords({"LABS-3000", "Mensah Kofi_REG-3", "Kofi", "Mensah", "Haematology", "Completed", 10})
+        SeedRegisteredPatient("REG-3")
         Dim id As String = ""
         Dim text As String = ""
         Dim shown = Lab(Sub(ls)
@@ -147,6 +160,13 @@ Public Class LabTests
                         id = nf.TextBox1.Text
                         Assert.Matches("^LABS-\d{4}$", id)
                         Assert.Equal(id & "-DIAG", nf.ComboBox6.Text)
+
+                        ' Picking the registered patient fills their details; their open visit is the record id.
+                        nf.ComboBox6.SelectedItem = "Mensah Kofi_REG-3"
+                        Assert.Equal("Kofi|Mensah|Male|34|0241111111|kofi@reg.test|Insured|NHIS-3",
+                                     String.Join("|", nf.ComboBox4.Text, nf.ComboBox5.Text, nf.ComboBox1.Text, nf.Label16.Text, nf.TextBox4.Text, nf.TextBox5.Text, nf.ComboBox3.Text, nf.TextBox3.Text))
+                        Assert.Equal(New Date(1990, 3, 4), nf.DateTimePicker2.Value)
+                        Assert.Equal("V-REG-3", nf.TextBox1.Text)
 
                         ' Enter on the names fills the rest from this client's last record.
                         nf.ComboBox4.Text = "Kofi"
@@ -167,17 +187,18 @@ Public Class LabTests
                         nf.NumericUpDown1.Value = 45
                         nf.Button2.PerformClick()
                     End Sub)
-                Assert.NotNull(Row(ls, id))
+                Assert.NotNull(Row(ls, "V-REG-3"))
                 Assert.Equal("2/1/1/0", Counters(ls))
             End Sub)
         Assert.Equal("Sucess", Said(text, shown))
-        Assert.Equal("Kofi|Mensah|Male|Haematology,Histology|Pending|Mensah Kofi_REG-3|45.00|Ridge Clinic",
-                     Scalar("select concat_ws('|',namee,surname,sex,testcat,check2,clientid,amountpaid,referralfac) from lab_client where recordid=@p0", id))
+        Assert.Equal("Kofi|Mensah|Male|Haematology,Histology|Pending|Mensah Kofi_REG-3|45.00|Ridge Clinic|0240000000",
+                     Scalar("select concat_ws('|',namee,surname,sex,testcat,check2,clientid,amountpaid,referralfac,sms) from lab_client where recordid='V-REG-3'"))
     End Sub
 
     <Fact>
     Public Sub L3_UpdateClientDetailsAndOpenANewRecordForTheClient()
         SeedRecords({"LABS-3101", "Mensah Kofi_REG-31", "Kofi", "Mensah", "Haematology", "Completed", 10})
+        SeedRegisteredPatient("REG-31")
         Dim text, text2 As String
         Dim shown = Lab(Sub(ls)
                 RightClick(ls, "LABS-3101")
@@ -186,6 +207,7 @@ Public Class LabTests
                         Dim nf = CType(f, lab_new_form)
                         Assert.True(PumpUntil(Function() nf.ComboBox4.Text = "Kofi", 5000), "record did not load")
                         Assert.Equal("Update Record", nf.Button2.Text)
+                        ' The client is registered with an open visit; the update keeps the record it opened.
                         Assert.Equal("LABS-3101", nf.TextBox1.Text)
                         Assert.Equal("Haematology", nf.ListView1.Items(0).Text)
                         nf.ComboBox5.Text = "Mensah-Bonsu"
