@@ -412,7 +412,7 @@ Public Class LabTests
                 Assert.Equal("V-9", ls.MetroGrid3.Rows(0).Cells(2).Value)
 
                 ' A right-click on the request opens its menu; Enter Results opens requested_test.
-                Raise(ls, "MetroGrid3_CellMouseUp", New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
+                GetType(DataGridView).GetMethod("OnCellMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ls.MetroGrid3, New Object() {New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))})
                 Assert.True(PumpUntil(Function() ls.requestedStrip2.Visible, 3000), "request menu did not open")
                 ls.requestedStrip2.Close()
                 text = WithDialog(Sub() ls.EnterResultsToolStripMenuItem.PerformClick(), "requested_test",
@@ -447,7 +447,7 @@ Public Class LabTests
                 ls.ClinicalsToolStripMenuItem.PerformClick()
                 ls.Button2.PerformClick()
                 Assert.Equal(0, ls.MetroGrid3.Rows.Count)
-                text = Messages(Sub() Raise(ls, "MetroGrid3_DoubleClick"))
+                text = Messages(Sub() GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ls.MetroGrid3, New Object() {EventArgs.Empty}))
                 text2 = Messages(Sub() ls.MarkAsDoneToolStripMenuItem.PerformClick())
             End Sub)
         Assert.Equal("Select a record first" & vbLf & "Select a record first", Said(text, text2, shown))

@@ -14,7 +14,7 @@ Public Class NoticeTests
 
     ''' <summary>A fresh folder for the SMS stand-in; returns the file it writes.</summary>
     Private Shared Function FreshSmsFile() As String
-        Dim dir = Path.Combine(Path.GetTempPath(), "h16-notice-sms-" & Guid.NewGuid().ToString("N"))
+        Dim dir = Path.Combine(Path.GetTempPath(), "sent-sms-" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("HMS_SMS_DIR", dir)
         Return Path.Combine(dir, "sms.txt")
     End Function
@@ -72,7 +72,7 @@ Public Class NoticeTests
         WithCredentials("KEY-1", "LABCLINIC", "", "",
                         Sub() text = OnLabScreen(Sub(ls)
                                                      SelectClient(ls, "Kofi Mensah")
-                                                     Raise(ls, "SMSToolStripMenuItem_Click")
+                                                     ls.SMSToolStripMenuItem.PerformClick()
                                                  End Sub))
         Assert.Equal("Done", text)
         Dim line = File.ReadAllLines(sms).Single().Split(ControlChars.Tab)
@@ -84,7 +84,7 @@ Public Class NoticeTests
     <Fact>
     Public Sub L7_EmailNoticeReachesTheMailServerWithTheClientsAddressAndName()
         SeedLabClients()
-        Dim folder = Path.Combine(Path.GetTempPath(), "h16-notice-mail-" & Guid.NewGuid().ToString("N"))
+        Dim folder = Path.Combine(Path.GetTempPath(), "sent-mail-" & Guid.NewGuid().ToString("N"))
         Dim smtp = CType(Configuration.ConfigurationManager.GetSection("system.net/mailSettings/smtp"), Net.Configuration.SmtpSection)
         Dim receiver = SmtpReceiver.Start(smtp.Network.Port, folder)
         Dim text = ""
@@ -92,7 +92,7 @@ Public Class NoticeTests
             WithCredentials("", "", "lab@clinic.test", "secret",
                             Sub() text = OnLabScreen(Sub(ls)
                                                          SelectClient(ls, "Kofi Mensah")
-                                                         Raise(ls, "EMAILToolStripMenuItem_Click")
+                                                         ls.EMAILToolStripMenuItem.PerformClick()
                                                      End Sub))
         Finally
             receiver.Stop()
@@ -113,9 +113,9 @@ Public Class NoticeTests
                                    For Each i As ListViewItem In ls.ListView1.Items
                                        i.Selected = False
                                    Next
-                                   Raise(ls, "SMSToolStripMenuItem_Click")
+                                   ls.SMSToolStripMenuItem.PerformClick()
                                    SelectClient(ls, "Ama Owusu")
-                                   Raise(ls, "SMSToolStripMenuItem_Click")
+                                   ls.SMSToolStripMenuItem.PerformClick()
                                End Sub)
         Assert.Equal("Select a record first" & vbLf & "This client has no SMS number", text)
         Assert.False(File.Exists(sms))
