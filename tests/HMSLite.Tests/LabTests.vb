@@ -65,6 +65,11 @@ Public Class LabTests
         PumpUntil(Function() False, 100)
     End Sub
 
+    ''' <summary>Raises the control's own DoubleClick, as a double-click on it does.</summary>
+    Private Shared Sub DoubleClick(c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
     Private Shared Sub RightClick(ls As lab_screen, recordid As String)
         RightClick(ls.ListView1, Row(ls, recordid), ls.ContextMenuStrip1)
     End Sub
@@ -161,8 +166,15 @@ Public Class LabTests
                         Assert.Matches("^LABS-\d{4}$", id)
                         Assert.Equal(id & "-DIAG", nf.ComboBox6.Text)
 
-                        ' Picking the registered patient fills their details; their open visit is the record id.
-                        nf.ComboBox6.SelectedItem = "Mensah Kofi_REG-3"
+                        ' Picking the registered patient in the search fills their details; their open visit is the record id.
+                        WithDialog(Sub() nf.Button6.PerformClick(), "search_customer",
+                            Sub(s)
+                                Dim sc = CType(s, search_customer)
+                                sc.MetroGrid1gate.ClearSelection()
+                                sc.MetroGrid1gate.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "REG-3").Selected = True
+                                DoubleClick(sc.MetroGrid1gate)
+                            End Sub)
+                        Assert.Equal("Mensah Kofi_REG-3", nf.ComboBox6.Text)
                         Assert.Equal("Kofi|Mensah|Male|34|0241111111|kofi@reg.test|Insured|NHIS-3",
                                      String.Join("|", nf.ComboBox4.Text, nf.ComboBox5.Text, nf.ComboBox1.Text, nf.Label16.Text, nf.TextBox4.Text, nf.TextBox5.Text, nf.ComboBox3.Text, nf.TextBox3.Text))
                         Assert.Equal(New Date(1990, 3, 4), nf.DateTimePicker2.Value)
@@ -447,7 +459,7 @@ Public Class LabTests
                 ls.ClinicalsToolStripMenuItem.PerformClick()
                 ls.Button2.PerformClick()
                 Assert.Equal(0, ls.MetroGrid3.Rows.Count)
-                text = Messages(Sub() GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ls.MetroGrid3, New Object() {EventArgs.Empty}))
+                text = Messages(Sub() DoubleClick(ls.MetroGrid3))
                 text2 = Messages(Sub() ls.MarkAsDoneToolStripMenuItem.PerformClick())
             End Sub)
         Assert.Equal("Select a record first" & vbLf & "Select a record first", Said(text, text2, shown))
