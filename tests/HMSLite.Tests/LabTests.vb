@@ -7,8 +7,9 @@ Imports HMS_Lite
 ''' </summary>
 Public Class LabTests
 
-    ' The lab stores dates as its pickers show them (long dates).
-    Private Shared ReadOnly Today As String = Date.Today.ToLongDateString()
+    ' The lab stores dates as its pickers show them (long dates, two-digit day).
+    Private Const LabDate As String = "dddd, MMMM dd, yyyy"
+    Private Shared ReadOnly Today As String = Date.Today.ToString(LabDate)
 
     ''' <summary>
     ''' Clears the lab tables and adds the records, each (recordid, clientid, name, surname, testcat,
@@ -64,6 +65,11 @@ Public Class LabTests
         PumpUntil(Function() False, 100)
     End Sub
 
+    ''' <summary>Raises the control's own DoubleClick, as a double-click on it does.</summary>
+    Private Shared Sub DoubleClick(c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
     Private Shared Sub RightClick(ls As lab_screen, recordid As String)
         RightClick(ls.ListView1, Row(ls, recordid), ls.ContextMenuStrip1)
     End Sub
@@ -108,17 +114,22 @@ Public Class LabTests
     Public Sub L2_SearchByNameOrRecordIdAndDate()
         SeedRecords({"LABS-2001", "C1", "Kofi", "Mensah", "Haematology", "Pending", 10},
                     {"LABS-2002", "C2", "Kwame", "Mensah", "Haematology", "Completed", 20, Date.Today.AddDays(-2).ToLongDateString()},
-                    {"LABS-2003", "C3", "Ama", "Owusu", "Immunology", "Pending", 30})
+                    {"LABS-2003", "C3", "Ama", "Owusu", "Immunology", "Pending", 30},
+                    {"LABS-2004", "C4", "Kojo", "Mensah", "Histology", "Pending", 40, New Date(2024, 3, 5).ToString(LabDate)})
         Lab(Sub(ls)
                 ls.MetroTextBox2.Text = "mensah"
                 Raise(ls, "MetroTextBox2_KeyDown", New KeyEventArgs(Keys.Enter))
-                Assert.Equal({"LABS-2002", "LABS-2001"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
-                Assert.Equal("2/1/1/0", Counters(ls))
+                Assert.Equal({"LABS-2004", "LABS-2002", "LABS-2001"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
+                Assert.Equal("3/2/1/0", Counters(ls))
 
                 ls.CheckBox1.Checked = True
                 ls.DateTimePicker1.Value = Date.Today
                 Raise(ls, "MetroTextBox2_KeyDown", New KeyEventArgs(Keys.Enter))
                 Assert.Equal({"LABS-2001"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
+                ' A record of day 1 to 9 of a month is found on its date too.
+                ls.DateTimePicker1.Value = New Date(2024, 3, 5)
+                Raise(ls, "MetroTextBox2_KeyDown", New KeyEventArgs(Keys.Enter))
+                Assert.Equal({"LABS-2004"}, ls.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
 
                 ls.CheckBox1.Checked = False
                 ls.MetroTextBox2.Text = "LABS-2003"
@@ -127,9 +138,22 @@ Public Class LabTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Kofi Mensah registered as regNo (insured, born 03/04/1990), with an ended visit and the open
+    ''' visit "V-" & regNo.
+    ''' </summary>
+    Private Shared Sub SeedRegisteredPatient(regNo As String)
+        Exec("delete from visit_details")
+        Exec("delete from patient_reg")
+        Exec("insert into patient_reg (reg_no, surname, othernames, gender, age, dob, tel, email, payeetype, payeeinfo2) " &
+             "values (@p0,'Mensah','Kofi','Male',34,'03/04/1990','0241111111','kofi@reg.test','Insurance','NHIS-3')", regNo)
+        Exec("insert into visit_details (visitid, reg_no, statuss) values (@p1,@p0,'visit ended'),(@p2,@p0,'awaiting labs')", regNo, "V-" & regNo & "-OLD", "V-" & regNo)
+    End Sub
+
     <Fact>
     Public Sub L3_NewRecordPrefilledFromTheClientsLastRecord()
         SeedRecords({"LABS-3000", "Mensah Kofi_REG-3", "Kofi", "Mensah", "Haematology", "Completed", 10})
+        SeedRegisteredPatient("REG-3")
         Dim id As String = ""
         Dim text As String = ""
         Dim shown = Lab(Sub(ls)
@@ -141,6 +165,20 @@ Public Class LabTests
                         id = nf.TextBox1.Text
                         Assert.Matches("^LABS-\d{4}$", id)
                         Assert.Equal(id & "-DIAG", nf.ComboBox6.Text)
+
+                        ' Picking the registered patient in the search fills their details; their open visit is the record id.
+                        WithDialog(Sub() nf.Button6.PerformClick(), "search_customer",
+                            Sub(s)
+                                Dim sc = CType(s, search_customer)
+                                sc.MetroGrid1gate.ClearSelection()
+                                sc.MetroGrid1gate.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "REG-3").Selected = True
+                                DoubleClick(sc.MetroGrid1gate)
+                            End Sub)
+                        Assert.Equal("Mensah Kofi_REG-3", nf.ComboBox6.Text)
+                        Assert.Equal("Kofi|Mensah|Male|34|0241111111|kofi@reg.test|Insured|NHIS-3",
+                                     String.Join("|", nf.ComboBox4.Text, nf.ComboBox5.Text, nf.ComboBox1.Text, nf.Label16.Text, nf.TextBox4.Text, nf.TextBox5.Text, nf.ComboBox3.Text, nf.TextBox3.Text))
+                        Assert.Equal(New Date(1990, 3, 4), nf.DateTimePicker2.Value)
+                        Assert.Equal("V-REG-3", nf.TextBox1.Text)
 
                         ' Enter on the names fills the rest from this client's last record.
                         nf.ComboBox4.Text = "Kofi"
@@ -161,17 +199,18 @@ Public Class LabTests
                         nf.NumericUpDown1.Value = 45
                         nf.Button2.PerformClick()
                     End Sub)
-                Assert.NotNull(Row(ls, id))
+                Assert.NotNull(Row(ls, "V-REG-3"))
                 Assert.Equal("2/1/1/0", Counters(ls))
             End Sub)
         Assert.Equal("Sucess", Said(text, shown))
-        Assert.Equal("Kofi|Mensah|Male|Haematology,Histology|Pending|Mensah Kofi_REG-3|45.00|Ridge Clinic",
-                     Scalar("select concat_ws('|',namee,surname,sex,testcat,check2,clientid,amountpaid,referralfac) from lab_client where recordid=@p0", id))
+        Assert.Equal("Kofi|Mensah|Male|Haematology,Histology|Pending|Mensah Kofi_REG-3|45.00|Ridge Clinic|0240000000",
+                     Scalar("select concat_ws('|',namee,surname,sex,testcat,check2,clientid,amountpaid,referralfac,sms) from lab_client where recordid='V-REG-3'"))
     End Sub
 
     <Fact>
     Public Sub L3_UpdateClientDetailsAndOpenANewRecordForTheClient()
         SeedRecords({"LABS-3101", "Mensah Kofi_REG-31", "Kofi", "Mensah", "Haematology", "Completed", 10})
+        SeedRegisteredPatient("REG-31")
         Dim text, text2 As String
         Dim shown = Lab(Sub(ls)
                 RightClick(ls, "LABS-3101")
@@ -180,6 +219,7 @@ Public Class LabTests
                         Dim nf = CType(f, lab_new_form)
                         Assert.True(PumpUntil(Function() nf.ComboBox4.Text = "Kofi", 5000), "record did not load")
                         Assert.Equal("Update Record", nf.Button2.Text)
+                        ' The client is registered with an open visit; the update keeps the record it opened.
                         Assert.Equal("LABS-3101", nf.TextBox1.Text)
                         Assert.Equal("Haematology", nf.ListView1.Items(0).Text)
                         nf.ComboBox5.Text = "Mensah-Bonsu"
@@ -384,7 +424,7 @@ Public Class LabTests
                 Assert.Equal("V-9", ls.MetroGrid3.Rows(0).Cells(2).Value)
 
                 ' A right-click on the request opens its menu; Enter Results opens requested_test.
-                Raise(ls, "MetroGrid3_CellMouseUp", New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
+                GetType(DataGridView).GetMethod("OnCellMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ls.MetroGrid3, New Object() {New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))})
                 Assert.True(PumpUntil(Function() ls.requestedStrip2.Visible, 3000), "request menu did not open")
                 ls.requestedStrip2.Close()
                 text = WithDialog(Sub() ls.EnterResultsToolStripMenuItem.PerformClick(), "requested_test",
@@ -419,7 +459,7 @@ Public Class LabTests
                 ls.ClinicalsToolStripMenuItem.PerformClick()
                 ls.Button2.PerformClick()
                 Assert.Equal(0, ls.MetroGrid3.Rows.Count)
-                text = Messages(Sub() Raise(ls, "MetroGrid3_DoubleClick"))
+                text = Messages(Sub() DoubleClick(ls.MetroGrid3))
                 text2 = Messages(Sub() ls.MarkAsDoneToolStripMenuItem.PerformClick())
             End Sub)
         Assert.Equal("Select a record first" & vbLf & "Select a record first", Said(text, text2, shown))
