@@ -572,7 +572,7 @@ Public Class lab_new_form
             ' An empty or unparsable DOB leaves DateTimePicker2 and the computed age as they were.
             If String.IsNullOrWhiteSpace(param11) Then
             Else
-                DateTimePicker2.Text = param11
+                DateTimePicker2.Value = param11
             End If
         Catch ex As Exception
 

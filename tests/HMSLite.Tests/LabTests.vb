@@ -247,6 +247,25 @@ Public Class LabTests
     End Sub
 
     <Fact>
+    Public Sub L3_UpdateKeepsAnUnregisteredClientsDateOfBirth()
+        SeedRecords({"LABS-3201", "LABS-3201-DIAG", "Ama", "Owusu", "Haematology", "Pending", 10})
+        Exec("update lab_client set dob='1985-07-20 00:00:00' where recordid='LABS-3201'")
+        Dim text As String = ""
+        Dim shown = Lab(Sub(ls)
+                RightClick(ls, "LABS-3201")
+                text = WithDialog(Sub() ls.UpdateClientDetailsToolStripMenuItem.PerformClick(), "lab_new_form",
+                    Sub(f)
+                        Dim nf = CType(f, lab_new_form)
+                        Assert.True(PumpUntil(Function() nf.ComboBox4.Text = "Ama", 5000), "record did not load")
+                        Assert.Equal(New Date(1985, 7, 20), nf.DateTimePicker2.Value)
+                        nf.Button2.PerformClick()
+                    End Sub)
+            End Sub)
+        Assert.Equal("Update Sucessful", Said(text, shown))
+        Assert.StartsWith("1985-07-20", CStr(Scalar("select dob from lab_client where recordid='LABS-3201'")))
+    End Sub
+
+    <Fact>
     Public Sub L3_NewRecordRefusesAnAmountForTheInsuredAndSkipsBlankOrRepeatedTests()
         SeedRecords()
         Dim text As String = ""
