@@ -110,7 +110,7 @@ Partial Public Class add_item
         If e.Error IsNot Nothing Then
             MsgBox(e.Error.Message, MsgBoxStyle.Exclamation, "")
         End If
-        RemoveListViewDuplicates(New ListView.ListViewItemCollection(ListView1), 1)
+        RemoveListViewDuplicates(ListView1.Items, 1)
         calculateprofit()
     End Sub
 

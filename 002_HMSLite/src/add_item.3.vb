@@ -262,7 +262,7 @@ Partial Public Class add_item
         If (currentListViewItem.Index Mod 3 = 0) Then
             currentListViewItem.BackColor = Color.AliceBlue
         End If
-        listViewList = New ListView.ListViewItemCollection(ListView1)
+        listViewList = ListView1.Items
         newListViewList = RemoveListViewDuplicates(listViewList, 1)
         ' Unchecking fires MetroCheckBox1_CheckedChanged, which also clears ComboBox1.
         If MetroCheckBox1.Checked = True Then

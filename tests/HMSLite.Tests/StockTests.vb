@@ -5,7 +5,7 @@ Imports HMS_Lite
 ''' <summary>002, P1-P17: pharmacy stock, from the PHARMACY sign-in (pharmacy_main and the forms it opens).</summary>
 Public Class StockTests
 
-    Private Shared ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "h12-stocktests")
+    Private Shared ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "StockWorkbooks")
 
     Shared Sub New()
         Directory.CreateDirectory(Work)
@@ -282,13 +282,19 @@ Public Class StockTests
                                    a.NumericUpDown4.Value = 5
                                    a.NumericUpDown6.Value = 6
                                    Dialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
-                                   ' A third line, taken out again from the cart's menu.
+                                   ' A third line put in twice: the repeat turns salmon and is listed as a duplicate;
+                                   ' both are taken out again from the cart's menu.
                                    Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
-                                   Assert.Equal(3, a.ListView1.Items.Count)
-                                   RightClick(a.ListView1, Row(a.ListView1, "X9"))
-                                   Assert.True(a.ContextMenuStrip1.Visible)
-                                   a.RemoveToolStripMenuItem.PerformClick()
-                                   a.ContextMenuStrip1.Close()
+                                   Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
+                                   Assert.Equal(4, a.ListView1.Items.Count)
+                                   Assert.Equal(Color.LightSalmon, a.ListView1.Items(3).BackColor)
+                                   Assert.Equal("X9", a.ListView2.Items.Cast(Of ListViewItem).Single().SubItems(1).Text)
+                                   For Each repeat In {1, 2}
+                                       RightClick(a.ListView1, Row(a.ListView1, "X9"))
+                                       Assert.True(a.ContextMenuStrip1.Visible)
+                                       a.RemoveToolStripMenuItem.PerformClick()
+                                       a.ContextMenuStrip1.Close()
+                                   Next
                                    ' Edit: the first line's quantity becomes 12.
                                    RightClick(a.ListView1, Row(a.ListView1, "N1"))
                                    Dialog(Sub() a.EditToolStripMenuItem.PerformClick(), "receive_stock_edit",
@@ -351,16 +357,20 @@ Public Class StockTests
         File.WriteAllText(book, "[Sheet1]" & vbLf &
                           "Item No" & vbTab & "Product Name" & vbTab & "Generic Name" & vbTab & "Barcode" & vbTab & "UOM" & vbTab & "Qty" & vbTab & "Cost" & vbTab & "Price" & vbTab & "Exp" & vbTab & "Mini" & vbTab & "Maxi" & vbTab & "Reorder" & vbTab & "Category" & vbLf &
                           "I1" & vbTab & "Cipro 500" & vbTab & "ciprofloxacin" & vbTab & "555" & vbTab & "Tab" & vbTab & "30" & vbTab & "2.00" & vbTab & "3.50" & vbTab & "06/29" & vbTab & "2" & vbTab & "40" & vbTab & "8" & vbTab & "Antibiotics" & vbLf &
-                          "I2" & vbTab & "Zinc" & vbLf)
+                          "I2" & vbTab & "Zinc" & vbLf &
+                          "I1" & vbTab & "Cipro 500" & vbLf)
         AtReceiving(Sub(a)
                         WithFile(Sub() a.ITalk_Button_13.PerformClick(), book)
-                        Assert.True(PumpUntil(Function() Not a.BackgroundWorker1.IsBusy AndAlso a.ListView1.Items.Count = 2), "import did not finish")
+                        Assert.True(PumpUntil(Function() Not a.BackgroundWorker1.IsBusy AndAlso a.ListView1.Items.Count = 3), "import did not finish")
                         PumpUntil(Function() False, 300)
                         Dim cols = Function(i As Integer) a.ListView1.Items(i).SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Select(Function(s) s.Text).ToArray()
                         Assert.Equal({"I1", "Cipro 500", "ciprofloxacin", "555", "Tab", "30", "2.00", "3.50", "3.50", "06/29", "2", "40", "8", "No", "Antibiotics"}, cols(0))
                         ' Blank cells take the defaults.
                         Assert.Equal({"I2", "Zinc", "n/a", "n/a", "n/a", "0", "0", "0", "0", "n/a", "1", "5", "2", "No", "n/a"}, cols(1))
                         Assert.Equal("60", a.MetroTextBox3.Text.Replace(".00", ""))
+                        ' The repeated item code is flagged and listed.
+                        Assert.Equal(Color.LightSalmon, a.ListView1.Items(2).BackColor)
+                        Assert.Equal("I1", a.ListView2.Items.Cast(Of ListViewItem).Single().SubItems(1).Text)
                     End Sub)
     End Sub
 
