@@ -204,8 +204,8 @@ Partial Public Class pharmacy_main
     End Sub
 
     ''' <summary>
-    ''' Writes ITalk_Listview10 to a new workbook. Every item must have at least nine cells (text
-    ''' plus sub-items 1 to 8), or the indexing throws.
+    ''' Writes ITalk_Listview10 to a new workbook. Every item must have at least ten cells (text
+    ''' plus sub-items 1 to 9), or the indexing throws.
     ''' </summary>
     Sub excell()
 
@@ -215,7 +215,8 @@ Partial Public Class pharmacy_main
 
         Dim i As Integer
 
-        ' Excel is created from its COM class id instead of a compile-time New.
+        ' Excel is created from its Application class through Activator instead of a compile-time New;
+        ' the COM class id below is no longer used.
         Dim GUID As System.Guid = New System.Guid("00024500-0000-0000-C000-000000000046")
         Dim t As System.Type = GetType(Microsoft.Office.Interop.Excel.Application)
         Dim missing As Object = System.Reflection.Missing.Value
@@ -261,6 +262,7 @@ Partial Public Class pharmacy_main
             xlWorkSheet.Cells(i + 2, 7) = ITalk_Listview10.Items(i).SubItems(6).Text
             xlWorkSheet.Cells(i + 2, 8) = ITalk_Listview10.Items(i).SubItems(7).Text
             xlWorkSheet.Cells(i + 2, 9) = ITalk_Listview10.Items(i).SubItems(8).Text
+            xlWorkSheet.Cells(i + 2, 10) = ITalk_Listview10.Items(i).SubItems(9).Text
 
             DevExpress.XtraSplashScreen.SplashScreenManager.Default.SetWaitFormDescription("Inserting values")
         Next

@@ -386,7 +386,7 @@ Public Class SalesTests
         Sold("3001", "Panadol", 4, 2.5D)
         Sold("3002", "Panadol", 1, 2.5D, employee:="nurse")
         Sold("3003", "Panadol", 3, 2.5D, day:=Date.Today.AddDays(-40).ToLongDateString())
-        Dim file = Path.Combine(Path.GetTempPath(), "h13_daylist.xlsx")
+        Dim file = Path.Combine(Path.GetTempPath(), "DayList.xlsx")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         AtPharmacy(Sub(pm)
                        Raise(pm, "RadiologyToolStripMenuItem_Click") ' the Reports tile
@@ -427,7 +427,7 @@ Public Class SalesTests
                        Open(Sub() pm.ITalk_Button_25.PerformClick(), "DialogForm", Sub(f) SaveAs(f, file))
                    End Sub)
         Dim sheet = IO.File.ReadAllText(file)
-        Assert.Contains("3001" & vbTab & "Amoxil 500" & vbTab & "2", sheet)
+        Assert.Contains("3001" & vbTab & "Amoxil 500" & vbTab & "2" & vbTab & "Tab" & vbTab & vbTab & "5.00" & vbTab & "10.00" & vbTab & "admin" & vbTab & Today & vbTab & "Walk In", sheet)
         Assert.Contains("3001" & vbTab & "Panadol" & vbTab & "4", sheet)
         Assert.DoesNotContain("3002", sheet)
     End Sub
