@@ -345,10 +345,12 @@ CREATE TABLE IF NOT EXISTS fifo (
   dateadded VARCHAR(50) DEFAULT ''
 );
 
-CREATE TABLE IF NOT EXISTS customerlist (
-  id INT AUTO_INCREMENT PRIMARY KEY,
-  cusname VARCHAR(255) DEFAULT ''
-);
+-- The customers a sale can carry: the registered patients, named as the customer search shows
+-- them ("surname othernames"). Nothing writes customerlist, so it is a view (DISTINCT keeps it
+-- read-only: a DELETE on it cannot reach patient_reg); an older load made it a table, dropped first.
+DROP TABLE IF EXISTS customerlist;
+CREATE OR REPLACE VIEW customerlist AS
+  SELECT DISTINCT concat(surname,' ',othernames) AS cusname FROM patient_reg;
 
 -- discount, totalamount and amountpaid hold the bill's text-box text, repeated on every line.
 CREATE TABLE IF NOT EXISTS sales (

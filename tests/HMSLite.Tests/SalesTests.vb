@@ -9,7 +9,7 @@ Public Class SalesTests
 
     ''' <summary>Two products in stock, no sales, parked bills, journal or logs.</summary>
     Private Shared Sub Seed()
-        For Each t In {"inventory", "sales", "sales_autosaved", "journalposting", "userlogs", "customerlist"}
+        For Each t In {"inventory", "sales", "sales_autosaved", "journalposting", "userlogs"}
             Exec("delete from " & t)
         Next
         Exec("insert into inventory (itemcode, productname, genericname, productcategory, uom, qty, costprice, sellingprice, expiringdate, barcode, pinned) values " &
@@ -550,10 +550,12 @@ Public Class SalesTests
     <Fact>
     Public Sub P31_BillsByTellerOrCustomerAndStockSoldAgainstLeft()
         Seed()
-        Sold("5001", "Amoxil 500", 3, 5D, customer:="Kofi")
-        Sold("5001", "Panadol", 2, 2.5D, customer:="Kofi")
-        Sold("5002", "Panadol", 1, 2.5D, employee:="nurse", customer:="Ama")
-        Exec("insert into customerlist (cusname) values ('Ama'),('Kofi')")
+        ' Two registered patients; a sale carries the one picked as "Customer<bill>_<name>_<reg no>".
+        Exec("delete from patient_reg")
+        Exec("insert into patient_reg (reg_no, surname, othernames) values ('R1','Mensah','Kofi'),('R2','Owusu','Ama')")
+        Sold("5001", "Amoxil 500", 3, 5D, customer:="Customer5001_Mensah Kofi_R1")
+        Sold("5001", "Panadol", 2, 2.5D, customer:="Customer5001_Mensah Kofi_R1")
+        Sold("5002", "Panadol", 1, 2.5D, employee:="nurse", customer:="Customer5002_Owusu Ama_R2")
         AtPharmacy(Sub(pm)
                        Open(Sub() Raise(pm, "MetroTile8_Click"), "all_transaction",
                             Sub(f)
@@ -561,11 +563,11 @@ Public Class SalesTests
                                 Assert.Equal({"All", "admin", "nurse"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
                                 at.ComboBox12.Text = "nurse"
                                 at.ITalk_Button_133.PerformClick() ' Search, by teller
-                                Assert.Equal({"5002|GHC2.50|nurse|" & Today & "|Ama"}, Rows(at.ITalk_Listview2).ToArray())
+                                Assert.Equal({"5002|GHC2.50|nurse|" & Today & "|Customer5002_Owusu Ama_R2"}, Rows(at.ITalk_Listview2).ToArray())
 
                                 at.RadioButton1.Checked = True ' by customer
-                                Assert.Equal({"All", "Ama", "Kofi"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
-                                at.ComboBox12.Text = "Kofi"
+                                Assert.Equal({"All", "Mensah Kofi", "Owusu Ama"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                                at.ComboBox12.Text = "Mensah Kofi"
                                 at.ITalk_Button_133.PerformClick()
                                 Assert.Equal(1, at.ITalk_Listview2.Items.Count)
                                 Assert.Equal(20D, CDec(at.ITalk_Listview2.Items(0).SubItems(1).Text))
