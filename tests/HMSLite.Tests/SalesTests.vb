@@ -214,16 +214,13 @@ Public Class SalesTests
     Public Sub P18_QuantityAboveStockAndOutOfStockAreRefused()
         Seed()
         Receipts(False)
-        Exec("update inventory set qty=0 where productname='Panadol'")
         AtCounter(Sub(pm)
                       Assert.Equal("Quantity exceeds what is in stock", AddLine(pm, "Amoxil 500", 21))
                       Assert.Equal(0, pm.ITalk_Listview6.Items.Count)
                       AddLine(pm, "Amoxil 500", 2)
-                      ' A line already sold out elsewhere: the pay check names it.
-                      Dim line = pm.ITalk_Listview6.Items.Add("2")
-                      For Each v In {"Panadol", "1", "Tab", "2.50", "2.50", "1.00", ""}
-                          line.SubItems.Add(v)
-                      Next
+                      ' A line whose stock is then sold out elsewhere: the pay check names it.
+                      AddLine(pm, "Panadol", 1)
+                      Exec("update inventory set qty=0 where productname='Panadol'")
                       Assert.Equal("The following items are out of stock - Panadol", Messages(Sub() pm.ITalk_Button_22.PerformClick()))
                   End Sub)
         Assert.Equal(0, Count("select count(*) from sales"))
