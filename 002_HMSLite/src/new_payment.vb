@@ -852,19 +852,18 @@ Public Class new_payment
             hight1 = 0
             i = 0
             Try
-                For i = 0 To MetroGrid1.Rows.Count
+                For i = 0 To MetroGrid1.Columns.Count - 1
 
 
-                    hight1 = Math.Max(hight1, g.MeasureString(MetroGrid1.Rows(i).Cells(0).Value, PrintFont, x(i)).Height)
+                    hight1 = Math.Max(hight1, g.MeasureString(MetroGrid1.Rows(row).Cells(i).Value, PrintFont, x(i)).Height)
 
                     Dim cellRect As New RectangleF(columnWidths(i), writer, x(i), hight1)
                     If cellRect.Width > 0 Then
-                        g.DrawString(MetroGrid1.Rows(i).Cells(0).Value, PrintFont, greyBrush, cellRect)
+                        g.DrawString(MetroGrid1.Rows(row).Cells(i).Value, PrintFont, greyBrush, cellRect)
                     End If
 
 
                     x_coordinate = x_coordinate + x(i) 'get the x width
-                    i = i + 1
                 Next
                 writer = writer + (hight1 + c)
             Catch ex As Exception

@@ -94,6 +94,25 @@ Public Class AccountsTests
         Return text
     End Function
 
+    ''' <summary>
+    ''' Draws the A4 receipt's first page into an image and counts the lines of text in its Details
+    ''' column (x 20 to 270) from the top of the column (y 280) down to the first rule across it.
+    ''' </summary>
+    Private Shared Function TextLines(receipt As Printing.PrintDocument) As Integer
+        Dim preview As New Printing.PreviewPrintController
+        receipt.PrintController = preview
+        receipt.Print()
+        Dim page = DirectCast(preview.GetPreviewPageInfo()(0).Image, Bitmap)
+        Dim lines = 0, inLine = False
+        For y = 280 To page.Height - 1
+            Dim ink = Enumerable.Range(20, 250).Count(Function(x) page.GetPixel(x, y).GetBrightness() < 0.5F)
+            If ink = 250 Then Exit For
+            If ink > 0 AndAlso Not inLine Then lines += 1
+            inLine = ink > 0
+        Next
+        Return lines
+    End Function
+
     Private Shared Function Sheet(file As String) As String
         Return IO.File.ReadAllText(file)
     End Function
@@ -103,22 +122,26 @@ Public Class AccountsTests
         Seed()
         HMS_Lite.My.MySettings.Default.accprintername = "PDF"
         Dim counterSales = HMS_Lite.My.MySettings.Default.printreceipt
-        Dim receipt = "", paymentid = ""
+        Dim receipt = "", paymentid = "", a4Lines = 0
         Dim shown = SignInTo("ACCOUNTS", "accounts_main",
             Sub(f) receipt = NewPayment(DirectCast(f, accounts_main),
                 Function(np)
                     ' The customer is picked before the type: the visits still load.
                     Dim m = PickCustomer(np, "R001")
                     np.ComboBox1.SelectedItem = "Drugs"
-                    np.MetroGrid1.Rows.Add("Paracetamol")
+                    np.MetroGrid1.Rows.Add("Syringe 5ml")
+                    np.MetroGrid1.Rows.Add("Cotton wool")
                     np.NumericUpDown4.Value = 45.5D
                     np.DateTimePicker1.Value = Day1
                     np.CheckBox1.Checked = True
+                    ' The A4 receipt as its preview draws it (Mono's printing drops text laid out in
+                    ' a box, as its detail lines are, from the PDF).
+                    WithDialog(Sub() np.PrintPreviewrollera5(), "PrintPreviewDialog", Sub(d) a4Lines = TextLines(DirectCast(d, PrintPreviewDialog).Document))
                     paymentid = np.Text
                     Return m & PrintedReceipt(Sub() m &= Messages(Sub() np.ITalk_Button_11.PerformClick())) & vbLf & m
                 End Function))
         Assert.Contains("Sucess", shown & receipt)
-        Assert.Equal("Drugs|Paracetamol|45.50|R001|Mensah Kofi|V-R001|2024-03-04|" & paymentid,
+        Assert.Equal("Drugs|Syringe 5ml,Cotton wool|45.50|R001|Mensah Kofi|V-R001|2024-03-04|" & paymentid,
                      Scalar("select concat_ws('|',forservice,detail,amount,reg_no,namee,visitid,str_to_date(dateadded,'%W, %M %d, %Y'),paymentid) from payments"))
         ' The "Print" box turns on the accounts receipt, not the counter-sales one.
         Assert.Equal("Yes", HMS_Lite.My.MySettings.Default.accprintreceipt)
@@ -126,6 +149,8 @@ Public Class AccountsTests
         Assert.Contains("ACCOUNTS", receipt)
         Assert.Contains("Transaction #: " & paymentid, receipt)
         Assert.Contains("45.5", receipt)
+        ' The Details column header and both detail lines.
+        Assert.Equal(3, a4Lines)
     End Sub
 
     <Fact>
@@ -242,7 +267,7 @@ Public Class AccountsTests
     <Fact>
     Public Sub A3_PostedExpenseShowsInDailyStatementAndExport()
         Seed()
-        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "h14-accounts", "Expense_Sheet.xlsx")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "ExpenseSheets", "Expense_Sheet.xlsx")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim title = "", rows = "", total = "", inner = ""
