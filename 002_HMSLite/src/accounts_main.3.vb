@@ -271,7 +271,7 @@ Partial Public Class accounts_main
                 "a.namee as namee " & _
                 "from payments a,patient_reg b where b.payeeinfo1=@companyname and a.reg_no=b.reg_no " & _
                 "and cast(STR_TO_DATE(a.dateadded,'%W, %M %d, %Y') as DATE) between cast(STR_TO_DATE(@fromdate,'%W, %M %d, %Y') as DATE) and cast(STR_TO_DATE(@todate,'%W, %M %d, %Y') as DATE) " & _
-                "group by cast(STR_TO_DATE(a.dateadded,'%W, %M %d, %Y') as DATE) order by cast(STR_TO_DATE(a.dateadded,'%W, %M %d, %Y') as DATE) desc "
+                "group by cast(STR_TO_DATE(a.dateadded,'%W, %M %d, %Y') as DATE),a.reg_no order by cast(STR_TO_DATE(a.dateadded,'%W, %M %d, %Y') as DATE) desc "
             With cmd
                 .CommandText = sql
                 .Parameters.AddWithValue("@fromdate", Me.DateTimePicker3.Text)

@@ -113,6 +113,11 @@ Public Class AccountsTests
         Return lines
     End Function
 
+    ''' <summary>A grid's rows as "cell|cell|...", the serial number left out, in order of their text; joined by ";".</summary>
+    Private Shared Function GridRows(grid As DataGridView) As String
+        Return String.Join(";", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) Convert.ToString(c.Value)))).OrderBy(Function(x) x))
+    End Function
+
     Private Shared Function Sheet(file As String) As String
         Return IO.File.ReadAllText(file)
     End Function
@@ -344,8 +349,9 @@ Public Class AccountsTests
         Seed()
         AddPayment("R001", "Mensah Kofi", "Registatration/Consultation", 20D, Day1)
         AddPayment("R001", "Mensah Kofi", "Drugs", 45.5D, Day1)
+        AddPayment("R002", "Owusu Ama", "Misc", 8D, Day1)
         AddPayment("R003", "Boateng Yaw", "Registatration/Consultation", 25D, Day2)
-        Exec("insert into sales (customername, datetimeprocessed, productname) values ('Cash_Mensah Kofi_R001',@p0,'Amoxicillin'), ('Cash_Boateng Yaw_R003',@p1,'Ibuprofen')", Day1.ToString("dddd, MMMM dd, yyyy"), Day2.ToString("dddd, MMMM dd, yyyy"))
+        Exec("insert into sales (customername, datetimeprocessed, productname) values ('Cash_Mensah Kofi_R001',@p0,'Amoxicillin'), ('Cash_Owusu Ama_R002',@p0,'Zinc'), ('Cash_Boateng Yaw_R003',@p1,'Ibuprofen')", Day1.ToString("dddd, MMMM dd, yyyy"), Day2.ToString("dddd, MMMM dd, yyyy"))
         Dim file = IO.Path.Combine(ExcelDir, "Acme Ltd_All_Report.xlsx")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim pays = "", items = "", inner = ""
@@ -357,20 +363,22 @@ Public Class AccountsTests
                 am.DateTimePicker3.Value = Day1
                 am.DateTimePicker4.Value = Day2
                 inner = Messages(Sub() am.Button2.PerformClick())
-                pays = String.Join(";", am.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))))
-                items = String.Join(";", am.DataGridView2.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))))
+                pays = GridRows(am.DataGridView1)
+                items = GridRows(am.DataGridView2)
                 inner &= Messages(Sub()
                                       am.ITalk_Button_24.PerformClick()
                                       PumpUntil(Function() Not am.runmerge2.IsBusy)
                                   End Sub)
             End Sub)
-        Assert.Equal("1|Monday, March 04, 2024|R001|V-R001|AC-1|Mensah Kofi|20.00|45.50|N/A|N/A|N/A", pays)
+        ' Both patients of the payer seen on the same day, each with his own payments and drugs.
+        Assert.Equal("Monday, March 04, 2024|R001|V-R001|AC-1|Mensah Kofi|20.00|45.50|N/A|N/A|N/A;Monday, March 04, 2024|R002|V-R002|AC-2|Owusu Ama|N/A|N/A|N/A|N/A|8.00", pays)
         ' Only the payer's patients' drugs, not every patient's.
-        Assert.Equal("1|Monday, March 04, 2024|R001|AC-1|Mensah Kofi|Amoxicillin|N/A", items)
+        Assert.Equal("Monday, March 04, 2024|R001|AC-1|Mensah Kofi|Amoxicillin|N/A;Monday, March 04, 2024|R002|AC-2|Owusu Ama|Zinc|N/A", items)
         Assert.Contains("saved on Desktop", shown & inner)
         Dim text = Sheet(file)
         Assert.Contains("[Report1]", text)
-        Assert.Contains("1" & vbTab & "Monday, March 04, 2024" & vbTab & "R001" & vbTab & "AC-1" & vbTab & "Mensah Kofi" & vbTab & "Amoxicillin", text)
+        Assert.Contains(vbTab & "Monday, March 04, 2024" & vbTab & "R001" & vbTab & "AC-1" & vbTab & "Mensah Kofi" & vbTab & "Amoxicillin", text)
+        Assert.Contains(vbTab & "Monday, March 04, 2024" & vbTab & "R002" & vbTab & "AC-2" & vbTab & "Owusu Ama" & vbTab & "Zinc", text)
         Assert.Contains("[Report2]", text)
         Assert.Contains("R001" & vbTab & "V-R001" & vbTab & "AC-1" & vbTab & "Mensah Kofi" & vbTab & "20.00" & vbTab & "45.50" & vbTab & "N/A", text)
     End Sub
