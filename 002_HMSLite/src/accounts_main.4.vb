@@ -205,8 +205,6 @@ Partial Public Class accounts_main
         For z = 0 To arraylistt2.Length - 1
 
             idek = 0
-            ToolStripProgressBar1.Value = 0
-            ToolStripStatusLabel3.Text = "Extracting " & arraylistt2(z)
             ' lvis is shared by every sheet. It is cleared so rows from the previous listing are
             ' not written again.
             lvis.Items.Clear()
@@ -293,8 +291,9 @@ Partial Public Class accounts_main
             xlWorkSheet.Cells(1, 5) = lvis.Columns(4).Text.ToString
             xlWorkSheet.Cells(1, 6) = lvis.Columns(5).Text.ToString
             xlWorkSheet.Cells(1, 7) = lvis.Columns(6).Text.ToString
-            ' The value goes up by one per row, so it reaches Maximum exactly on the last row.
-            ToolStripProgressBar1.Maximum = lvis.Items.Count
+            ' A report of 0 starts the sheet with its name and row count, the bar's Maximum, so
+            ' the rows' reports fill the bar exactly by the last row.
+            runmerge.ReportProgress(0, {arraylistt2(z), lvis.Items.Count})
             For i As Integer = 0 To lvis.Items.Count - 1
 
 
@@ -310,7 +309,6 @@ Partial Public Class accounts_main
                 ' This passes the count of rows written, not a percentage. ProgressChanged shows
                 ' it as "n of Maximum".
                 runmerge.ReportProgress(idek)
-                ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
                 ' This adds at least 1 ms per row, so 1000 rows add at least about one second.
                 Threading.Thread.Sleep(1)
 
@@ -358,7 +356,17 @@ Partial Public Class accounts_main
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Runs on the UI thread, so the worker's progress reaches the bar and the label only here. A
+    ''' report of 0 starts a sheet and carries its name and row count.
+    ''' </summary>
     Private Sub runmerge_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles runmerge.ProgressChanged
+        ToolStripProgressBar1.Value = e.ProgressPercentage
+        If e.ProgressPercentage = 0 Then
+            ToolStripProgressBar1.Maximum = e.UserState(1)
+            ToolStripStatusLabel3.Text = "Extracting " & e.UserState(0)
+            Exit Sub
+        End If
         ToolStripStatusLabel3.Text = "Extracted    " & e.ProgressPercentage.ToString & "    of    " & ToolStripProgressBar1.Maximum
     End Sub
 

@@ -73,9 +73,6 @@ Partial Public Class accounts_main
             ' The counter restarts for each report, so progress counts rows within the current
             ' sheet only.
             percent_achieved = 0
-            ToolStripProgressBar1.Value = 0
-
-            ToolStripStatusLabel3.Text = "Extracting " & Arraylistt2(WhatsupSubscripta)
 
 
             ' f advances only after a report sheet is filled, so "Sheet" & f names the default
@@ -109,9 +106,9 @@ Partial Public Class accounts_main
                     xlWorkSheet1.Cells(1, w) = DataGridView2.Columns(WhatsupSubscriptb).HeaderText
                     w = w + 1
                 Next
-                ' The bar maximum equals the row count, so adding one per row fills it exactly by
-                ' the last row.
-                ToolStripProgressBar1.Maximum = DataGridView2.Rows.Count
+                ' A report of 0 starts the sheet with its name and row count, the bar's Maximum, so
+                ' the rows' reports fill the bar exactly by the last row.
+                runmerge2.ReportProgress(0, {Arraylistt2(WhatsupSubscripta), DataGridView2.Rows.Count})
                 ' Seven cells are read by fixed index, so DataGridView2 needs at least seven
                 ' columns.
                 For WhatsupSubscriptc = 0 To DataGridView2.Rows.Count - 1
@@ -130,9 +127,6 @@ Partial Public Class accounts_main
                     percent_achieved = percent_achieved + 1
                     runmerge2.ReportProgress(percent_achieved)
 
-
-                    ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
-
                     System.Threading.Thread.Sleep(1)
                 Next
 
@@ -147,7 +141,7 @@ Partial Public Class accounts_main
                     xlWorkSheet1.Cells(1, w) = DataGridView1.Columns(WhatsupSubscriptd).HeaderText
                     w = w + 1
                 Next
-                ToolStripProgressBar1.Maximum = DataGridView1.Rows.Count
+                runmerge2.ReportProgress(0, {Arraylistt2(WhatsupSubscripta), DataGridView1.Rows.Count})
                 ' loop through the Grid and place value in workSheet1 
                 For WhatsupSubscriptf = 0 To DataGridView1.Rows.Count - 1
                     xlWorkSheet1.Cells((WhatsupSubscriptf) + 2, 1) = DataGridView1.Rows(WhatsupSubscriptf).Cells(0).Value
@@ -164,7 +158,6 @@ Partial Public Class accounts_main
 
                     percent_achieved = percent_achieved + 1
                     runmerge2.ReportProgress(percent_achieved)
-                    ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
 
                     System.Threading.Thread.Sleep(1)
                 Next
@@ -206,9 +199,16 @@ Partial Public Class accounts_main
 
     ''' <summary>
     ''' ProgressPercentage carries the row count here, and the maximum is the current report's row
-    ''' total.
+    ''' total. Runs on the UI thread, so the worker's progress reaches the bar and the label only
+    ''' here; a report of 0 starts a sheet and carries its name and row count.
     ''' </summary>
     Private Sub runmerge2_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles runmerge2.ProgressChanged
+        ToolStripProgressBar1.Value = e.ProgressPercentage
+        If e.ProgressPercentage = 0 Then
+            ToolStripProgressBar1.Maximum = e.UserState(1)
+            ToolStripStatusLabel3.Text = "Extracting " & e.UserState(0)
+            Exit Sub
+        End If
         ToolStripStatusLabel3.Text = "Extracted    " & e.ProgressPercentage.ToString() & "    of    " & ToolStripProgressBar1.Maximum
     End Sub
 

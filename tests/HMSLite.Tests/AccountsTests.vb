@@ -95,6 +95,29 @@ Public Class AccountsTests
     End Function
 
     ''' <summary>
+    ''' Runs an export and counts the changes of accounts_main's status label and progress bar made
+    ''' on the form's thread and on another (an export's worker that sets them paints from its own
+    ''' thread, which can fail at random).
+    ''' </summary>
+    Private Shared Function BarAndLabelUpdates(am As accounts_main, export As Action) As (onForm As Integer, offForm As Integer)
+        Dim onForm = 0, offForm = 0
+        Dim changed = Sub()
+                          If am.InvokeRequired Then offForm += 1 Else onForm += 1
+                      End Sub
+        Dim label As EventHandler = Sub(s, e) changed()
+        Dim bar As InvalidateEventHandler = Sub(s, e) changed()
+        AddHandler am.ToolStripStatusLabel3.TextChanged, label
+        AddHandler am.ToolStripProgressBar1.ProgressBar.Invalidated, bar
+        Try
+            export()
+        Finally
+            RemoveHandler am.ToolStripStatusLabel3.TextChanged, label
+            RemoveHandler am.ToolStripProgressBar1.ProgressBar.Invalidated, bar
+        End Try
+        Return (onForm, offForm)
+    End Function
+
+    ''' <summary>
     ''' Draws the A4 receipt's first page into an image and counts the lines of text in its Details
     ''' column (x 20 to 270) from the top of the column (y 280) down to the first rule across it.
     ''' </summary>
@@ -218,6 +241,7 @@ Public Class AccountsTests
         Dim file = IO.Path.Combine(ExcelDir, "All_Accounts_Payment.xlsx")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim counts = "", regAmounts = "", inner = ""
+        Dim updates = (onForm:=0, offForm:=-1)
         Dim shown = SignInTo("ACCOUNTS", "accounts_main",
             Sub(f)
                 Dim am = DirectCast(f, accounts_main)
@@ -228,14 +252,17 @@ Public Class AccountsTests
                 inner = Messages(Sub() am.Button3.PerformClick())
                 counts = String.Join(",", {am.TextBox1.Text, am.TextBox2.Text, am.TextBox3.Text, am.TextBox4.Text, am.TextBox5.Text})
                 regAmounts = String.Join(",", am.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(4).Text & "=" & i.SubItems(2).Text))
-                inner &= Messages(Sub()
-                                      am.ITalk_Button_22.PerformClick()
-                                      PumpUntil(Function() Not am.runmerge.IsBusy)
-                                  End Sub)
+                inner &= Messages(Sub() updates = BarAndLabelUpdates(am, Sub()
+                                                                             am.ITalk_Button_22.PerformClick()
+                                                                             PumpUntil(Function() Not am.runmerge.IsBusy)
+                                                                         End Sub))
             End Sub)
         Assert.Equal("2,1,1,1,1", counts)
         Assert.Equal("R001=20.00,R002=20.00", regAmounts)
         Assert.Contains("saved on Desktop", shown & inner)
+        ' The bar and the label move with the export, from the form's own thread only.
+        Assert.True(updates.onForm > 0)
+        Assert.Equal(0, updates.offForm)
         Dim text = Sheet(file)
         Assert.Contains("[Reg_Consultation]", text)
         Assert.Contains("Monday, March 04, 2024" & vbTab & "V-R001" & vbTab & "20.00" & vbTab & "Registatration/Consultation" & vbTab & "R001" & vbTab & "Mensah Kofi" & vbTab & "admin", text)
@@ -355,6 +382,7 @@ Public Class AccountsTests
         Dim file = IO.Path.Combine(ExcelDir, "Acme Ltd_All_Report.xlsx")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim pays = "", items = "", inner = ""
+        Dim updates = (onForm:=0, offForm:=-1)
         Dim shown = SignInTo("ACCOUNTS", "accounts_main",
             Sub(f)
                 Dim am = DirectCast(f, accounts_main)
@@ -365,16 +393,18 @@ Public Class AccountsTests
                 inner = Messages(Sub() am.Button2.PerformClick())
                 pays = GridRows(am.DataGridView1)
                 items = GridRows(am.DataGridView2)
-                inner &= Messages(Sub()
-                                      am.ITalk_Button_24.PerformClick()
-                                      PumpUntil(Function() Not am.runmerge2.IsBusy)
-                                  End Sub)
+                inner &= Messages(Sub() updates = BarAndLabelUpdates(am, Sub()
+                                                                             am.ITalk_Button_24.PerformClick()
+                                                                             PumpUntil(Function() Not am.runmerge2.IsBusy)
+                                                                         End Sub))
             End Sub)
         ' Both patients of the payer seen on the same day, each with his own payments and drugs.
         Assert.Equal("Monday, March 04, 2024|R001|V-R001|AC-1|Mensah Kofi|20.00|45.50|N/A|N/A|N/A;Monday, March 04, 2024|R002|V-R002|AC-2|Owusu Ama|N/A|N/A|N/A|N/A|8.00", pays)
         ' Only the payer's patients' drugs, not every patient's.
         Assert.Equal("Monday, March 04, 2024|R001|AC-1|Mensah Kofi|Amoxicillin|N/A;Monday, March 04, 2024|R002|AC-2|Owusu Ama|Zinc|N/A", items)
         Assert.Contains("saved on Desktop", shown & inner)
+        Assert.True(updates.onForm > 0)
+        Assert.Equal(0, updates.offForm)
         Dim text = Sheet(file)
         Assert.Contains("[Report1]", text)
         Assert.Contains(vbTab & "Monday, March 04, 2024" & vbTab & "R001" & vbTab & "AC-1" & vbTab & "Mensah Kofi" & vbTab & "Amoxicillin", text)
