@@ -94,6 +94,53 @@ Public Class AccountsTests
         Return text
     End Function
 
+    ''' <summary>
+    ''' Runs an export and counts the changes of accounts_main's status label and progress bar made
+    ''' on the form's thread and on another (an export's worker that sets them paints from its own
+    ''' thread, which can fail at random).
+    ''' </summary>
+    Private Shared Function BarAndLabelUpdates(am As accounts_main, export As Action) As (onForm As Integer, offForm As Integer)
+        Dim onForm = 0, offForm = 0
+        Dim changed = Sub()
+                          If am.InvokeRequired Then offForm += 1 Else onForm += 1
+                      End Sub
+        Dim label As EventHandler = Sub(s, e) changed()
+        Dim bar As InvalidateEventHandler = Sub(s, e) changed()
+        AddHandler am.ToolStripStatusLabel3.TextChanged, label
+        AddHandler am.ToolStripProgressBar1.ProgressBar.Invalidated, bar
+        Try
+            export()
+        Finally
+            RemoveHandler am.ToolStripStatusLabel3.TextChanged, label
+            RemoveHandler am.ToolStripProgressBar1.ProgressBar.Invalidated, bar
+        End Try
+        Return (onForm, offForm)
+    End Function
+
+    ''' <summary>
+    ''' Draws the A4 receipt's first page into an image and counts the lines of text in its Details
+    ''' column (x 20 to 270) from the top of the column (y 280) down to the first rule across it.
+    ''' </summary>
+    Private Shared Function TextLines(receipt As Printing.PrintDocument) As Integer
+        Dim preview As New Printing.PreviewPrintController
+        receipt.PrintController = preview
+        receipt.Print()
+        Dim page = DirectCast(preview.GetPreviewPageInfo()(0).Image, Bitmap)
+        Dim lines = 0, inLine = False
+        For y = 280 To page.Height - 1
+            Dim ink = Enumerable.Range(20, 250).Count(Function(x) page.GetPixel(x, y).GetBrightness() < 0.5F)
+            If ink = 250 Then Exit For
+            If ink > 0 AndAlso Not inLine Then lines += 1
+            inLine = ink > 0
+        Next
+        Return lines
+    End Function
+
+    ''' <summary>A grid's rows as "cell|cell|...", the serial number left out, in order of their text; joined by ";".</summary>
+    Private Shared Function GridRows(grid As DataGridView) As String
+        Return String.Join(";", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) Convert.ToString(c.Value)))).OrderBy(Function(x) x))
+    End Function
+
     Private Shared Function Sheet(file As String) As String
         Return IO.File.ReadAllText(file)
     End Function
@@ -103,22 +150,26 @@ Public Class AccountsTests
         Seed()
         HMS_Lite.My.MySettings.Default.accprintername = "PDF"
         Dim counterSales = HMS_Lite.My.MySettings.Default.printreceipt
-        Dim receipt = "", paymentid = ""
+        Dim receipt = "", paymentid = "", a4Lines = 0
         Dim shown = SignInTo("ACCOUNTS", "accounts_main",
             Sub(f) receipt = NewPayment(DirectCast(f, accounts_main),
                 Function(np)
                     ' The customer is picked before the type: the visits still load.
                     Dim m = PickCustomer(np, "R001")
                     np.ComboBox1.SelectedItem = "Drugs"
-                    np.MetroGrid1.Rows.Add("Paracetamol")
+                    np.MetroGrid1.Rows.Add("Syringe 5ml")
+                    np.MetroGrid1.Rows.Add("Cotton wool")
                     np.NumericUpDown4.Value = 45.5D
                     np.DateTimePicker1.Value = Day1
                     np.CheckBox1.Checked = True
+                    ' The A4 receipt as its preview draws it (Mono's printing drops text laid out in
+                    ' a box, as its detail lines are, from the PDF).
+                    WithDialog(Sub() np.PrintPreviewrollera5(), "PrintPreviewDialog", Sub(d) a4Lines = TextLines(DirectCast(d, PrintPreviewDialog).Document))
                     paymentid = np.Text
                     Return m & PrintedReceipt(Sub() m &= Messages(Sub() np.ITalk_Button_11.PerformClick())) & vbLf & m
                 End Function))
         Assert.Contains("Sucess", shown & receipt)
-        Assert.Equal("Drugs|Paracetamol|45.50|R001|Mensah Kofi|V-R001|2024-03-04|" & paymentid,
+        Assert.Equal("Drugs|Syringe 5ml,Cotton wool|45.50|R001|Mensah Kofi|V-R001|2024-03-04|" & paymentid,
                      Scalar("select concat_ws('|',forservice,detail,amount,reg_no,namee,visitid,str_to_date(dateadded,'%W, %M %d, %Y'),paymentid) from payments"))
         ' The "Print" box turns on the accounts receipt, not the counter-sales one.
         Assert.Equal("Yes", HMS_Lite.My.MySettings.Default.accprintreceipt)
@@ -126,6 +177,8 @@ Public Class AccountsTests
         Assert.Contains("ACCOUNTS", receipt)
         Assert.Contains("Transaction #: " & paymentid, receipt)
         Assert.Contains("45.5", receipt)
+        ' The Details column header and both detail lines.
+        Assert.Equal(3, a4Lines)
     End Sub
 
     <Fact>
@@ -188,6 +241,7 @@ Public Class AccountsTests
         Dim file = IO.Path.Combine(ExcelDir, "All_Accounts_Payment.xlsx")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim counts = "", regAmounts = "", inner = ""
+        Dim updates = (onForm:=0, offForm:=-1)
         Dim shown = SignInTo("ACCOUNTS", "accounts_main",
             Sub(f)
                 Dim am = DirectCast(f, accounts_main)
@@ -198,14 +252,17 @@ Public Class AccountsTests
                 inner = Messages(Sub() am.Button3.PerformClick())
                 counts = String.Join(",", {am.TextBox1.Text, am.TextBox2.Text, am.TextBox3.Text, am.TextBox4.Text, am.TextBox5.Text})
                 regAmounts = String.Join(",", am.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(4).Text & "=" & i.SubItems(2).Text))
-                inner &= Messages(Sub()
-                                      am.ITalk_Button_22.PerformClick()
-                                      PumpUntil(Function() Not am.runmerge.IsBusy)
-                                  End Sub)
+                inner &= Messages(Sub() updates = BarAndLabelUpdates(am, Sub()
+                                                                             am.ITalk_Button_22.PerformClick()
+                                                                             PumpUntil(Function() Not am.runmerge.IsBusy)
+                                                                         End Sub))
             End Sub)
         Assert.Equal("2,1,1,1,1", counts)
         Assert.Equal("R001=20.00,R002=20.00", regAmounts)
         Assert.Contains("saved on Desktop", shown & inner)
+        ' The bar and the label move with the export, from the form's own thread only.
+        Assert.True(updates.onForm > 0)
+        Assert.Equal(0, updates.offForm)
         Dim text = Sheet(file)
         Assert.Contains("[Reg_Consultation]", text)
         Assert.Contains("Monday, March 04, 2024" & vbTab & "V-R001" & vbTab & "20.00" & vbTab & "Registatration/Consultation" & vbTab & "R001" & vbTab & "Mensah Kofi" & vbTab & "admin", text)
@@ -242,7 +299,7 @@ Public Class AccountsTests
     <Fact>
     Public Sub A3_PostedExpenseShowsInDailyStatementAndExport()
         Seed()
-        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "h14-accounts", "Expense_Sheet.xlsx")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "ExpenseSheets", "Expense_Sheet.xlsx")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim title = "", rows = "", total = "", inner = ""
@@ -319,11 +376,13 @@ Public Class AccountsTests
         Seed()
         AddPayment("R001", "Mensah Kofi", "Registatration/Consultation", 20D, Day1)
         AddPayment("R001", "Mensah Kofi", "Drugs", 45.5D, Day1)
+        AddPayment("R002", "Owusu Ama", "Misc", 8D, Day1)
         AddPayment("R003", "Boateng Yaw", "Registatration/Consultation", 25D, Day2)
-        Exec("insert into sales (customername, datetimeprocessed, productname) values ('Cash_Mensah Kofi_R001',@p0,'Amoxicillin'), ('Cash_Boateng Yaw_R003',@p1,'Ibuprofen')", Day1.ToString("dddd, MMMM dd, yyyy"), Day2.ToString("dddd, MMMM dd, yyyy"))
+        Exec("insert into sales (customername, datetimeprocessed, productname) values ('Cash_Mensah Kofi_R001',@p0,'Amoxicillin'), ('Cash_Owusu Ama_R002',@p0,'Zinc'), ('Cash_Boateng Yaw_R003',@p1,'Ibuprofen')", Day1.ToString("dddd, MMMM dd, yyyy"), Day2.ToString("dddd, MMMM dd, yyyy"))
         Dim file = IO.Path.Combine(ExcelDir, "Acme Ltd_All_Report.xlsx")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Dim pays = "", items = "", inner = ""
+        Dim updates = (onForm:=0, offForm:=-1)
         Dim shown = SignInTo("ACCOUNTS", "accounts_main",
             Sub(f)
                 Dim am = DirectCast(f, accounts_main)
@@ -332,20 +391,24 @@ Public Class AccountsTests
                 am.DateTimePicker3.Value = Day1
                 am.DateTimePicker4.Value = Day2
                 inner = Messages(Sub() am.Button2.PerformClick())
-                pays = String.Join(";", am.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))))
-                items = String.Join(";", am.DataGridView2.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))))
-                inner &= Messages(Sub()
-                                      am.ITalk_Button_24.PerformClick()
-                                      PumpUntil(Function() Not am.runmerge2.IsBusy)
-                                  End Sub)
+                pays = GridRows(am.DataGridView1)
+                items = GridRows(am.DataGridView2)
+                inner &= Messages(Sub() updates = BarAndLabelUpdates(am, Sub()
+                                                                             am.ITalk_Button_24.PerformClick()
+                                                                             PumpUntil(Function() Not am.runmerge2.IsBusy)
+                                                                         End Sub))
             End Sub)
-        Assert.Equal("1|Monday, March 04, 2024|R001|V-R001|AC-1|Mensah Kofi|20.00|45.50|N/A|N/A|N/A", pays)
+        ' Both patients of the payer seen on the same day, each with his own payments and drugs.
+        Assert.Equal("Monday, March 04, 2024|R001|V-R001|AC-1|Mensah Kofi|20.00|45.50|N/A|N/A|N/A;Monday, March 04, 2024|R002|V-R002|AC-2|Owusu Ama|N/A|N/A|N/A|N/A|8.00", pays)
         ' Only the payer's patients' drugs, not every patient's.
-        Assert.Equal("1|Monday, March 04, 2024|R001|AC-1|Mensah Kofi|Amoxicillin|N/A", items)
+        Assert.Equal("Monday, March 04, 2024|R001|AC-1|Mensah Kofi|Amoxicillin|N/A;Monday, March 04, 2024|R002|AC-2|Owusu Ama|Zinc|N/A", items)
         Assert.Contains("saved on Desktop", shown & inner)
+        Assert.True(updates.onForm > 0)
+        Assert.Equal(0, updates.offForm)
         Dim text = Sheet(file)
         Assert.Contains("[Report1]", text)
-        Assert.Contains("1" & vbTab & "Monday, March 04, 2024" & vbTab & "R001" & vbTab & "AC-1" & vbTab & "Mensah Kofi" & vbTab & "Amoxicillin", text)
+        Assert.Contains(vbTab & "Monday, March 04, 2024" & vbTab & "R001" & vbTab & "AC-1" & vbTab & "Mensah Kofi" & vbTab & "Amoxicillin", text)
+        Assert.Contains(vbTab & "Monday, March 04, 2024" & vbTab & "R002" & vbTab & "AC-2" & vbTab & "Owusu Ama" & vbTab & "Zinc", text)
         Assert.Contains("[Report2]", text)
         Assert.Contains("R001" & vbTab & "V-R001" & vbTab & "AC-1" & vbTab & "Mensah Kofi" & vbTab & "20.00" & vbTab & "45.50" & vbTab & "N/A", text)
     End Sub

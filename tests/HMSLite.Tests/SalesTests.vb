@@ -9,7 +9,7 @@ Public Class SalesTests
 
     ''' <summary>Two products in stock, no sales, parked bills, journal or logs.</summary>
     Private Shared Sub Seed()
-        For Each t In {"inventory", "sales", "sales_autosaved", "journalposting", "userlogs", "customerlist"}
+        For Each t In {"inventory", "sales", "sales_autosaved", "journalposting", "userlogs"}
             Exec("delete from " & t)
         Next
         Exec("insert into inventory (itemcode, productname, genericname, productcategory, uom, qty, costprice, sellingprice, expiringdate, barcode, pinned) values " &
@@ -214,16 +214,13 @@ Public Class SalesTests
     Public Sub P18_QuantityAboveStockAndOutOfStockAreRefused()
         Seed()
         Receipts(False)
-        Exec("update inventory set qty=0 where productname='Panadol'")
         AtCounter(Sub(pm)
                       Assert.Equal("Quantity exceeds what is in stock", AddLine(pm, "Amoxil 500", 21))
                       Assert.Equal(0, pm.ITalk_Listview6.Items.Count)
                       AddLine(pm, "Amoxil 500", 2)
-                      ' A line already sold out elsewhere: the pay check names it.
-                      Dim line = pm.ITalk_Listview6.Items.Add("2")
-                      For Each v In {"Panadol", "1", "Tab", "2.50", "2.50", "1.00", ""}
-                          line.SubItems.Add(v)
-                      Next
+                      ' A line whose stock is then sold out elsewhere: the pay check names it.
+                      AddLine(pm, "Panadol", 1)
+                      Exec("update inventory set qty=0 where productname='Panadol'")
                       Assert.Equal("The following items are out of stock - Panadol", Messages(Sub() pm.ITalk_Button_22.PerformClick()))
                   End Sub)
         Assert.Equal(0, Count("select count(*) from sales"))
@@ -386,7 +383,7 @@ Public Class SalesTests
         Sold("3001", "Panadol", 4, 2.5D)
         Sold("3002", "Panadol", 1, 2.5D, employee:="nurse")
         Sold("3003", "Panadol", 3, 2.5D, day:=Date.Today.AddDays(-40).ToLongDateString())
-        Dim file = Path.Combine(Path.GetTempPath(), "h13_daylist.xlsx")
+        Dim file = Path.Combine(Path.GetTempPath(), "DayList.xlsx")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         AtPharmacy(Sub(pm)
                        Raise(pm, "RadiologyToolStripMenuItem_Click") ' the Reports tile
@@ -427,7 +424,7 @@ Public Class SalesTests
                        Open(Sub() pm.ITalk_Button_25.PerformClick(), "DialogForm", Sub(f) SaveAs(f, file))
                    End Sub)
         Dim sheet = IO.File.ReadAllText(file)
-        Assert.Contains("3001" & vbTab & "Amoxil 500" & vbTab & "2", sheet)
+        Assert.Contains("3001" & vbTab & "Amoxil 500" & vbTab & "2" & vbTab & "Tab" & vbTab & vbTab & "5.00" & vbTab & "10.00" & vbTab & "admin" & vbTab & Today & vbTab & "Walk In", sheet)
         Assert.Contains("3001" & vbTab & "Panadol" & vbTab & "4", sheet)
         Assert.DoesNotContain("3002", sheet)
     End Sub
@@ -550,10 +547,12 @@ Public Class SalesTests
     <Fact>
     Public Sub P31_BillsByTellerOrCustomerAndStockSoldAgainstLeft()
         Seed()
-        Sold("5001", "Amoxil 500", 3, 5D, customer:="Kofi")
-        Sold("5001", "Panadol", 2, 2.5D, customer:="Kofi")
-        Sold("5002", "Panadol", 1, 2.5D, employee:="nurse", customer:="Ama")
-        Exec("insert into customerlist (cusname) values ('Ama'),('Kofi')")
+        ' Two registered patients; a sale carries the one picked as "Customer<bill>_<name>_<reg no>".
+        Exec("delete from patient_reg")
+        Exec("insert into patient_reg (reg_no, surname, othernames) values ('R1','Mensah','Kofi'),('R2','Owusu','Ama')")
+        Sold("5001", "Amoxil 500", 3, 5D, customer:="Customer5001_Mensah Kofi_R1")
+        Sold("5001", "Panadol", 2, 2.5D, customer:="Customer5001_Mensah Kofi_R1")
+        Sold("5002", "Panadol", 1, 2.5D, employee:="nurse", customer:="Customer5002_Owusu Ama_R2")
         AtPharmacy(Sub(pm)
                        Open(Sub() Raise(pm, "MetroTile8_Click"), "all_transaction",
                             Sub(f)
@@ -561,11 +560,11 @@ Public Class SalesTests
                                 Assert.Equal({"All", "admin", "nurse"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
                                 at.ComboBox12.Text = "nurse"
                                 at.ITalk_Button_133.PerformClick() ' Search, by teller
-                                Assert.Equal({"5002|GHC2.50|nurse|" & Today & "|Ama"}, Rows(at.ITalk_Listview2).ToArray())
+                                Assert.Equal({"5002|GHC2.50|nurse|" & Today & "|Customer5002_Owusu Ama_R2"}, Rows(at.ITalk_Listview2).ToArray())
 
                                 at.RadioButton1.Checked = True ' by customer
-                                Assert.Equal({"All", "Ama", "Kofi"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
-                                at.ComboBox12.Text = "Kofi"
+                                Assert.Equal({"All", "Mensah Kofi", "Owusu Ama"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                                at.ComboBox12.Text = "Mensah Kofi"
                                 at.ITalk_Button_133.PerformClick()
                                 Assert.Equal(1, at.ITalk_Listview2.Items.Count)
                                 Assert.Equal(20D, CDec(at.ITalk_Listview2.Items(0).SubItems(1).Text))
