@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports HMS_Lite
 Imports Microsoft.VisualBasic.FileIO
 
@@ -54,27 +53,6 @@ Public Class AccountsTests
         Dim inner = ""
         Return WithDialog(Sub() am.ITalk_Button_11.PerformClick(), "new_payment", Sub(g) inner = fill(DirectCast(g, new_payment))) & vbLf & inner
     End Function
-
-    ''' <summary>Answers the SaveFileDialog the action opens with the given path.</summary>
-    Private Shared Sub SaveFileAs(action As Action, path As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Dim dlg = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                               Dim field = Function(n As String) dlg.GetType().BaseType.GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
-                               DirectCast(field("fileNameComboBox"), ComboBox).Text = path
-                               DirectCast(field("openSaveButton"), Button).PerformClick()
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-    End Sub
 
     ''' <summary>Runs the action and waits for the receipt it prints to land in the PDF queue's folder; returns its text.</summary>
     Private Shared Function PrintedReceipt(action As Action) As String
@@ -322,7 +300,7 @@ Public Class AccountsTests
                 inner &= Messages(Sub() am.Button1.PerformClick())
                 rows = String.Join(";", am.ListView6.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
                 total = am.Label7.Text
-                SaveFileAs(Sub() inner &= Messages(Sub() am.ITalk_Button_25.PerformClick()), file)
+                WithFile(Sub() inner &= Messages(Sub() am.ITalk_Button_25.PerformClick()), file)
             End Sub)
         Assert.Contains("Expense posted", shown & inner)
         Dim refid = CStr(Scalar("select referenceid from journalposting where accountname='000011-DAILY EXPENSES'"))

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Runtime.CompilerServices
 Imports HMS_Lite
 
@@ -48,29 +47,6 @@ Public Class AdminTests
 
     Private Shared Sub Tick(list As ListView, text As String, value As Boolean)
         list.Items.Cast(Of ListViewItem).First(Function(i) i.Text = text).Checked = value
-    End Sub
-
-    ''' <summary>
-    ''' Runs the action, which opens a file dialog (Open or Save); the dialog is answered with path.
-    ''' </summary>
-    Private Shared Sub WithFile(path As String, action As Action)
-        Dim t As New Timer With {.Interval = 100}
-        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
-                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
     End Sub
 
     ''' <summary>
@@ -365,7 +341,7 @@ Public Class AdminTests
                                         st.CheckBox16.Checked = True
                                         st.ITalk_Button_21.PerformClick()
                                         Assert.True(File.Exists(logo))
-                                        WithFile(picked, Sub() st.ITalk_Button_12.PerformClick())
+                                        WithFile(Sub() st.ITalk_Button_12.PerformClick(), picked)
                                     End Sub))
                          ' Closing settings saved them and had pharmacy_main load the logo.
                          Assert.True(File.Exists(logo))
@@ -435,7 +411,7 @@ Public Class AdminTests
             Dim shown = InSettings(Sub(st)
                            ' Backup to a file.
                            st.ITalk_TabControl1.SelectedTab = st.TabPage5
-                           WithFile(backup, Sub() st.Button18.PerformClick())
+                           WithFile(Sub() st.Button18.PerformClick(), backup)
                            Assert.Contains("'Paracetamol 500mg'", File.ReadAllText(backup))
 
                            ' Wipe the returned items only, then stock, sales, journal and logs.
@@ -459,7 +435,7 @@ Public Class AdminTests
 
                            ' Restore from the file brings the rows back.
                            st.ITalk_TabControl1.SelectedTab = st.TabPage5
-                           WithFile(backup, Sub() st.Button1.PerformClick())
+                           WithFile(Sub() st.Button1.PerformClick(), backup)
                        End Sub)
             Assert.Contains("Delete will delete all stock", shown)
             Assert.Contains("Restoring a Database Backup will drop all current records", shown)

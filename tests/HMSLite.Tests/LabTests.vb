@@ -74,14 +74,6 @@ Public Class LabTests
         RightClick(ls.ListView1, Row(ls, recordid), ls.ContextMenuStrip1)
     End Sub
 
-    ''' <summary>
-    ''' The texts of the message boxes on the way, in any of the given lists: a box is answered by
-    ''' whichever open watcher sees it first (the sign-in's or a dialog's).
-    ''' </summary>
-    Private Shared Function Said(ParamArray texts() As String) As String
-        Return String.Join(vbLf, texts.Where(Function(t) t <> ""))
-    End Function
-
     Private Shared Function Counters(ls As lab_screen) As String
         Return ls.Label3.Text & "/" & ls.Label114.Text & "/" & ls.Label115.Text & "/" & ls.Label116.Text
     End Function

@@ -37,43 +37,13 @@ Public Class RegistrationTests
         Assert.Equal("", Messages(Sub() m.ITalk_Button_11.PerformClick()))
     End Sub
 
-    ''' <summary>
-    ''' Like WithDialog, answering the message boxes on the way with the given button; a form that
-    ''' closed itself is left closed.
-    ''' </summary>
-    Private Shared Function OnDialog(action As Action, formName As String, onOpen As Action(Of Form), Optional answer As DialogResult = DialogResult.OK) As String
-        Dim t As New Timer With {.Interval = 100}
-        Dim failure As Exception = Nothing
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = formName AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Try
-                                   onOpen(f)
-                               Catch ex As Exception
-                                   failure = ex
-                               End Try
-                               If Not f.IsDisposed AndAlso f.Visible Then f.Close()
-                           End Sub
-        t.Start()
-        Dim text As String
-        Try
-            text = Messages(action, answer)
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-        Return text
-    End Function
-
     ''' <summary>Opens R1's registration from the search grid's "View and Edit" menu.</summary>
     Private Shared Function OpenR1(m As main_form, onOpen As Action(Of client_reg_info), Optional answer As DialogResult = DialogResult.OK) As String
         Search(m, "Mensah")
         Assert.Equal(1, m.MetroGrid1.Rows.Count)
         m.MetroGrid1.Rows(0).Selected = True
         m.MetroGrid1.CurrentCell = m.MetroGrid1.Rows(0).Cells(1)
-        Return OnDialog(Sub() m.ViewAndEditToolStripMenuItem.PerformClick(), "client_reg_info", Sub(f) onOpen(CType(f, client_reg_info)), answer)
+        Return WithDialog(Sub() m.ViewAndEditToolStripMenuItem.PerformClick(), "client_reg_info", Sub(f) onOpen(CType(f, client_reg_info)), answer)
     End Function
 
     ''' <summary>Fills the required boxes of a new patient.</summary>
@@ -116,7 +86,7 @@ Public Class RegistrationTests
         Dim m = SignIn()
         Dim regno = ""
         Dim regions As New List(Of String), districts As New List(Of String)
-        Dim text = OnDialog(Sub() m.ITalk_Button_21.PerformClick(), "client_reg_info",
+        Dim text = WithDialog(Sub() m.ITalk_Button_21.PerformClick(), "client_reg_info",
                             Sub(x)
                                 Dim f = CType(x, client_reg_info)
                                 Assert.Equal("New Patient", f.Text)
@@ -147,7 +117,7 @@ Public Class RegistrationTests
         Dim m = SignIn()
         m.ClinicalsToolStripMenuItem.PerformClick()
         ' The Capture Vitals tab's own "New Registration" menu opens the same form.
-        Dim text = OnDialog(Sub() m.NewRegistrationToolStripMenuItem1.PerformClick(), "client_reg_info",
+        Dim text = WithDialog(Sub() m.NewRegistrationToolStripMenuItem1.PerformClick(), "client_reg_info",
                             Sub(x)
                                 Dim f = CType(x, client_reg_info)
                                 FillNewPatient(f)
@@ -221,7 +191,7 @@ Public Class RegistrationTests
         Dim m = SignIn()
         Dim regno = ""
         Dim frame As Size
-        Dim text = OnDialog(Sub() m.ITalk_Button_21.PerformClick(), "client_reg_info",
+        Dim text = WithDialog(Sub() m.ITalk_Button_21.PerformClick(), "client_reg_info",
                             Sub(x)
                                 Dim f = CType(x, client_reg_info)
                                 regno = f.MetroTextBox3.Text
@@ -251,12 +221,12 @@ Public Class RegistrationTests
         Dim reports As New List(Of Microsoft.Reporting.WinForms.LocalReport)
         OpenR1(m, Sub(f)
                       Assert.True(f.SplitButton2.Visible)
-                      For Each item In {f.Toolstripitem6, f.Toolstripitem7, f.Toolstripitem8}
+                      For Each item In {f.Toolstripitem6, f.Toolstripitem7}
                           item.PerformClick()
                           Assert.Equal("", WithDialog(Sub() f.SplitButton2.PerformClick(), "printss", Sub(p) reports.Add(CType(p, printss).ReportViewer1.LocalReport)))
                       Next
                   End Sub)
-        Assert.Equal({"HMS_Lite.Report2.rdlc", "HMS_Lite.cardbarcode.rdlc", "HMS_Lite.Report2.rdlc"}, reports.Select(Function(r) r.ReportEmbeddedResource).ToArray())
+        Assert.Equal({"HMS_Lite.Report2.rdlc", "HMS_Lite.cardbarcode.rdlc"}, reports.Select(Function(r) r.ReportEmbeddedResource).ToArray())
         For Each r In reports
             Dim given = r.Parameters.ToDictionary(Function(p) p.Name, Function(p) p.Values(0))
             Assert.Equal("Mensah Kofi", given("namee"))

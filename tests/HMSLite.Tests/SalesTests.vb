@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports HMS_Lite
 
 ''' <summary>002, P18-P28 and P31: counter sales, parked bills, returns, bills, reports, all transactions.</summary>
@@ -29,71 +28,10 @@ Public Class SalesTests
              bill, customer, employee, If(day, Today), product, qty, price, (qty * price).ToString())
     End Sub
 
-    ''' <summary>
-    ''' Runs the action, which opens formName modally, hands the form to onOpen, then closes it.
-    ''' Message boxes are answered (and returned) outside onOpen only, so that Messages and this
-    ''' helper nest inside onOpen without two timers racing for one box; a box that nothing inside
-    ''' answers within 3 s is closed by a watchdog and fails the test instead of hanging it.
-    ''' </summary>
-    Private Shared Function Open(action As Action, formName As String, onOpen As Action(Of Form)) As String
-        Dim seen As New List(Of String)
-        Dim stray As New List(Of String)
-        Dim failure As Exception = Nothing
-        Dim inside = False, done = False
-        Dim firstSeen As New Dictionary(Of Form, Date)
-        Dim text = Function(f As Form) CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-        Dim boxes = Function() Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
-        Dim t As New Timer With {.Interval = 100}
-        Dim w As New Timer With {.Interval = 500}
-        AddHandler w.Tick, Sub()
-                               If Not inside Then Return
-                               For Each f In boxes()
-                                   If Not firstSeen.ContainsKey(f) Then firstSeen(f) = Date.Now
-                                   If (Date.Now - firstSeen(f)).TotalSeconds > 3 Then
-                                       stray.Add(text(f))
-                                       f.DialogResult = DialogResult.OK
-                                   End If
-                               Next
-                           End Sub
-        AddHandler t.Tick, Sub()
-                               If inside Then Return
-                               For Each f In boxes()
-                                   seen.Add(text(f))
-                                   f.DialogResult = DialogResult.OK
-                               Next
-                               Dim target = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = formName AndAlso f.Visible)
-                               If done OrElse target Is Nothing Then Return
-                               inside = True
-                               done = True
-                               Try
-                                   onOpen(target)
-                               Catch ex As Exception
-                                   failure = ex
-                               End Try
-                               If target.Visible Then target.Close()
-                               inside = False
-                           End Sub
-        t.Start()
-        w.Start()
-        Try
-            action()
-            PumpUntil(Function() False, 200)
-        Finally
-            t.Stop()
-            w.Stop()
-            t.Dispose()
-            w.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-        Assert.True(stray.Count = 0, "unanswered message: " & String.Join(" | ", stray))
-        Assert.True(done, formName & " did not open")
-        Return String.Join(vbLf, seen)
-    End Function
-
     ''' <summary>Signs in to PHARMACY and hands pharmacy_main to the test.</summary>
     Private Shared Function AtPharmacy(onOpen As Action(Of pharmacy_main)) As String
         Dim m = TypeSignIn("PHARMACY")
-        Return Open(Sub() m.ITalk_Button_23.PerformClick(), "pharmacy_main", Sub(f) onOpen(DirectCast(f, pharmacy_main)))
+        Return WithDialog(Sub() m.ITalk_Button_23.PerformClick(), "pharmacy_main", Sub(f) onOpen(DirectCast(f, pharmacy_main)))
     End Function
 
     ''' <summary>Signs in to PHARMACY and hands the counter-sale tab (Sales, then "C. Sale") to the test.</summary>
@@ -105,14 +43,6 @@ Public Class SalesTests
                           End Sub)
     End Function
 
-    ''' <summary>Answers Mono's save dialog (its DialogForm) with the given file.</summary>
-    Private Shared Sub SaveAs(f As Form, file As String)
-        Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-        Dim fd = GetType(FileDialog)
-        DirectCast(fd.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = file
-        DirectCast(fd.GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), Button).PerformClick()
-    End Sub
-
     ''' <summary>The texts of a list's rows, cells joined by "|".</summary>
     Private Shared Function Rows(list As ListView) As List(Of String)
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).ToList()
@@ -122,7 +52,7 @@ Public Class SalesTests
     Private Shared Function AddLine(pm As pharmacy_main, product As String, qty As Integer) As String
         Dim said = ""
         pm.ComboBox2.Text = product
-        Return Open(Sub() pm.Button13.PerformClick(), "popup_countersale",
+        Return WithDialog(Sub() pm.Button13.PerformClick(), "popup_countersale",
                           Sub(f)
                               Dim p = DirectCast(f, popup_countersale)
                               p.NumericUpDown4.Value = qty
@@ -165,7 +95,7 @@ Public Class SalesTests
         AtCounter(Sub(pm)
                       AddLine(pm, "Amoxil 500", 3)
                       pm.ComboBox2.Text = "Panadol" ' the other way in: Enter in the product box
-                      Open(Sub() Raise(pm, "ComboBox2_KeyDown", New KeyEventArgs(Keys.Enter)), "popup_countersale",
+                      WithDialog(Sub() Raise(pm, "ComboBox2_KeyDown", New KeyEventArgs(Keys.Enter)), "popup_countersale",
                            Sub(f)
                                DirectCast(f, popup_countersale).NumericUpDown4.Value = 2
                                DirectCast(f, popup_countersale).ITalk_Button_21.PerformClick()
@@ -233,7 +163,7 @@ Public Class SalesTests
         Receipts(False)
         AtCounter(Sub(pm)
                       pm.ComboBox2.Text = "Panadol"
-                      Open(Sub() pm.Button13.PerformClick(), "popup_countersale",
+                      WithDialog(Sub() pm.Button13.PerformClick(), "popup_countersale",
                            Sub(f)
                                Dim p = DirectCast(f, popup_countersale)
                                Assert.Equal("+ Pin Item", p.Button1.Text)
@@ -244,7 +174,7 @@ Public Class SalesTests
                       Dim pin = DirectCast(pm.FlowLayoutPanel1.Controls.Cast(Of Control).Single(), Button)
                       Assert.Equal("Panadol|10|", pin.Text)
                       ' The pinned button opens its product's pop-up, where it is unpinned again.
-                      Open(Sub() pin.PerformClick(), "popup_countersale",
+                      WithDialog(Sub() pin.PerformClick(), "popup_countersale",
                            Sub(f)
                                Dim p = DirectCast(f, popup_countersale)
                                Assert.Equal("Panadol", p.MetroTextBox1.Text)
@@ -270,7 +200,7 @@ Public Class SalesTests
                       Assert.Equal(2, Count("select count(*) from sales_autosaved where billno=@p0 and status='Pending'", bill))
                       Assert.Equal(20, Qty("Amoxil 500")) ' parking takes nothing from stock
 
-                      Open(Sub() pm.ITalk_Button_126.PerformClick(), "autosaved_transactions",
+                      WithDialog(Sub() pm.ITalk_Button_126.PerformClick(), "autosaved_transactions",
                            Sub(f)
                                Dim a = DirectCast(f, autosaved_transactions)
                                a.ComboBox5.SelectedItem = bill
@@ -285,7 +215,7 @@ Public Class SalesTests
                       AddLine(pm, "Panadol", 1)
                       bill2 = pm.Label7.Text
                       Messages(Sub() pm.ITalk_Button_111.PerformClick())
-                      Open(Sub() pm.ITalk_Button_126.PerformClick(), "autosaved_transactions",
+                      WithDialog(Sub() pm.ITalk_Button_126.PerformClick(), "autosaved_transactions",
                            Sub(f)
                                Dim a = DirectCast(f, autosaved_transactions)
                                Assert.Equal({bill2}, a.ComboBox5.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
@@ -310,7 +240,7 @@ Public Class SalesTests
         Dim bill = ""
         AtCounter(Sub(pm)
                       AddLine(pm, "Panadol", 1)
-                      Open(Sub() pm.Button6.PerformClick(), "search_customer",
+                      WithDialog(Sub() pm.Button6.PerformClick(), "search_customer",
                            Sub(f)
                                Dim sc = DirectCast(f, search_customer)
                                Dim row = sc.MetroGrid1gate.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "P-77")
@@ -421,7 +351,7 @@ Public Class SalesTests
                        pm.ITalk_Button_122.PerformClick()
                        pm.ComboBox12.Text = "admin"
                        pm.ITalk_Button_119.PerformClick()
-                       Open(Sub() pm.ITalk_Button_25.PerformClick(), "DialogForm", Sub(f) SaveAs(f, file))
+                       WithFile(Sub() pm.ITalk_Button_25.PerformClick(), file)
                    End Sub)
         Dim sheet = IO.File.ReadAllText(file)
         Assert.Contains("3001" & vbTab & "Amoxil 500" & vbTab & "2" & vbTab & "Tab" & vbTab & vbTab & "5.00" & vbTab & "10.00" & vbTab & "admin" & vbTab & Today & vbTab & "Walk In", sheet)
@@ -469,13 +399,13 @@ Public Class SalesTests
         Receipts(False)
         Dim bill = ""
         AtCounter(Sub(pm)
-                      Open(Sub() pm.ITalk_Button_125.PerformClick(), "counter_sales",
+                      WithDialog(Sub() pm.ITalk_Button_125.PerformClick(), "counter_sales",
                            Sub(f)
                                Dim cs = DirectCast(f, counter_sales)
                                Assert.Equal("admin", cs.Label9.Text)
                                For Each line In {Tuple.Create("Amoxil 500", 2), Tuple.Create("Panadol", 2)}
                                    cs.ComboBox2.Text = line.Item1
-                                   Open(Sub() cs.Button8.PerformClick(), "popcounterchange",
+                                   WithDialog(Sub() cs.Button8.PerformClick(), "popcounterchange",
                                         Sub(p)
                                             DirectCast(p, popcounterchange).NumericUpDown4.Value = line.Item2
                                             Assert.Equal("", Messages(Sub() DirectCast(p, popcounterchange).ITalk_Button_21.PerformClick()))
@@ -504,7 +434,7 @@ Public Class SalesTests
         Sold("7003", "Panadol", 9, 2.5D, employee:="nurse")
         Sold("7004", "Panadol", 9, 2.5D, day:=Date.Today.AddDays(-1).ToLongDateString())
         AtCounter(Sub(pm)
-                      Open(Sub() pm.ITalk_Button_125.PerformClick(), "counter_sales",
+                      WithDialog(Sub() pm.ITalk_Button_125.PerformClick(), "counter_sales",
                            Sub(f)
                                Dim cs = DirectCast(f, counter_sales)
                                cs.ITalk_Button_11.PerformClick() ' Today's Sales
@@ -521,7 +451,7 @@ Public Class SalesTests
         Receipts(False)
         Dim bill = ""
         Dim m = TypeSignIn("PHARMACY USER")
-        Open(Sub() m.ITalk_Button_23.PerformClick(), "multi_new_countersales",
+        WithDialog(Sub() m.ITalk_Button_23.PerformClick(), "multi_new_countersales",
              Sub(f)
                  Dim mn = DirectCast(f, multi_new_countersales)
                  mn.AddFomrToolStripMenuItem.PerformClick() ' New Counter Sale
@@ -529,7 +459,7 @@ Public Class SalesTests
                  Assert.True(PumpUntil(Function() mc.Label7.Text.Length = 5), "no bill number")
                  Assert.Equal("admin", mc.Label9.Text)
                  mc.ComboBox2.Text = "Panadol"
-                 Open(Sub() mc.Button8.PerformClick(), "multi_popcounterchange",
+                 WithDialog(Sub() mc.Button8.PerformClick(), "multi_popcounterchange",
                       Sub(p)
                           DirectCast(p, multi_popcounterchange).NumericUpDown4.Value = 3
                           Assert.Equal("", Messages(Sub() DirectCast(p, multi_popcounterchange).ITalk_Button_21.PerformClick()))
@@ -554,7 +484,7 @@ Public Class SalesTests
         Sold("5001", "Panadol", 2, 2.5D, customer:="Customer5001_Mensah Kofi_R1")
         Sold("5002", "Panadol", 1, 2.5D, employee:="nurse", customer:="Customer5002_Owusu Ama_R2")
         AtPharmacy(Sub(pm)
-                       Open(Sub() Raise(pm, "MetroTile8_Click"), "all_transaction",
+                       WithDialog(Sub() Raise(pm, "MetroTile8_Click"), "all_transaction",
                             Sub(f)
                                 Dim at = DirectCast(f, all_transaction)
                                 Assert.Equal({"All", "admin", "nurse"}, at.ComboBox12.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())

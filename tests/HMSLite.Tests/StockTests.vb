@@ -63,60 +63,6 @@ Public Class StockTests
         Return list.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Any(Function(s) s.Text = text))
     End Function
 
-    ''' <summary>
-    ''' Runs the action and answers the file dialog it opens (Save or Open) with the given path, typed
-    ''' into the dialog's name box and confirmed with its button.
-    ''' </summary>
-    Private Shared Sub WithFile(action As Action, file As String)
-        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
-                                       Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
-                                       CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = file
-                                       CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' As WithDialog, but leaves message boxes to the sign-in's own answering, so that every text
-    ''' shown in the test comes back from SignInTo in order.
-    ''' </summary>
-    Private Shared Sub Dialog(action As Action, formName As String, onOpen As Action(Of Form))
-        Dim t As New Timer With {.Interval = 100}
-        Dim failure As Exception = Nothing
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = formName AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Try
-                                   onOpen(f)
-                               Catch ex As Exception
-                                   failure = ex
-                               End Try
-                               f.Close()
-                           End Sub
-        t.Start()
-        Try
-            action()
-            PumpUntil(Function() False, 200)
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-    End Sub
-
     Private Shared Function Fresh(name As String) As String
         Dim p = Path.Combine(Work, name)
         If File.Exists(p) Then File.Delete(p)
@@ -125,9 +71,10 @@ Public Class StockTests
 
     ''' <summary>Opens "Receive Items" (add_item) from the Home tile, with an empty cart once its lists are loaded.</summary>
     Private Shared Function AtReceiving(onOpen As Action(Of add_item)) As String
-        Return AtInventory(Sub(pm)
+        Dim inner = ""
+        Return Said(AtInventory(Sub(pm)
                                pm.HomeToolStripMenuItem.PerformClick()
-                               Dialog(Sub() pm.MetroTile9.PerformClick(), "add_item",
+                               inner = WithDialog(Sub() pm.MetroTile9.PerformClick(), "add_item",
                                           Sub(f)
                                               Dim a = DirectCast(f, add_item)
                                               Assert.True(PumpUntil(Function() Not a.automa.IsBusy), "lists did not load")
@@ -135,7 +82,7 @@ Public Class StockTests
                                               a.ListView1.Items.Clear()
                                               onOpen(a)
                                           End Sub)
-                           End Sub)
+                           End Sub), inner)
     End Function
 
     ''' <summary>
@@ -181,12 +128,12 @@ Public Class StockTests
                         Assert.Equal(3, pm.MetroTabControl2.TabPages.Count)
 
                         Dim seen = ""
-                        Dialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
+                        WithDialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
                         pm.ITalk_Button_11.PerformClick()
-                        Dialog(Sub() pm.ITalk_Button_18.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
+                        WithDialog(Sub() pm.ITalk_Button_18.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
                         pm.HomeToolStripMenuItem.PerformClick()
-                        Dialog(Sub() pm.MetroTile7.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
-                        Dialog(Sub() pm.MetroTile9.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
+                        WithDialog(Sub() pm.MetroTile7.PerformClick(), "all_stock_changes", Sub(f) seen &= f.Name & ";")
+                        WithDialog(Sub() pm.MetroTile9.PerformClick(), "add_item", Sub(f) seen &= f.Name & ";")
                         Assert.Equal("all_stock_changes;add_item;all_stock_changes;add_item;", seen)
 
                         AddHandler pm.FormClosing, Sub() closed = True
@@ -270,6 +217,7 @@ Public Class StockTests
     Public Sub P5_ReceivedCartLandsInInventoryAndStocktrailWithItsPrices()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 20, 3D, 5D)
+        Dim confirmed = ""
         Dim text = AtReceiving(Sub(a)
                                    a.MetroTextBox4.Text = "INV-77"
                                    a.MetroTextBox1.Text = "MedSupply"
@@ -281,7 +229,7 @@ Public Class StockTests
                                    Assert.Equal("Amoxil 500", a.ComboBox2.Text)
                                    a.NumericUpDown4.Value = 5
                                    a.NumericUpDown6.Value = 6
-                                   Dialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
+                                   confirmed = WithDialog(Sub() Enter(a.NumericUpDown6), "drugpriceconfirm", Sub(d) DirectCast(d, drugpriceconfirm).ITalk_Button_11.PerformClick())
                                    ' A third line put in twice: the repeat turns salmon and is listed as a duplicate;
                                    ' both are taken out again from the cart's menu.
                                    Line(a, "X9", "Mistake", "none", 1, 1D, 1D)
@@ -297,7 +245,7 @@ Public Class StockTests
                                    Next
                                    ' Edit: the first line's quantity becomes 12.
                                    RightClick(a.ListView1, Row(a.ListView1, "N1"))
-                                   Dialog(Sub() a.EditToolStripMenuItem.PerformClick(), "receive_stock_edit",
+                                   WithDialog(Sub() a.EditToolStripMenuItem.PerformClick(), "receive_stock_edit",
                                               Sub(f)
                                                   Dim ed = DirectCast(f, receive_stock_edit)
                                                   ed.NumericUpDown4.Value = 12
@@ -309,10 +257,9 @@ Public Class StockTests
 
                                    a.ITalk_Button_21.PerformClick()
                                    Assert.Equal(0, a.ListView1.Items.Count)
-                               End Sub).Split(ControlChars.Lf)
-        Assert.Equal(2, text.Length)
-        Assert.StartsWith("Selling price changed from 5.00 to 6", text(0))
-        Assert.Equal("Stock successfully been received into shop", text(1))
+                               End Sub)
+        Assert.StartsWith("Selling price changed from 5.00 to 6", confirmed)
+        Assert.Equal("Stock successfully been received into shop", text)
         Assert.Equal(12, Num("select qty from inventory where itemcode='N1'"))
         Assert.Equal(3.5D, Num("select sellingprice from inventory where itemcode='N1'"))
         Assert.Equal(2D, Num("select costprice from inventory where itemcode='N1'"))
@@ -418,16 +365,17 @@ Public Class StockTests
 
     ''' <summary>Opens "Quick Add" on the Stock list and hands it over once its lists are loaded.</summary>
     Private Shared Function AtQuickAdd(onOpen As Action(Of quickstockadd)) As String
-        Return AtInventory(Sub(pm)
+        Dim inner = ""
+        Return Said(AtInventory(Sub(pm)
                                StockList(pm)
-                               Dialog(Sub() pm.ITalk_Button_17.PerformClick(), "quickstockadd",
+                               inner = WithDialog(Sub() pm.ITalk_Button_17.PerformClick(), "quickstockadd",
                                           Sub(f)
                                               Dim q = DirectCast(f, quickstockadd)
                                               Assert.True(PumpUntil(Function() Not q.automa.IsBusy), "lists did not load")
                                               PumpUntil(Function() False, 200)
                                               onOpen(q)
                                           End Sub)
-                           End Sub)
+                           End Sub), inner)
     End Function
 
     <Fact>
@@ -464,12 +412,12 @@ Public Class StockTests
     End Sub
 
     ''' <summary>Double-clicks the item's row on the Stock list and hands update_Stock_Info over.</summary>
-    Private Shared Sub Adjust(pm As pharmacy_main, code As String, onOpen As Action(Of update_Stock_Info))
+    Private Shared Function Adjust(pm As pharmacy_main, code As String, onOpen As Action(Of update_Stock_Info)) As String
         Dim r = Row(pm.inventory_list, code)
         r.Focused = True
         r.Selected = True
-        Dialog(Sub() Fire(pm.inventory_list, "OnDoubleClick", EventArgs.Empty), "update_Stock_Info", Sub(f) onOpen(DirectCast(f, update_Stock_Info)))
-    End Sub
+        Return WithDialog(Sub() Fire(pm.inventory_list, "OnDoubleClick", EventArgs.Empty), "update_Stock_Info", Sub(f) onOpen(DirectCast(f, update_Stock_Info)))
+    End Function
 
     <Fact>
     Public Sub P10_AdjustingInAndOutChangesQtyAndLogsIt()
@@ -499,14 +447,15 @@ Public Class StockTests
     Public Sub P10_AdjustingOutBelowZeroIsRefused()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 4, 2D, 5D)
-        Dim text = AtInventory(Sub(pm)
-                                   StockList(pm)
-                                   Adjust(pm, "A1", Sub(u)
-                                                        u.RadioButton2.Checked = True
-                                                        u.NumericUpDown4.Value = 5
-                                                        u.ITalk_Button_11.PerformClick()
-                                                    End Sub)
-                               End Sub)
+        Dim text = ""
+        AtInventory(Sub(pm)
+                        StockList(pm)
+                        text = Adjust(pm, "A1", Sub(u)
+                                                    u.RadioButton2.Checked = True
+                                                    u.NumericUpDown4.Value = 5
+                                                    u.ITalk_Button_11.PerformClick()
+                                                End Sub)
+                    End Sub)
         Assert.Equal("Adjusting Out will make the total a negative", text)
         Assert.Equal(4, Num("select qty from inventory where itemcode='A1'"))
         Assert.Equal(0, Num("select count(*) from stockupdates"))
@@ -529,7 +478,7 @@ Public Class StockTests
                         StockList(pm)
                         RightClick(pm.inventory_list, Row(pm.inventory_list, "A1"))
                         Assert.True(pm.inventory_cms.Visible)
-                        Dialog(Sub() pm.ViewStockTrailOfProductToolStripMenuItem.PerformClick(), "stock_trail_product",
+                        WithDialog(Sub() pm.ViewStockTrailOfProductToolStripMenuItem.PerformClick(), "stock_trail_product",
                                    Sub(f)
                                        Dim t = DirectCast(f, stock_trail_product)
                                        Assert.True(PumpUntil(Function() Not t.stockmanualupdates.IsBusy AndAlso t.ITalk_Listview3.Items.Count = 3), "trail did not load")
@@ -543,7 +492,8 @@ Public Class StockTests
 
     ''' <summary>Opens "Stock Take" (all_stock_changes) from the Inventory section.</summary>
     Private Shared Function AtStockTake(onOpen As Action(Of all_stock_changes)) As String
-        Return AtInventory(Sub(pm) Dialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) onOpen(DirectCast(f, all_stock_changes))))
+        Dim inner = ""
+        Return Said(AtInventory(Sub(pm) inner = WithDialog(Sub() pm.ITalk_Button_15.PerformClick(), "all_stock_changes", Sub(f) onOpen(DirectCast(f, all_stock_changes)))), inner)
     End Function
 
     <Fact>
@@ -574,7 +524,7 @@ Public Class StockTests
                         sc.ITalk_TabControl1.SelectedTab = sc.TabPage1
                         sc.ITalk_Button_11.PerformClick()
                         RightClick(sc.ListView1, sc.ListView1.Items(0))
-                        Dialog(Sub() sc.ViewSaleHistoryToolStripMenuItem.PerformClick(), "stock_item_sale_issues",
+                        WithDialog(Sub() sc.ViewSaleHistoryToolStripMenuItem.PerformClick(), "stock_item_sale_issues",
                                    Sub(f)
                                        Dim h = DirectCast(f, stock_item_sale_issues)
                                        bills = h.ITalk_Listview5.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()

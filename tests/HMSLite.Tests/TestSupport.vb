@@ -54,16 +54,23 @@ Public Module TestSupport
         Return cond()
     End Function
 
+    ''' <summary>How many of Messages and WithDialog are running, one inside another.</summary>
+    Private Depth As Integer
+
     ''' <summary>
     ''' Runs the action and answers every message box it shows (OK, or the given button), from a
-    ''' timer on this thread; returns the texts shown, one a line.
+    ''' timer on this thread; returns the texts shown, one a line. Only the innermost running
+    ''' helper answers, so nested helpers never race for one box.
     ''' </summary>
     Public Function Messages(action As Action, Optional answer As DialogResult = DialogResult.OK) As String
+        Depth += 1
+        Dim level = Depth
         Dim seen As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
+                               If Depth <> level Then Return
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
                                        seen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                                        f.DialogResult = answer
                                    End If
@@ -76,38 +83,73 @@ Public Module TestSupport
         Finally
             t.Stop()
             t.Dispose()
+            Depth -= 1
         End Try
         Return String.Join(vbLf, seen)
     End Function
 
     ''' <summary>
     ''' Runs the action, which opens a form named formName modally; once it is shown, onOpen looks at
-    ''' it, then it is closed. Message boxes on the way are answered OK; returns their texts.
+    ''' it, then it is closed (a form that closed itself is left closed). Message boxes on the way
+    ''' that no inner helper answers are answered with the given button; returns their texts.
     ''' </summary>
-    Public Function WithDialog(action As Action, formName As String, onOpen As Action(Of Form)) As String
+    Public Function WithDialog(action As Action, formName As String, onOpen As Action(Of Form), Optional answer As DialogResult = DialogResult.OK) As String
         Dim t As New Timer With {.Interval = 100}
         Dim failure As Exception = Nothing
+        Dim opened = False
         AddHandler t.Tick, Sub()
                                Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = formName AndAlso x.Visible)
                                If f Is Nothing Then Return
                                t.Stop()
+                               opened = True
                                Try
                                    onOpen(f)
                                Catch ex As Exception
                                    failure = ex
                                End Try
-                               f.Close()
+                               If Not f.IsDisposed AndAlso f.Visible Then f.Close()
                            End Sub
         t.Start()
         Dim text As String
         Try
-            text = Messages(action)
+            text = Messages(action, answer)
         Finally
             t.Stop()
             t.Dispose()
         End Try
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Assert.True(opened, formName & " did not open")
         Return text
+    End Function
+
+    ''' <summary>
+    ''' Runs the action and answers each file dialog it opens (Save or Open) with the given path,
+    ''' typed into the dialog's name box and confirmed with its button.
+    ''' </summary>
+    Public Sub WithFile(action As Action, file As String)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                                       Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
+                                       CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = file
+                                       CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The texts that nested helpers returned, the empty ones left out, one a line.</summary>
+    Public Function Said(ParamArray texts() As String) As String
+        Return String.Join(vbLf, texts.Where(Function(t) t <> ""))
     End Function
 
     ''' <summary>Calls a form's own (private) handler by name, as its Handles clause would.</summary>
