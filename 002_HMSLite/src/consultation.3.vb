@@ -283,7 +283,8 @@ Partial Public Class consultation
                                 lv = ListView1.Items.Add(word)
                                 lv.ImageIndex = 0
                                 ' Running the dedupe after every add keeps each text in the list
-                                ' at most once at any moment.
+                                ' at most once, but for the add a box's handler makes when it is
+                                ' checked here, which the dedupe of every list below removes.
                                 checkduplicate(ListView1)
                             End If
                         End If
@@ -435,6 +436,9 @@ Partial Public Class consultation
                 Next
 
             End If
+            For Each listed As ListView In {ListView1, ListView2, ListView3, ListView4, ListView5, ListView6, ListView7}
+                checkduplicate(listed)
+            Next
             SplashScreenManager.CloseForm(False)
         Catch ex As MySqlException
             SplashScreenManager.CloseForm(False)
