@@ -206,7 +206,9 @@ Partial Public Class accounts_main
 
             idek = 0
             ' lvis is shared by every sheet. It is cleared so rows from the previous listing are
-            ' not written again.
+            ' not written again. The listing is copied on the UI thread: under Mono a cloned item's
+            ' new sub-items redraw the list on screen it came from.
+            Invoke(Sub()
             lvis.Items.Clear()
 
             If arraylistt2(z) = "Reg_Consultation" Then
@@ -261,6 +263,7 @@ Partial Public Class accounts_main
                 Next
 
             End If
+            End Sub)
 
             ' The sheet is found by its default name, so with sheetcounter 3 it looks up "Sheet3".
             ' This lookup works only because each sheet is renamed after it is filled, and a

@@ -75,7 +75,7 @@ Public Class AccountsTests
     ''' <summary>
     ''' Runs an export and counts the changes of accounts_main's status label and progress bar made
     ''' on the form's thread and on another (an export's worker that sets them paints from its own
-    ''' thread, which can fail at random).
+    ''' thread, which can fail at random). Any other control the worker touches throws meanwhile.
     ''' </summary>
     Private Shared Function BarAndLabelUpdates(am As accounts_main, export As Action) As (onForm As Integer, offForm As Integer)
         Dim onForm = 0, offForm = 0
@@ -86,9 +86,11 @@ Public Class AccountsTests
         Dim bar As InvalidateEventHandler = Sub(s, e) changed()
         AddHandler am.ToolStripStatusLabel3.TextChanged, label
         AddHandler am.ToolStripProgressBar1.ProgressBar.Invalidated, bar
+        Control.CheckForIllegalCrossThreadCalls = True
         Try
             export()
         Finally
+            Control.CheckForIllegalCrossThreadCalls = False
             RemoveHandler am.ToolStripStatusLabel3.TextChanged, label
             RemoveHandler am.ToolStripProgressBar1.ProgressBar.Invalidated, bar
         End Try
