@@ -138,9 +138,10 @@ Public Class NoticeTests
                        Sub(q)
                            Dim qv = CType(q, quickview)
                            Assert.True(PumpUntil(Function() qv.MetroGrid2.Rows.Count = 1, 5000), "birthday list did not load")
-                           Raise(qv, "MetroGrid2_CellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
+                           GetType(DataGridView).GetMethod("OnCellMouseUp", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(qv.MetroGrid2, New Object() {New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))})
+                           Assert.True(PumpUntil(Function() qv.ContextMenuStrip1.Visible, 3000), "menu did not open")
                            qv.ContextMenuStrip1.Close()
-                           Raise(qv, "SendMessageToolStripMenuItem_Click")
+                           qv.SendMessageToolStripMenuItem.PerformClick()
                        End Sub)
         Finally
             f.Close()
