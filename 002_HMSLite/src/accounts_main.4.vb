@@ -360,10 +360,12 @@ Partial Public Class accounts_main
     End Sub
 
     ''' <summary>
-    ''' Runs on the UI thread, so the worker's progress reaches the bar and the label only here. A
-    ''' report of 0 starts a sheet and carries its name and row count.
+    ''' Both exports' progress (runmerge2's too): ProgressPercentage carries the row count, and the
+    ''' maximum is the current sheet's row total. Runs on the UI thread, so the workers' progress
+    ''' reaches the bar and the label only here. A report of 0 starts a sheet and carries its name
+    ''' and row count.
     ''' </summary>
-    Private Sub runmerge_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles runmerge.ProgressChanged
+    Private Sub runmerge_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles runmerge.ProgressChanged, runmerge2.ProgressChanged
         ToolStripProgressBar1.Value = e.ProgressPercentage
         If e.ProgressPercentage = 0 Then
             ToolStripProgressBar1.Maximum = e.UserState(1)

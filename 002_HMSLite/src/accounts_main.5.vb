@@ -197,21 +197,6 @@ Partial Public Class accounts_main
 
     End Sub
 
-    ''' <summary>
-    ''' ProgressPercentage carries the row count here, and the maximum is the current report's row
-    ''' total. Runs on the UI thread, so the worker's progress reaches the bar and the label only
-    ''' here; a report of 0 starts a sheet and carries its name and row count.
-    ''' </summary>
-    Private Sub runmerge2_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles runmerge2.ProgressChanged
-        ToolStripProgressBar1.Value = e.ProgressPercentage
-        If e.ProgressPercentage = 0 Then
-            ToolStripProgressBar1.Maximum = e.UserState(1)
-            ToolStripStatusLabel3.Text = "Extracting " & e.UserState(0)
-            Exit Sub
-        End If
-        ToolStripStatusLabel3.Text = "Extracted    " & e.ProgressPercentage.ToString() & "    of    " & ToolStripProgressBar1.Maximum
-    End Sub
-
     Private Sub runmerge2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles runmerge2.RunWorkerCompleted
         If e.Error IsNot Nothing Then
             MsgBox(e.Error.ToString)
