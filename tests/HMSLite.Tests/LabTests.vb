@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports HMS_Lite
 
 ''' <summary>
@@ -58,16 +57,11 @@ Public Class LabTests
         Assert.NotNull(item)
         item.Focused = True
         Dim b = item.Bounds
-        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, New Object() {New MouseEventArgs(MouseButtons.Right, 1, b.X + 5, b.Y + b.Height \ 2, 0)})
+        Fire(list, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, b.X + 5, b.Y + b.Height \ 2, 0))
         Assert.True(PumpUntil(Function() menu.Visible, 3000), "menu did not open")
         Assert.True(item.Selected)
         menu.Close()
         PumpUntil(Function() False, 100)
-    End Sub
-
-    ''' <summary>Raises the control's own DoubleClick, as a double-click on it does.</summary>
-    Private Shared Sub DoubleClick(c As Control)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
     Private Shared Sub RightClick(ls As lab_screen, recordid As String)
@@ -164,7 +158,7 @@ Public Class LabTests
                                 Dim sc = CType(s, search_customer)
                                 sc.MetroGrid1gate.ClearSelection()
                                 sc.MetroGrid1gate.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "REG-3").Selected = True
-                                DoubleClick(sc.MetroGrid1gate)
+                                Fire(sc.MetroGrid1gate, "OnDoubleClick", EventArgs.Empty)
                             End Sub)
                         Assert.Equal("Mensah Kofi_REG-3", nf.ComboBox6.Text)
                         Assert.Equal("Kofi|Mensah|Male|34|0241111111|kofi@reg.test|Insured|NHIS-3",
@@ -435,7 +429,7 @@ Public Class LabTests
                 Assert.Equal("V-9", ls.MetroGrid3.Rows(0).Cells(2).Value)
 
                 ' A right-click on the request opens its menu; Enter Results opens requested_test.
-                GetType(DataGridView).GetMethod("OnCellMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ls.MetroGrid3, New Object() {New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))})
+                Fire(ls.MetroGrid3, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
                 Assert.True(PumpUntil(Function() ls.requestedStrip2.Visible, 3000), "request menu did not open")
                 ls.requestedStrip2.Close()
                 text = WithDialog(Sub() ls.EnterResultsToolStripMenuItem.PerformClick(), "requested_test",
@@ -470,7 +464,7 @@ Public Class LabTests
                 ls.ClinicalsToolStripMenuItem.PerformClick()
                 ls.Button2.PerformClick()
                 Assert.Equal(0, ls.MetroGrid3.Rows.Count)
-                text = Messages(Sub() DoubleClick(ls.MetroGrid3))
+                text = Messages(Sub() Fire(ls.MetroGrid3, "OnDoubleClick", EventArgs.Empty))
                 text2 = Messages(Sub() ls.MarkAsDoneToolStripMenuItem.PerformClick())
             End Sub)
         Assert.Equal("Select a record first" & vbLf & "Select a record first", Said(text, text2, shown))

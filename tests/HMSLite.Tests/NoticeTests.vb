@@ -138,7 +138,7 @@ Public Class NoticeTests
                        Sub(q)
                            Dim qv = CType(q, quickview)
                            Assert.True(PumpUntil(Function() qv.MetroGrid2.Rows.Count = 1, 5000), "birthday list did not load")
-                           GetType(DataGridView).GetMethod("OnCellMouseUp", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(qv.MetroGrid2, New Object() {New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))})
+                           Fire(qv.MetroGrid2, "OnCellMouseUp", New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)))
                            Assert.True(PumpUntil(Function() qv.ContextMenuStrip1.Visible, 3000), "menu did not open")
                            qv.ContextMenuStrip1.Close()
                            qv.SendMessageToolStripMenuItem.PerformClick()

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports HMS_Lite
 
 ''' <summary>002, P1-P17: pharmacy stock, from the PHARMACY sign-in (pharmacy_main and the forms it opens).</summary>
@@ -41,11 +40,6 @@ Public Class StockTests
     Private Shared Sub StockList(pm As pharmacy_main)
         pm.ITalk_Button_12.PerformClick()
         pm.ITalk_Button_16.PerformClick()
-    End Sub
-
-    ''' <summary>Raises a control's own event (OnKeyDown, OnMouseUp, OnDoubleClick, OnClick) as Windows Forms does.</summary>
-    Private Shared Sub Fire(c As Control, onEvent As String, e As EventArgs)
-        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
     Private Shared Sub Enter(c As Control)

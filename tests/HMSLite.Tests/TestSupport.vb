@@ -152,6 +152,11 @@ Public Module TestSupport
         Return String.Join(vbLf, texts.Where(Function(t) t <> ""))
     End Function
 
+    ''' <summary>Raises a control's own event (OnKeyDown, OnMouseUp, OnDoubleClick, OnCellMouseUp, ...) as Windows Forms does.</summary>
+    Public Sub Fire(c As Control, onEvent As String, e As EventArgs)
+        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
     ''' <summary>Calls a form's own (private) handler by name, as its Handles clause would.</summary>
     Public Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, New Object() {target, If(e, EventArgs.Empty)})
