@@ -337,14 +337,15 @@ Partial Public Class consultation
         ' writes nothing for an existing allergy.
         allergyitem = ListView11.Items.Add(ComboBox18.Text)
         allergyitem.SubItems.Add(ComboBox19.Text)
-        ' If none of the three severity buttons is checked, no subitem is added here. TextBox6's
-        ' comment then lands in the severity column.
+        ' If none of the three severity buttons is checked, the severity column stays empty.
         If RadioButton11.Checked Then
             allergyitem.SubItems.Add(RadioButton11.Text)
         ElseIf RadioButton8.Checked Then
             allergyitem.SubItems.Add(RadioButton8.Text)
         ElseIf RadioButton12.Checked Then
             allergyitem.SubItems.Add(RadioButton12.Text)
+        Else
+            allergyitem.SubItems.Add("")
         End If
         allergyitem.SubItems.Add(TextBox6.Text)
         Dim severit As String = ""

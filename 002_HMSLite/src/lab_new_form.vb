@@ -557,8 +557,8 @@ Public Class lab_new_form
         If param4 = "Insured" Then
             TextBox3.Visible = True
             TextBox3.Text = param6
-            NumericUpDown1.Value = param15
         End If
+        NumericUpDown1.Value = param15
 
         TextBox5.Text = param7
         TextBox6.Text = param8

@@ -400,7 +400,10 @@ Public Class ClinicTests
                                         c.ITalk_TabControl1.SelectedTab = c.TabPage14
                                         c.ComboBox18.Text = "Peanuts"
                                         c.ComboBox19.Text = "Swelling"
+                                        c.TextBox6.Text = "After a meal"
                                         c.ITalk_Button_211.PerformClick()
+                                        ' The new row shows an empty Severity and the comment under Comment.
+                                        Assert.Equal("Peanuts|Swelling||After a meal", String.Join("|", c.ListView11.Items.Cast(Of ListViewItem).Last().SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(x) x.Text)))
                                     End Sub))
 
         ' The doctor's screen and the consultation list the patient's allergies.

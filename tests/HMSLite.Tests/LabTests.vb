@@ -208,6 +208,8 @@ Public Class LabTests
                         ' The client is registered with an open visit; the update keeps the record it opened.
                         Assert.Equal("LABS-3101", nf.TextBox1.Text)
                         Assert.Equal("Haematology", nf.ListView1.Items(0).Text)
+                        ' A Not Insured client's stored amount is shown, so the update keeps it.
+                        Assert.Equal(10D, nf.NumericUpDown1.Value)
                         nf.ComboBox5.Text = "Mensah-Bonsu"
                         nf.TextBox4.Text = "0559999999"
                         nf.Button2.PerformClick()
@@ -228,7 +230,7 @@ Public Class LabTests
                 Assert.NotNull(Row(ls, newid))
             End Sub)
         Assert.Equal("Update Sucessful" & vbLf & "Sucess", Said(text, text2, shown))
-        Assert.Equal("Mensah-Bonsu|0559999999|Completed", Scalar("select concat_ws('|',surname,sms,check2) from lab_client where recordid='LABS-3101'"))
+        Assert.Equal("Mensah-Bonsu|0559999999|Completed|10.00", Scalar("select concat_ws('|',surname,sms,check2,amountpaid) from lab_client where recordid='LABS-3101'"))
         Assert.Equal(2L, CLng(Scalar("select count(*) from lab_client where clientid='Mensah Kofi_REG-31' and surname='Mensah-Bonsu'")))
     End Sub
 
