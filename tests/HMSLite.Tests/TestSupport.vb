@@ -66,23 +66,21 @@ Public Module TestSupport
         Depth += 1
         Dim level = Depth
         Dim seen As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               If Depth <> level Then Return
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
-                                       seen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                                       f.DialogResult = answer
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
         Try
-            action()
-            PumpUntil(Function() False, 300)
+            WhileTicking(100, Sub()
+                                  If Depth <> level Then Return
+                                  For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
+                                          seen.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                          f.DialogResult = answer
+                                      End If
+                                  Next
+                              End Sub,
+                         Sub()
+                             action()
+                             PumpUntil(Function() False, 300)
+                         End Sub)
         Finally
-            t.Stop()
-            t.Dispose()
             Depth -= 1
         End Try
         Return String.Join(vbLf, seen)
@@ -94,29 +92,22 @@ Public Module TestSupport
     ''' that no inner helper answers are answered with the given button; returns their texts.
     ''' </summary>
     Public Function WithDialog(action As Action, formName As String, onOpen As Action(Of Form), Optional answer As DialogResult = DialogResult.OK) As String
-        Dim t As New Timer With {.Interval = 100}
         Dim failure As Exception = Nothing
         Dim opened = False
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = formName AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               opened = True
-                               Try
-                                   onOpen(f)
-                               Catch ex As Exception
-                                   failure = ex
-                               End Try
-                               If Not f.IsDisposed AndAlso f.Visible Then f.Close()
-                           End Sub
-        t.Start()
-        Dim text As String
-        Try
-            text = Messages(action, answer)
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
+        Dim text As String = Nothing
+        WhileTicking(100, Sub()
+                              If opened Then Return
+                              Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = formName AndAlso x.Visible)
+                              If f Is Nothing Then Return
+                              opened = True
+                              Try
+                                  onOpen(f)
+                              Catch ex As Exception
+                                  failure = ex
+                              End Try
+                              If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                          End Sub,
+                     Sub() text = Messages(action, answer))
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Assert.True(opened, formName & " did not open")
         Return text
@@ -128,16 +119,21 @@ Public Module TestSupport
     ''' </summary>
     Public Sub WithFile(action As Action, file As String)
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
-                                       Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
-                                       CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = file
-                                       CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
-                                   End If
-                               Next
-                           End Sub
+        WhileTicking(200, Sub()
+                              For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                  If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                                      Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
+                                      CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = file
+                                      CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                                  End If
+                              Next
+                          End Sub, action)
+    End Sub
+
+    ''' <summary>Runs the action while a timer on this thread calls tick every interval milliseconds.</summary>
+    Private Sub WhileTicking(interval As Integer, tick As Action, action As Action)
+        Dim t As New Timer With {.Interval = interval}
+        AddHandler t.Tick, Sub() tick()
         t.Start()
         Try
             action()
