@@ -124,6 +124,9 @@ Public Class Form1
             End With
 
         Catch ex As Exception
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            mysqlconn4.Close()
         End Try
         ' The timer is re-enabled even when the query failed, so a failed refresh is simply tried
         ' again on the next cycle.
@@ -208,7 +211,7 @@ Public Class Form1
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' RunWorkerCompleted runs on the UI thread. On failure the app closes; on success the
         ' first counts appear after one full countdown.
-        If errorstate = 1 Then
+        If errorstate = 1 OrElse e.Error IsNot Nothing Then
             MessageBox.Show("Cannot connect to database..Check Server Credentials and Username")
             Me.Close()
         Else
