@@ -87,7 +87,7 @@ Partial Public Class pharmacy_main
         e.Graphics.DrawString(My.Settings.companyaddress, hfsh, Brushes.Black, centerx, topMargin + 50)
 
         m = e.PageBounds.Width / 2
-        sizeofstring = e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "Email:" & My.Settings.shopemail, heddd)
+        sizeofstring = e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, heddd)
         centerx = (m - (sizeofstring.Width / 2))
         e.Graphics.DrawString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, heddd, Brushes.Black, centerx, topMargin + 70)
 
@@ -136,10 +136,10 @@ Partial Public Class pharmacy_main
         ' Resumes at CurrRow, so each page continues where the last one stopped; callers must
         ' reset CurrRow to 0 before Print. The header block above is drawn again on every page.
         For i = CurrRow To z
-            ' Stops when another two rows would reach the footer band, which starts 175 above the
-            ' page bottom. For example, on a page 1100 high, rows stop once yPos plus twice the
-            ' row height passes 925.
-            If yPos + rowHeight + rowHeight > e.PageBounds.Height - 175 Then
+            ' Stops when another two rows and the 120-high totals block would reach the footer band,
+            ' which starts 175 above the page bottom. For example, on a page 1100 high, rows stop
+            ' once yPos plus twice the row height passes 805.
+            If yPos + rowHeight + rowHeight + 120 > e.PageBounds.Height - 175 Then
                 ' Saves the first unprinted row so the next PrintPage call starts there. The
                 ' totals and footer below are still drawn on this page.
                 CurrRow = i
@@ -182,7 +182,7 @@ Partial Public Class pharmacy_main
         e.Graphics.DrawLine(pn, 10, yPos + 100, 815, yPos + 100)
         yPos = yPos + 120
         m = e.PageBounds.Width / 2
-        sizeofstring = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", heddd)
+        sizeofstring = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", factr)
         centerx = (m - (sizeofstring.Width / 2))
         e.Graphics.DrawString("Thank You for your business. We are always at your Service", factr, Brushes.Black, centerx, e.PageBounds.Height - 165)
 
@@ -198,13 +198,20 @@ Partial Public Class pharmacy_main
         e.Graphics.DrawString(My.Settings.companyaddress, heddd, Brushes.Black, centerx, e.PageBounds.Height - 80)
 
         m = e.PageBounds.Width / 2
-        sizeofstring = e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "  Email:" & My.Settings.shopemail & "", factr)
+        sizeofstring = e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "  Email:" & My.Settings.shopemail & "", heddd)
         centerx = (m - (sizeofstring.Width / 2))
         e.Graphics.DrawString("Tel:" & My.Settings.shoptelno & "  Email:" & My.Settings.shopemail & "", heddd, Brushes.Black, centerx, e.PageBounds.Height - 60)
+        bHdr.Dispose() : hft.Dispose() : hfsh.Dispose() : heddd.Dispose() : factr.Dispose() : facto.Dispose()
+        head.Dispose() : heda.Dispose() : alf.Dispose() : aligningg.Dispose() : pn.Dispose() : thickPen.Dispose()
     End Sub
     Public Sub Printroller()
         Try
             pdroller = New PrintDocument()
+            With pdroller.DefaultPageSettings
+                .Color = False
+                .PaperSize = New PaperSize("Roll Paper", 314, 500)
+                .Landscape = False
+            End With
             pdroller.DocumentName = "Receipt"
             Ratio = 1
             ' Starts the next print job from the first item row.
@@ -219,6 +226,7 @@ Partial Public Class pharmacy_main
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
             resetme()
 
         End Try
@@ -250,6 +258,7 @@ Partial Public Class pharmacy_main
             resetme()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
             resetme()
         End Try
 
@@ -334,6 +343,8 @@ Partial Public Class pharmacy_main
             ' empty.
             MsgBox(ex.Message)
 
+        Finally
+            conr.Dispose()
         End Try
 
 
