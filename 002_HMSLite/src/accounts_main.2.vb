@@ -111,7 +111,7 @@ Partial Public Class accounts_main
 
                     ' Only this branch seeds accutal from the first row. In the other branches an
                     ' unset accutal never equals a date, so they start a new band instead.
-                    If count = 0 Then
+                    If count = 0 AndAlso accutal Is Nothing Then
                         accutal = dt.Rows(rw).Item("dateadded")
                         count = count + 1
                     End If
@@ -297,6 +297,7 @@ Partial Public Class accounts_main
         Catch ex As Exception
             ' This closes the splash opened before the Try so it does not stay over the form after
             ' an error.
+            If dbconnect.State = ConnectionState.Open Then dbconnect.Close()
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
 
