@@ -16,8 +16,9 @@ Partial Public Class add_item
         End If
 
         Dim strFileExtension = System.IO.Path.GetExtension(a(0))
-        Select Case strFileExtension
-            Case "xlsx", "xls"
+        Select Case strFileExtension.ToLowerInvariant()
+            Case ".xlsx", ".xls"
+            Case Else
                 Return
         End Select
 
@@ -134,10 +135,10 @@ Partial Public Class add_item
     Private Sub add_item_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
         Me.WindowState = FormWindowState.Maximized
-        ' The value is twelve digits: day, month and two-digit year, then the hour on a 12-hour
+        ' The value is twelve digits: day, month and two-digit year, then the hour on a 24-hour
         ' clock, minutes and seconds.
-        MetroTextBox2.Text = DateTime.Now.ToString("ddMMyyhhmmss")
-        MetroTextBox4.Text = DateTime.Now.ToString("ddMMyyhhmmss")
+        MetroTextBox2.Text = DateTime.Now.ToString("ddMMyyHHmmss")
+        MetroTextBox4.Text = DateTime.Now.ToString("ddMMyyHHmmss")
         ' The form needs AllowDrop set, or DragEnter and DragDrop are never raised.
         Me.AllowDrop = True
         ListView1.AllowDrop = True
