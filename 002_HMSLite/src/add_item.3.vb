@@ -18,7 +18,7 @@ Partial Public Class add_item
         Dim mydata As MySqlDataAdapter
         Dim my_dataset As New DataSet
         Dim auto_dt As New DataTable
-        mysqlconn = New MySqlConnection
+        Dim mysqlconn As New MySqlConnection
         mysqlconn.ConnectionString = connection
         Try
             mysqlconn.Open()
@@ -56,6 +56,8 @@ Partial Public Class add_item
             mysqlconn.Close()
         Catch myerror As MySqlException
             MsgBox(myerror.ToString)
+        Finally
+            mysqlconn.Close()
         End Try
     End Sub
 
@@ -144,6 +146,7 @@ Partial Public Class add_item
     ''' code. Any empty set leaves its strings as "".
     ''' </summary>
     Public Sub addtokartcheck()
+        Dim mysqlconsellingprice As New MySqlConnection
         Try
             SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
             SplashScreenManager.Default.SetWaitFormDescription("Adding to Cart")
@@ -157,7 +160,6 @@ Partial Public Class add_item
             Dim productnameexist As String = ""
             Dim itemcodedb As String = ""
             Dim productnamedb As String = ""
-            Dim mysqlconsellingprice As New MySqlConnection
             mysqlconsellingprice.ConnectionString = connection
             If mysqlconsellingprice.State = ConnectionState.Closed Then
                 mysqlconsellingprice.Open()
@@ -221,6 +223,7 @@ Partial Public Class add_item
             SplashScreenManager.CloseForm(False)
             MsgBox(myerror.ToString)
         Finally
+            mysqlconsellingprice.Close()
             SplashScreenManager.CloseForm(False)
         End Try
     End Sub
@@ -329,8 +332,8 @@ Partial Public Class add_item
                 command.Parameters.AddWithValue("@user", currentlyloggedInusername)
                 command.ExecuteNonQuery()
 
-                post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "PO" & Date.Now.ToString("ddMMyyyyhhmmss"), "000002-INVENTORY ACCOUNT", 0, CDec(qty * costprice), "Receiving Stock", currentlyloggedInusername)
-                post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "PO" & Date.Now.ToString("ddMMyyyyhhmmss"), "000001-CASH ACCOUNT", CDec(qty * costprice), 0, "Receiving Stock", currentlyloggedInusername)
+                post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "PO" & Date.Now.ToString("ddMMyyyyHHmmss"), "000002-INVENTORY ACCOUNT", 0, CDec(qty * costprice), "Receiving Stock", currentlyloggedInusername)
+                post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "PO" & Date.Now.ToString("ddMMyyyyHHmmss"), "000001-CASH ACCOUNT", CDec(qty * costprice), 0, "Receiving Stock", currentlyloggedInusername)
 
                 command = New MySqlCommand("INSERT INTO stocktrail (batchno,itemcode,productname,genericname,qty,invoiceno,stockvalue,stockvalueofprofit,sellingprice,costprice,addedby,dateadded,expiringdate,supplier,productcategory) values (@batchno,@itemcode,@productname,@genericname,@qty,@invoiceno,@stockvalue,@stockvalueofprofit,@sellingprice,@costprice,@addedby,@dateadded,@expiringdate,@supplier,@productcategory)", mysqlconrec)
                 command.Parameters.AddWithValue("@batchno", MetroTextBox2.Text)
@@ -361,8 +364,8 @@ Partial Public Class add_item
             ListView1.Items.Clear()
             ListView2.Items.Clear()
             calculateprofit()
-            MetroTextBox2.Text = DateTime.Now.ToString("ddMMyyhhmmss")
-            MetroTextBox4.Text = DateTime.Now.ToString("ddMMyyhhmmss")
+            MetroTextBox2.Text = DateTime.Now.ToString("ddMMyyHHmmss")
+            MetroTextBox4.Text = DateTime.Now.ToString("ddMMyyHHmmss")
             If automa.IsBusy = False Then automa.RunWorkerAsync()
         Catch ex As Exception
             SplashScreenManager.CloseForm(False)
@@ -411,6 +414,7 @@ Partial Public Class add_item
         If mysqlconn.State = ConnectionState.Closed Then
             mysqlconn.Open()
         End If
+        Try
         query = "select * from inventory where itemcode=@itemcode"
         data_select = New MySqlCommand
         data_select.CommandText = query
@@ -432,9 +436,9 @@ Partial Public Class add_item
             NumericUpDown5.Value = data_rdr.Item("costprice")
             NumericUpDown6.Value = data_rdr.Item("sellingprice")
             criticalvalue = data_rdr.Item("critical")
-            ' On "n/a" the picker keeps its current state and value.
+            ' On "n/a" the picker is unchecked.
             If data_rdr.Item("expiringdate") = "n/a" Or data_rdr.Item("expiringdate") = "N/A" Then
-
+                DateTimePicker1.Checked = False
             Else
                 DateTimePicker1.Checked = True
                 ' Only month and two-digit year are stored, so the day becomes 1. Any other text
@@ -442,8 +446,10 @@ Partial Public Class add_item
                 DateTimePicker1.Value = DateTime.ParseExact(data_rdr.Item("expiringdate"), "MM/yy", CultureInfo.InvariantCulture)
             End If
         End If
-        mysqlconn.Close()
         data_rdr.Close()
+        Finally
+        mysqlconn.Close()
+        End Try
         ' Only "Yes" or "No" change the radios. Any other stored value keeps the current choice.
         If criticalvalue = "Yes" Then
             MetroRadioButton1.Checked = True
@@ -475,6 +481,7 @@ Partial Public Class add_item
         If mysqlconn.State = ConnectionState.Closed Then
             mysqlconn.Open()
         End If
+        Try
         query = "select * from inventory where productname=@productname"
         data_select = New MySqlCommand
         data_select.CommandText = query
@@ -495,14 +502,16 @@ Partial Public Class add_item
             NumericUpDown6.Value = data_rdr.Item("sellingprice")
             criticalvalue = data_rdr.Item("critical")
             If data_rdr.Item("expiringdate") = "n/a" Or data_rdr.Item("expiringdate") = "N/A" Then
-
+                DateTimePicker1.Checked = False
             Else
                 DateTimePicker1.Checked = True
                 DateTimePicker1.Value = DateTime.ParseExact(data_rdr.Item("expiringdate"), "MM/yy", CultureInfo.InvariantCulture)
             End If
         End If
-        mysqlconn.Close()
         data_rdr.Close()
+        Finally
+        mysqlconn.Close()
+        End Try
         If criticalvalue = "Yes" Then
             MetroRadioButton1.Checked = True
         ElseIf criticalvalue = "No" Then
@@ -528,9 +537,9 @@ Partial Public Class add_item
     Sub genereateid()
 GenerateRndId:
         ComboBox1.Text = "BIC" + GenerateRandomString(5)
+        Dim mySqlConnector As New MySqlConnection
         Try
             Dim counter As Integer = 0
-            Dim mySqlConnector As New MySqlConnection
             mySqlConnector.ConnectionString = connection
             If mySqlConnector.State = ConnectionState.Closed Then
                 mySqlConnector.Open()
@@ -551,6 +560,7 @@ GenerateRndId:
         Catch sms_Error As MySqlException
             MsgBox(sms_Error.ToString)
         Finally
+            mySqlConnector.Close()
         End Try
     End Sub
 
@@ -623,7 +633,7 @@ GenerateRndId:
             automa.RunWorkerAsync()
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         End Try
 
     End Sub
