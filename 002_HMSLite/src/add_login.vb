@@ -84,7 +84,7 @@ Public Class add_login
             Catch ex As Exception
                 MsgBox(ex.ToString)
             Finally
-
+                If mysqlconn IsNot Nothing Then mysqlconn.Close()
             End Try
         ElseIf ITalk_Button_11.Text = "Update" Then
             Try
@@ -135,6 +135,8 @@ Public Class add_login
 
                         Catch ex As MySqlException
                             MsgBox(ex.Message.ToString)
+                        Finally
+                            mysqlconn.Close()
                         End Try
                     End With
                 End Using
@@ -178,6 +180,8 @@ Public Class add_login
 
                     Catch ex As MySqlException
                         MsgBox(ex.Message.ToString)
+                    Finally
+                        mysqlconn.Close()
                     End Try
                 End With
             End Using
