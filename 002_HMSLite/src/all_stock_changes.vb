@@ -102,6 +102,9 @@ Public Class all_stock_changes
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             Me.Refresh()
         Catch ex As Exception
+            If mysqlconn.State = ConnectionState.Open Then
+                mysqlconn.Close()
+            End If
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
         End Try
@@ -242,7 +245,15 @@ Public Class all_stock_changes
                         Catch myerror As MySqlException
                             ' Exit Sub here ends the whole save. Rows after this one are not
                             ' compared, updated or logged, and RunWorkerCompleted still runs.
+                            If mysqlconn.State = ConnectionState.Open Then
+                                mysqlconn.Close()
+                            End If
+                            If mysqlconn2.State = ConnectionState.Open Then
+                                mysqlconn2.Close()
+                            End If
+                            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
                             MsgBox(myerror.ToString)
+                            e.Cancel = True
                             Exit Sub
                         Finally
 
@@ -270,19 +281,25 @@ Public Class all_stock_changes
         Catch ex As MySqlException
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
+            e.Cancel = True
         End Try
 
    
     End Sub
 
     ''' <summary>
-    ''' Runs after DoWork however it ended. It resets the bar and closes the form rather than
-    ''' reloading the grid.
+    ''' Runs after DoWork however it ended. It resets the bar and, when the save finished, closes
+    ''' the form rather than reloading the grid.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         MetroProgressBar1.Value = 0
-        MsgBox("Process Completed", MsgBoxStyle.OkOnly)
-        Me.Close()
+        If e.Error IsNot Nothing Then
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
+            MsgBox(e.Error.ToString)
+        ElseIf Not e.Cancelled Then
+            MsgBox("Process Completed", MsgBoxStyle.OkOnly)
+            Me.Close()
+        End If
     End Sub
 
   
@@ -420,6 +437,9 @@ Public Class all_stock_changes
 
 
             Catch myerror As MySqlException
+                If mysqlconn.State = ConnectionState.Open Then
+                    mysqlconn.Close()
+                End If
                 MsgBox(myerror.ToString)
                 Exit Sub
             End Try
@@ -600,6 +620,7 @@ Public Class all_stock_changes
     ''' Reload button stays disabled while it runs.
     ''' </summary>
     Public Sub loadstocktrail()
+        Dim mysqlconn3 As New MySqlConnection
         Try
 
 
@@ -608,7 +629,6 @@ Public Class all_stock_changes
             Dim search As String = ""
             Dim qstr As String
 
-            Dim mysqlconn3 As New MySqlConnection
             mysqlconn3.ConnectionString = connection
             mysqlconn3.Open()
 
@@ -659,7 +679,12 @@ Public Class all_stock_changes
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             Me.ITalk_Button_11.Enabled = True
         Catch ex As Exception
+            If mysqlconn3.State = ConnectionState.Open Then
+                mysqlconn3.Close()
+            End If
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
+            Me.ITalk_Button_11.Enabled = True
+            MsgBox(ex.ToString)
         End Try
     End Sub
     Private Sub ITalk_Button_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ITalk_Button_11.Click
