@@ -222,7 +222,7 @@ Public Class all_transaction
                   "status='Processed' group by billno order by customername Asc"
             End If
         End If
-        cmd = New MySqlCommand(sqlstr & ";" & test & ";" & run, connect)
+        cmd = New MySqlCommand(sqlstr, connect)
         cmd.Parameters.AddWithValue("@customername", ComboBox12.Text)
         cmd.Parameters.AddWithValue("@datefrom", DateTimePicker4.Text)
         cmd.Parameters.AddWithValue("@dateto", DateTimePicker7.Text)
