@@ -13,45 +13,51 @@ Public Class autosaved_transactions
         Dim condition As String = ""
 
         Dim myconnection As New MySqlConnection
-        myconnection.ConnectionString = connection
-        myconnection.Open()
-        Dim i As Integer = 1
+        Dim mysqlCmd As MySqlCommand = Nothing
+        Dim dr As MySqlDataReader = Nothing
+        Try
+            myconnection.ConnectionString = connection
+            myconnection.Open()
+            Dim i As Integer = 1
 
-        savedbills_list.Items.Clear()
+            Me.Invoke(New MethodInvoker(Sub() savedbills_list.Items.Clear()))
 
-        ' Only Pending lines of the chosen bill are listed, while the header query below reads the
-        ' bill whatever its status.
-        Dim sqlstr1 As String = "select productname,qty,uom,expiringdate,price,totalamount,fromwhere from sales_autosaved where billno = @billno and status = 'Pending'"
-        Dim mysqlCmd As New MySqlCommand(sqlstr1, myconnection)
-        mysqlCmd.Parameters.AddWithValue("@billno", ComboBox5.Text)
+            ' Only Pending lines of the chosen bill are listed, while the header query below reads the
+            ' bill whatever its status.
+            Dim sqlstr1 As String = "select productname,qty,uom,expiringdate,price,totalamount,fromwhere from sales_autosaved where billno = @billno and status = 'Pending'"
+            mysqlCmd = New MySqlCommand(sqlstr1, myconnection)
+            mysqlCmd.Parameters.AddWithValue("@billno", CStr(Me.Invoke(New Func(Of String)(Function() ComboBox5.Text))))
 
-        Dim dr As MySqlDataReader = mysqlCmd.ExecuteReader()
-        For row As Integer = 1 To dr.FieldCount Step 1
-            savedbills_list.BeginUpdate()
-            Dim lvi As ListViewItem
-            While dr.Read
-                ' S/No counts from 1 within the selected bill.
-                lvi = savedbills_list.Items.Add(CStr(i))
-                lvi.SubItems.Add(dr("productname"))
-                lvi.SubItems.Add(dr("qty"))
-                lvi.SubItems.Add(dr("uom"))
-                lvi.SubItems.Add(dr("expiringdate"))
-                lvi.SubItems.Add(dr("price"))
-                ' Amount is recomputed from qty times price, not read from the stored totalamount
-                ' column. For example, qty 3 at price 2.50 shows 7.50.
-                lvi.SubItems.Add(dr("qty") * dr("price"))
-                lvi.SubItems.Add(dr("fromwhere"))
-                i = i + 1
-            End While
-            savedbills_list.EndUpdate()
-        Next
-
-        myconnection.Close()
-        mysqlCmd.Dispose()
-        dr.Dispose()
+            dr = mysqlCmd.ExecuteReader()
+            For row As Integer = 1 To dr.FieldCount Step 1
+                Me.Invoke(New MethodInvoker(Sub() savedbills_list.BeginUpdate()))
+                Dim lvi As ListViewItem
+                While dr.Read
+                    ' S/No counts from 1 within the selected bill.
+                    lvi = New ListViewItem(CStr(i))
+                    lvi.SubItems.Add(dr("productname"))
+                    lvi.SubItems.Add(dr("qty"))
+                    lvi.SubItems.Add(dr("uom"))
+                    lvi.SubItems.Add(dr("expiringdate"))
+                    lvi.SubItems.Add(dr("price"))
+                    ' Amount is recomputed from qty times price, not read from the stored totalamount
+                    ' column. For example, qty 3 at price 2.50 shows 7.50.
+                    lvi.SubItems.Add(dr("qty") * dr("price"))
+                    lvi.SubItems.Add(dr("fromwhere"))
+                    Me.Invoke(New MethodInvoker(Sub() savedbills_list.Items.Add(lvi)))
+                    i = i + 1
+                End While
+                Me.Invoke(New MethodInvoker(Sub() savedbills_list.EndUpdate()))
+            Next
+        Finally
+            myconnection.Close()
+            If mysqlCmd IsNot Nothing Then mysqlCmd.Dispose()
+            If dr IsNot Nothing Then dr.Dispose()
+        End Try
 
     End Sub
     Private Sub ComboBox5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox5.SelectedIndexChanged
+        Dim dr As MySqlDataReader = Nothing
         Try
             Dim mysqlCmd As MySqlCommand
             Dim sql As String = ""
@@ -60,8 +66,6 @@ Public Class autosaved_transactions
 
             mysqlconn = New MySqlConnection
             mysqlconn.ConnectionString = connection
-
-            Dim dr As MySqlDataReader
 
             If mysqlconn.State = ConnectionState.Closed Then
                 mysqlconn.Open()
@@ -87,15 +91,30 @@ Public Class autosaved_transactions
             mysqlconn.Close()
             dr.Close()
 
-            ' Starts the item-line load only after the header labels are filled. RunWorkerAsync
-            ' throws if an earlier load is still running, and the Catch below reports that in a
-            ' message box.
-            autosaved_worker.RunWorkerAsync()
+            ' Starts the item-line load only after the header labels are filled. If an earlier
+            ' load is still running, the load runs again for this bill once it completes.
+            If autosaved_worker.IsBusy Then
+                autosaved_pending = True
+            Else
+                autosaved_worker.RunWorkerAsync()
+            End If
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
         End Try
 
 
+    End Sub
+
+    Private autosaved_pending As Boolean = False
+
+    Private Sub autosaved_worker_rerun(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles autosaved_worker.RunWorkerCompleted
+        If autosaved_pending Then
+            autosaved_pending = False
+            autosaved_worker.RunWorkerAsync()
+        End If
     End Sub
     Private Sub ITalk_Button_24_Click(sender As Object, e As EventArgs) Handles ITalk_Button_24.Click
         ' Routing depends on the exact status-label text. Any other value, including empty, sends
@@ -115,13 +134,14 @@ Public Class autosaved_transactions
         End If
     End Sub
     Sub populateproduct()
+        Dim mysqlconn As MySqlConnection = Nothing
+        Dim dr2 As MySqlDataReader = Nothing
         Try
             ComboBox5.Items.Clear()
             Dim col As New AutoCompleteStringCollection()
             Dim col2 As New AutoCompleteStringCollection()
             Dim myint As Int32 = 0
 
-            Dim mysqlconn As MySqlConnection
             mysqlconn = New MySqlConnection
             mysqlconn.ConnectionString = connection
 
@@ -135,7 +155,6 @@ Public Class autosaved_transactions
             mysqlCmd.CommandText = sql2
             mysqlCmd.Connection = mysqlconn
 
-            Dim dr2 As MySqlDataReader
             dr2 = mysqlCmd.ExecuteReader
 
             While dr2.Read
@@ -148,7 +167,8 @@ Public Class autosaved_transactions
         Catch myerror As MySqlException
             MsgBox(myerror.ToString)
         Finally
-
+            If dr2 IsNot Nothing Then dr2.Close()
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
         End Try
 
     End Sub
