@@ -33,8 +33,11 @@ Public Class backup_form
             destination = System.IO.Path.GetDirectoryName(sfd.FileName)
             cmd.Connection = mysqlconn
             Dim mb As New MySqlBackup(cmd)
-            mb.ExportToFile(sfd.FileName)
-            mysqlconn.Close()
+            Try
+                mb.ExportToFile(sfd.FileName)
+            Finally
+                mysqlconn.Close()
+            End Try
         End If
     End Sub
 
@@ -63,8 +66,11 @@ Public Class backup_form
                     Dim mb As New MySqlBackup(cmd)
                     ' Runs the file's SQL against the database in connection_module.connection.
                     ' This replaces current records, as the warning above states.
-                    mb.ImportFromFile(ofd.FileName)
-                    mysqlconn.Close()
+                    Try
+                        mb.ImportFromFile(ofd.FileName)
+                    Finally
+                        mysqlconn.Close()
+                    End Try
                 End If
             End If
         End If
