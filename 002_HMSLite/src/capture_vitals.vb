@@ -41,8 +41,7 @@ Public Class capture_vitals
             querycheck = "select count(*) as existt from patient_vitals where visitid = @visitid"
             Dim readercheck As MySqlDataReader
             Dim exist As Integer
-            ' If the count query throws, the error is swallowed and exist stays 0, so the insert
-            ' branch runs.
+            ' If the count query throws, the error is shown and the save stops.
             Try
 
                 If mysqlconn.State = ConnectionState.Closed Then
@@ -66,7 +65,9 @@ Public Class capture_vitals
 
                 cmdcheck.Dispose()
             Catch ex As Exception
-
+                mysqlconn.Close()
+                MsgBox(ex.ToString)
+                Exit Sub
             End Try
 
             Dim mystring As String
@@ -117,6 +118,8 @@ Public Class capture_vitals
                             Me.Close()
                         Catch ex As MySqlException
                             MsgBox(ex.ToString)
+                        Finally
+                            mysqlconn.Close()
                         End Try
 
                     End With
@@ -160,6 +163,8 @@ Public Class capture_vitals
                             Me.Close()
                         Catch ex As MySqlException
                             MsgBox(ex.ToString)
+                        Finally
+                            mysqlconn.Close()
                         End Try
 
                     End With
@@ -180,8 +185,8 @@ Public Class capture_vitals
             Dim mysqlconn As New MySqlConnection
             mysqlconn = New MySqlConnection
             mysqlconn.ConnectionString = connection
-            ' Any error while loading is swallowed here, so the form can open blank or only partly
-            ' filled, with no message.
+            ' Any error while loading is shown in a message; the form can still open blank or only
+            ' partly filled.
             Try
 
                 Dim cmd2query As String
@@ -210,7 +215,8 @@ Public Class capture_vitals
                 dr.Close()
                 cmd.Dispose()
             Catch ex As Exception
-
+                mysqlconn.Close()
+                MsgBox(ex.ToString)
             End Try
         Catch ex As Exception
             MsgBox(ex.ToString)
