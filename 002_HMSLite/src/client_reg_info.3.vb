@@ -258,6 +258,8 @@ Partial Public Class client_reg_info
                     Me.Close()
                 Catch ex As MySqlException
                     MsgBox(ex.ToString)
+                Finally
+                    cnnssw.Close()
                 End Try
             End Using
         Catch ex As Exception
@@ -337,14 +339,14 @@ Partial Public Class client_reg_info
                         If MessageBox.Show("Patient with ID: " & MetroTextBox3.Text & " already has a visit detail that has not ended. Do you want to end it now and create and new visit?", "A visit in progress", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.No Then Exit Do
                         Using cmddd As New MySqlCommand
                             With cmddd
-                                ' This update has no endvisit or status filter, so every visit row
-                                ' for the patient is marked ended with today's date, not only the
-                                ' open ones.
-                                .CommandText = "update visit_details set endvisit=@endvisit,statuss=@statuss where reg_no =@reg_no"
+                                ' Only the patient's open visit rows are marked ended with today's
+                                ' date.
+                                .CommandText = "update visit_details set endvisit=@endvisit,statuss=@statuss where reg_no =@reg_no and endvisit = @openendvisit and statuss <> @statuss"
                                 .Connection = cnnsxz
                                 .CommandType = CommandType.Text
                                 .Parameters.AddWithValue("@reg_no", MetroTextBox3.Text)
                                 .Parameters.AddWithValue("@endvisit", DateTime.Now.ToString("MM/dd/yyyy"))
+                                .Parameters.AddWithValue("@openendvisit", "")
                                 .Parameters.AddWithValue("@statuss", "visit ended")
                             End With
                             Try
@@ -442,7 +444,9 @@ Partial Public Class client_reg_info
         ' Two frames are read per idle pass: imgFrame keeps the first and the picture box shows
         ' the second.
         imgFrame = vidCapture.QueryFrame
+        Dim oldImg As Image = PictureBox1.Image
         PictureBox1.Image = vidCapture.QueryFrame.ToBitmap
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 
     Private Sub PictureBox1_SizeChanged(sender As Object, e As EventArgs) Handles PictureBox1.SizeChanged
@@ -458,7 +462,10 @@ Partial Public Class client_reg_info
             Dim msForImg As New System.IO.MemoryStream
             Dim imgForPB As Image = Image.FromFile(Path.Combine(MyPicturesFolder, framesavedcurrent))
             imgForPB.Save(msForImg, imgForPB.RawFormat)
-            PictureBox1.Image = Image.FromStream(msForImg)
+            msForImg.Position = 0
+            Using imgFromMs As Image = Image.FromStream(msForImg)
+                PictureBox1.Image = New Bitmap(imgFromMs)
+            End Using
             imgForPB.Dispose()
             msForImg.Close()
         End If
