@@ -12,7 +12,7 @@ Module connection_module
     Dim dr As MySqlDataReader
     Dim mysqlconn As MySqlConnection
 
-    Public everydatenow As Date = DateTime.Now.ToString("MM/dd/yyyy hh:mm tt")
+    Public everydatenow As Date = DateTime.ParseExact(DateTime.Now.ToString("MM/dd/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture), "MM/dd/yyyy hh:mm tt", System.Globalization.CultureInfo.InvariantCulture)
     Public serverpiclocation As String = IO.Path.Combine(Application.StartupPath, "systempics") & IO.Path.DirectorySeparatorChar
     ' The company logo folder (c:\poslite_comlogo\ on Windows) lies beside the program.
     Public comlogolocation As String = IO.Path.Combine(Application.StartupPath, "poslite_comlogo")
@@ -100,6 +100,7 @@ Module connection_module
 
                 Catch ex As MySql.Data.MySqlClient.MySqlException
                     MsgBox(ex.Message.ToString)
+                    dbcon.Close()
 
                 End Try
             End Using
@@ -114,12 +115,12 @@ Module connection_module
     End Sub
 
     Public Sub generalquery(ByVal nm As String)
+        Dim conn As New MySqlConnection
         Try
             Dim cmd As MySqlCommand
             Dim result As Integer
             result = 0
 
-            Dim conn As New MySqlConnection
             conn.ConnectionString = connection
 
             If conn.State = ConnectionState.Closed Then conn.Open()
@@ -132,18 +133,18 @@ Module connection_module
             conn.Close()
 
         Catch ex As Exception
-            MsgBox("Error from generalquery")
-
+            MsgBox("Error from generalquery: " & ex.Message)
+            conn.Close()
         End Try
     End Sub
 
     Public Sub generalquery2(ByVal nm As String, ByVal value1 As String, ByVal value2 As String)
+        Dim conn As New MySqlConnection
         Try
             Dim cmd As MySqlCommand
             Dim result As Integer
             result = 0
 
-            Dim conn As New MySqlConnection
             conn.ConnectionString = connection
 
             If conn.State = ConnectionState.Closed Then conn.Open()
@@ -158,8 +159,8 @@ Module connection_module
             conn.Close()
 
         Catch ex As Exception
-            MsgBox("Error from generalquery")
-
+            MsgBox("Error from generalquery: " & ex.Message)
+            conn.Close()
         End Try
     End Sub
 
@@ -181,9 +182,11 @@ Module connection_module
 
     End Function
 
+    Private barcodeRandom As New Random
+
     Public Function barcodeRandomString(ByRef lenStr As Integer, Optional ByVal upper As Boolean = False) As String
 
-        Dim r As New Random
+        Dim r As Random = barcodeRandom
         Dim s As String = "0123456789"
         Dim ss() As Char = s.ToCharArray
         Dim res As New System.Text.StringBuilder()
@@ -246,15 +249,16 @@ Module connection_module
             End Using
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
         End Try
     End Sub
 
 
     Public Sub fifo_implementation(ByVal itemcode As String, ByVal itemdesc As String, ByVal qty As String, ByVal cost As Decimal)
+        Dim mysqlconn As New MySql.Data.MySqlClient.MySqlConnection
         Try
             Dim id As String
-            Dim mysqlconn As New MySql.Data.MySqlClient.MySqlConnection
             mysqlconn.ConnectionString = connection
 
             Dim existingcost As String = ""
@@ -269,8 +273,8 @@ Module connection_module
             dr = cmd.ExecuteReader
 
             If dr.Read Then
-                existingcost = dr.Item("cost")
-                existingqty = dr.Item("qty")
+                existingcost = dr.Item("cost").ToString
+                existingqty = dr.Item("qty").ToString
                 id = dr.Item("id")
 
             End If
@@ -280,7 +284,7 @@ Module connection_module
                 existingcost = 0
             End If
 
-            If CDbl(existingcost) = cost Then
+            If CDbl(existingcost) = cost AndAlso id IsNot Nothing Then
                 Try
                     If mysqlconn.State = ConnectionState.Closed Then mysqlconn.Open()
                     Using command2 As New MySqlCommand
@@ -299,7 +303,8 @@ Module connection_module
                             mysqlconn.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
-
+                            MsgBox(ex.Message)
+                            mysqlconn.Close()
                         End Try
                     End Using
                 Catch ex As Exception
@@ -326,14 +331,17 @@ Module connection_module
                             mysqlconn.Close()
 
                         Catch ex As MySql.Data.MySqlClient.MySqlException
-
+                            MsgBox(ex.Message)
+                            mysqlconn.Close()
                         End Try
                     End Using
                 Catch ex As Exception
                 End Try
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            mysqlconn.Close()
         End Try
     End Sub
     Public Function FixedSizeimage(ByVal imgPhoto As Image, ByVal Width As Int32, ByVal Height As Int32) As Image
@@ -404,15 +412,17 @@ Module connection_module
         Dim conn As New MySqlConnection
         conn.ConnectionString = connection
 
-        If conn.State = ConnectionState.Closed Then conn.Open()
+        Try
+            If conn.State = ConnectionState.Closed Then conn.Open()
 
-        cmd = New MySqlCommand
-        cmd.CommandText = nm
-        cmd.Parameters.AddWithValue("@value", valuee)
-        cmd.Connection = conn
-        cmd.ExecuteNonQuery()
-
-        conn.Close()
+            cmd = New MySqlCommand
+            cmd.CommandText = nm
+            cmd.Parameters.AddWithValue("@value", valuee)
+            cmd.Connection = conn
+            cmd.ExecuteNonQuery()
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
     Public Sub multiaddcolumns()
