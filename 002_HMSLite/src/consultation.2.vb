@@ -245,6 +245,7 @@ Partial Public Class consultation
         ' only unselected tabs show their department colour.
         If (ctrl.SelectedIndex = e.Index) Then
             font = New Font(font, FontStyle.Regular)
+            brush.Dispose()
             brush = New SolidBrush(Color.Black)
             g.FillRectangle(System.Drawing.Brushes.White, rec)
 
@@ -252,6 +253,9 @@ Partial Public Class consultation
 
         ' The text is centred both ways in the tab rectangle and is drawn black for every tab.
         g.DrawString(sText, font, brush, rec, fmt)
+        fmt.Dispose()
+        brush.Dispose()
+        If font IsNot ctrl.Font Then font.Dispose()
 
 
     End Sub
