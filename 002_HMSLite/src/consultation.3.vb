@@ -89,18 +89,21 @@ Partial Public Class consultation
             End If
             dr.NextResult()
             If dr.Read() Then
-                ComboBox1.Text = dr.Item("chiefcomplaint")
-                ' NumericUpDown.Value throws ArgumentOutOfRangeException if chiefyears is outside
-                ' the control's Minimum and Maximum.
-                NumericUpDown1.Value = dr.Item("chiefyears")
-                ComboBox2.Text = dr.Item("chiefperiod")
-                TextBox1.Text = dr.Item("chiefnote")
-                TextBox2.Text = dr.Item("historynote")
-                TextBox3.Text = dr.Item("examnote")
+                ComboBox1.Text = dr.Item("chiefcomplaint").ToString()
+                ' NumericUpDown.Value throws ArgumentOutOfRangeException if set outside the
+                ' control's Minimum and Maximum, so chiefyears is kept within them. A NULL, blank
+                ' or non-numeric chiefyears leaves the control as it is.
+                If IsNumeric(dr.Item("chiefyears")) Then
+                    NumericUpDown1.Value = Math.Min(NumericUpDown1.Maximum, Math.Max(NumericUpDown1.Minimum, CDec(dr.Item("chiefyears"))))
+                End If
+                ComboBox2.Text = dr.Item("chiefperiod").ToString()
+                TextBox1.Text = dr.Item("chiefnote").ToString()
+                TextBox2.Text = dr.Item("historynote").ToString()
+                TextBox3.Text = dr.Item("examnote").ToString()
                 ' These two values are applied only after the reader is closed. The smoking radios
                 ' and the physical-check boxes depend on them.
-                smoking_history = dr.Item("smoking_history")
-                otherphysicalcheck = dr.Item("otherphysicalcheck")
+                smoking_history = dr.Item("smoking_history").ToString()
+                otherphysicalcheck = dr.Item("otherphysicalcheck").ToString()
             End If
             dr.NextResult()
             If dr.Read Then
@@ -444,7 +447,7 @@ Partial Public Class consultation
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString())
         Finally
-
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         End Try
     End Sub
     ''' <summary>
