@@ -83,7 +83,9 @@ Partial Public Class consultation
                 dr.Close()
                 cm.Dispose()
             Catch ex As Exception
-
+                conn.Close()
+                MsgBox(ex.ToString)
+                Return
             End Try
 
             Dim smokingstatus As String = ""
@@ -148,6 +150,7 @@ Partial Public Class consultation
                         conn.Close()
                         MsgBox("Done")
                     Catch exep As MySqlException
+                        conn.Close()
                         MsgBox(exep.ToString)
                         Return
                     End Try
@@ -191,6 +194,7 @@ Partial Public Class consultation
                         conn.Close()
                         MsgBox("Done")
                     Catch exep As MySqlException
+                        conn.Close()
                         MsgBox(exep.ToString)
                         Return
                     End Try
@@ -239,10 +243,10 @@ Partial Public Class consultation
     Private Sub ITalk_Button_29_Click(sender As Object, e As EventArgs) Handles ITalk_Button_29.Click
         Dim orderstatus, certainty As String
         Dim item As New ListViewItem
-        ' The row is added to the screen before the database call. If neither order-status button
-        ' is checked, that subitem is skipped, and the certainty text shifts into the order-status
-        ' column.
-        item = ListView9.Items.Add(ComboBox16.Text)
+        ' The row is added to the screen only after the database call succeeds. If neither
+        ' order-status button is checked, that subitem is skipped, and the certainty text shifts
+        ' into the order-status column.
+        item = New ListViewItem(ComboBox16.Text)
 
         If RadioButton3.Checked = True Then
             item.SubItems.Add(RadioButton3.Text)
@@ -263,7 +267,7 @@ Partial Public Class consultation
             certainty = RadioButton5.Text
         End If
 
-        addremove_diagcon(ComboBox16.Text, orderstatus, certainty, 0, "Diagnosis", "")
+        If addremove_diagcon(ComboBox16.Text, orderstatus, certainty, 0, "Diagnosis", "") Then ListView9.Items.Add(item)
 
         ' ListView9's own items, so duplicate removal on column 0, the diagnosis name, acts on the
         ' visible list.
@@ -274,9 +278,9 @@ Partial Public Class consultation
     ''' <summary>
     ''' Adds (code 0) or removes (code 1) one diagnosis or condition for the visit. The key is
     ''' visitid plus name plus typee, so the same name can be stored once as a Diagnosis and once as
-    ''' a Condition. typee must be exactly "Diagnosis" or "Condition".
+    ''' a Condition. typee must be exactly "Diagnosis" or "Condition". Returns False if a step fails.
     ''' </summary>
-    Sub addremove_diagcon(diagnosis As String, order As String, certainty As String, code As Integer, typee As String, datee As String)
+    Function addremove_diagcon(diagnosis As String, order As String, certainty As String, code As Integer, typee As String, datee As String) As Boolean
         Try
             Dim conn As New MySqlConnection
             Dim search As String
@@ -307,7 +311,9 @@ Partial Public Class consultation
                 dr.Close()
                 cm.Dispose()
             Catch ex As Exception
-
+                conn.Close()
+                MsgBox(ex.ToString)
+                Return False
             End Try
 
             Dim deletesql As String = Nothing
@@ -318,13 +324,10 @@ Partial Public Class consultation
                 If code = 1 Then
                     If typee = "Diagnosis" Then
                         deletesql = "delete from diagcon where visitid= @visitid and namee=@namee and typee=@typee"
-                        ' On this path the focused row of the matching list is removed before the
-                        ' delete runs. If the delete then fails, the row is gone from the screen
-                        ' but remains in the table.
-                        ListView9.FocusedItem.Remove()
+                        ' On this path the focused row of the matching list is removed only after
+                        ' the delete succeeds.
                     ElseIf typee = "Condition" Then
                         deletesql = "delete from diagcon where visitid= @visitid and namee=@namee and typee=@typee"
-                        ListView10.FocusedItem.Remove()
                     End If
 
                     Using cmd As New MySqlCommand
@@ -345,9 +348,15 @@ Partial Public Class consultation
                             cmd.ExecuteNonQuery()
                             cmd.Dispose()
                             conn.Close()
+                            If typee = "Diagnosis" Then
+                                ListView9.FocusedItem.Remove()
+                            ElseIf typee = "Condition" Then
+                                ListView10.FocusedItem.Remove()
+                            End If
                         Catch exep As MySqlException
+                            conn.Close()
                             MsgBox(exep.ToString)
-                            Return
+                            Return False
                         End Try
                     End Using
                 End If
@@ -399,15 +408,18 @@ Partial Public Class consultation
                         cmd.Dispose()
                         conn.Close()
                     Catch exep As MySqlException
+                        conn.Close()
                         MsgBox(exep.ToString)
-                        Return
+                        Return False
                     End Try
                 End Using
             End If
+            Return True
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Return False
         End Try
-    End Sub
+    End Function
 
     ''' <summary>
     ''' One handler serves both lists, so Focused decides which list was clicked. Only a non-left
@@ -452,7 +464,7 @@ Partial Public Class consultation
         Dim item As New ListViewItem
         ' Conditions take one of three order statuses. The date is stored as the picker's
         ' displayed text.
-        item = ListView10.Items.Add(ComboBox17.Text)
+        item = New ListViewItem(ComboBox17.Text)
 
         If RadioButton10.Checked = True Then
             item.SubItems.Add(RadioButton10.Text)
@@ -467,7 +479,7 @@ Partial Public Class consultation
             orderstatus = RadioButton7.Text
         End If
 
-        addremove_diagcon(ComboBox17.Text, orderstatus, "", 0, "Condition", DateTimePicker1.Text)
+        If addremove_diagcon(ComboBox17.Text, orderstatus, "", 0, "Condition", DateTimePicker1.Text) Then ListView10.Items.Add(item)
 
         Dim ClmName As ListView.ListViewItemCollection = ListView10.Items
         Dim RemoveDulicate = RemoveListViewDuplicates(ClmName, 0)
@@ -536,7 +548,9 @@ Partial Public Class consultation
                 dr.Close()
                 cm.Dispose()
             Catch ex As Exception
-
+                conn.Close()
+                MsgBox(ex.ToString)
+                Return
             End Try
 
             Dim xx As String
@@ -566,6 +580,7 @@ Partial Public Class consultation
                             ' delete runs.
                             ListView8.FocusedItem.Remove()
                         Catch exep As MySqlException
+                            conn.Close()
                             MsgBox(exep.ToString)
                         End Try
                     End Using
@@ -608,15 +623,21 @@ Partial Public Class consultation
                         cmd.Dispose()
                         conn.Close()
                     Catch exep As MySqlException
-                        ' Unlike the other savers, a database error here does not return, so the
-                        ' display row below is still added.
+                        conn.Close()
+                        ' As in the other savers, a database error here returns, so no display
+                        ' row is added below.
                         MsgBox(exep.ToString)
+                        Return
                     End Try
                 End Using
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
+
+        If code = 1 Then
+            Return
+        End If
 
         ' For example, dose 2, unit "tab", route "oral", frequency "tds", duration 5 and unit2
         ' "days" give "2 tab, oral (tds)  for 5 days", with two spaces before "for".
@@ -629,8 +650,8 @@ Partial Public Class consultation
         ' instructions.
         item.SubItems.Add(ComboBox15.Text)
 
-        ' The display row is added on every call, whatever code is and whatever the database step
-        ' did. Duplicates by drug name in column 0 are then collapsed.
+        ' The display row is added only for code 0 and only when the insert did not fail with a
+        ' database error. Duplicates by drug name in column 0 are then collapsed.
         Dim ClmName As ListView.ListViewItemCollection = ListView8.Items
         Dim RemoveDulicate = RemoveListViewDuplicates(ClmName, 0)
     End Sub
