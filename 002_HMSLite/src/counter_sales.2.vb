@@ -46,6 +46,7 @@ Partial Public Class counter_sales
 
             Try
                 Dim query2 As String = ""
+                Dim costTotal As Decimal = 0
                 'INSERT INTO SALES
                 mysqlconn = New MySqlConnection
                 mysqlconn.ConnectionString = connection
@@ -173,6 +174,7 @@ Partial Public Class counter_sales
 
 
                     End If
+                    costTotal += Convert.ToDecimal(itm.SubItems(6).Text) * Convert.ToDecimal(itm.SubItems(2).Text)
                 Next
 
 
@@ -182,14 +184,14 @@ Partial Public Class counter_sales
                 ' The log time uses a 12-hour clock with AM/PM.
                 inserttologs2(Text, Label9.Text, DateTime.Now.ToString("dd/MM/yyyy hh:mm tt"), "Sold items on Bill No. " & Label7.Text & " to " & ComboBox1.Text)
 
-                ' All four entries carry the bill total from Label2. Each reference is "CS" plus
-                ' Now formatted as ddmmyyhhmmss, where "mm" is minutes and "hh" is a 12-hour
-                ' clock. Now is read again for every call, so the four references can differ if
-                ' the second changes between calls.
-                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & DateTime.Now.ToString("ddmmyyhhmmss"), "000001-CASH ACCOUNT", 0, Label2.Text, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
-                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & DateTime.Now.ToString("ddmmyyhhmmss"), "000003-SALES ACCOUNT", Label2.Text, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
-                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & DateTime.Now.ToString("ddmmyyhhmmss"), "000004-COST OF GOODS", 0, Label2.Text, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
-                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & DateTime.Now.ToString("ddmmyyhhmmss"), "000002-INVENTORY ACCOUNT", Label2.Text, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
+                ' Cash and sales carry the bill total from Label2; cost of goods and inventory carry
+                ' the items' cost total. All four share one reference, "CS" plus the sale time
+                ' formatted as ddMMyyHHmmss.
+                Dim journalref As String = "CS" & dt.ToString("ddMMyyHHmmss")
+                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000001-CASH ACCOUNT", 0, Label2.Text, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
+                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000003-SALES ACCOUNT", Label2.Text, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
+                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000004-COST OF GOODS", 0, costTotal, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
+                post_to_journal(DateTime.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000002-INVENTORY ACCOUNT", costTotal, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", Me.Text)
 
                 If My.Settings.printreceipt = "Yes" Then
                     If My.Settings.whatprint = "mini" Then
@@ -203,7 +205,10 @@ Partial Public Class counter_sales
                 End If
 
             Catch ex As Exception
-
+                If mysqlconn IsNot Nothing AndAlso mysqlconn.State = ConnectionState.Open Then
+                    mysqlconn.Close()
+                End If
+                MsgBox(ex.Message, vbExclamation, "")
             End Try
         End If
         ' These run on every path, including the empty-list, missing-bill and error cases.
@@ -216,8 +221,8 @@ Partial Public Class counter_sales
     Sub payabsolute()
         Dim list As New List(Of String)
         For Each itm As ListViewItem In ITalk_Listview1.Items
+            Dim mysqlconn As MySqlConnection = Nothing
             Try
-                Dim mysqlconn As MySqlConnection
                 Dim command As MySqlCommand
                 Dim reader As MySqlDataReader
                 Dim sql2 As String = ""
@@ -228,7 +233,11 @@ Partial Public Class counter_sales
                     mysqlconn.Open()
                 End If
 
-                sql2 = "select qty from inventory where productname=@productname"
+                If itm.SubItems(7).Text = "From Wholesale" Then
+                    sql2 = "select qty from wholesale_inventory where productname=@productname"
+                Else
+                    sql2 = "select qty from inventory where productname=@productname"
+                End If
 
                 command = New MySqlCommand
                 command.CommandText = sql2
@@ -238,10 +247,9 @@ Partial Public Class counter_sales
                 reader = command.ExecuteReader
 
                 If reader.Read Then
-                    ' Only an exact stock of zero blocks the sale. A product with no inventory
-                    ' row, or with a negative count, passes. Every item is checked against the
-                    ' retail inventory table, including items from wholesale.
-                    If reader("qty") = 0 Then
+                    ' A stock below the quantity sold blocks the sale. A product with no inventory
+                    ' row passes. Each item is checked against the inventory table of its source.
+                    If reader("qty") < Convert.ToDecimal(itm.SubItems(2).Text) Then
                         list.Add(itm.SubItems(1).Text)
                     End If
                 End If
@@ -250,11 +258,14 @@ Partial Public Class counter_sales
                 reader.Close()
                 command.Dispose()
             Catch ex As Exception
-
+                list.Add(itm.SubItems(1).Text)
+                If mysqlconn IsNot Nothing Then
+                    mysqlconn.Close()
+                End If
             End Try
         Next
 
-        ' Any zero-stock item blocks the whole bill. The names are listed one per line.
+        ' Any item short of stock, or whose stock could not be read, blocks the whole bill. The names are listed one per line.
         If list.Count > 0 Then
             Dim anymissing = String.Join(Environment.NewLine, list.ToArray())
             MsgBox("The following items are out of stock - " & anymissing)
@@ -344,9 +355,9 @@ Partial Public Class counter_sales
         Next
 
         Label91.Text = Format(t, "0.00")
-        ' PerformClick toggles the panel. When the button shows "<", it runs the same query again
-        ' and opens the panel. When it shows ">", it only hides the panel.
-        Button1.PerformClick()
+        ' The panel is opened and the button set to show it as open.
+        Panel1.Show()
+        Button1.Text = ">"
 
     End Sub
 
@@ -442,9 +453,9 @@ Partial Public Class counter_sales
 
     Private Sub counter_sales_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
-            ' F2 calls payabsolute directly, skipping the negative-total check of the pay button.
+            ' F2 runs the same negative-total check as the pay button.
             Case Keys.F2
-                payabsolute()
+                ITalk_Button_22_Click(Me, EventArgs.Empty)
             Case Keys.F1
                 ' F1 only changes the check box and the barcode picture. The barcode setting is
                 ' not saved.
