@@ -219,6 +219,8 @@ Partial Public Class counter_sales
         sizeContainer = e.Graphics.MeasureString("Receipt Powered By GarreZo Softwares", Font8)
         point = centerPoint - (sizeContainer.Width / 2)
         e.Graphics.DrawString("Receipt Powered By GarreZo Softwares", Font8, System.Drawing.Brushes.Black, point, yp + 150)
+        Font10.Dispose() : Font10B.Dispose() : Font8.Dispose() : Font10U.Dispose() : Font14B.Dispose()
+        drawFont.Dispose() : linepen.Dispose() : linepen3.Dispose()
         pdroller.Dispose()
 
     End Sub
@@ -245,6 +247,7 @@ Partial Public Class counter_sales
 
         PrintPreviewDialog1.Document = pdroller
         PrintPreviewDialog1.ShowDialog()
+        PrintPreviewDialog1.Dispose()
         ' ShowDialog blocks until the preview closes, so disposal and resetme run only after that.
         pdroller.Dispose()
         resetme()
@@ -255,6 +258,11 @@ Partial Public Class counter_sales
 
 
             pdroller = New System.Drawing.Printing.PrintDocument()
+            With pdroller.DefaultPageSettings
+                .Color = False
+                .PaperSize = New System.Drawing.Printing.PaperSize("Roll Paper", 314, 500)
+                .Landscape = False
+            End With
             pdroller.DocumentName = "Print of Receipt " & Label7.Text
             Ratio = 1
             CurrRow = 0
@@ -262,10 +270,11 @@ Partial Public Class counter_sales
             pdroller.Print()
             pdroller.Dispose()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
-        ' resetme runs even when printing fails, because the Catch above is empty.
+        ' resetme runs even when printing fails: the sale is already saved, so the error is shown
+        ' and the bill is cleared.
         resetme()
     End Sub
 
