@@ -66,11 +66,11 @@ Partial Public Class counter_sales
         e.Graphics.DrawString("Payment Receipt ", receiptheader_Bold, Brushes.Black, x + 310, y)
         ' Centres text on the page. For example, a 827 page width and a 300 text width give x =
         ' 413.5 - 150 = 263.5.
-        Dim xxy2 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString(My.Settings.companyname, receiptprice_font_B).Width / 2)
+        Dim xxy2 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString(My.Settings.companyname, headertitle1).Width / 2)
         e.Graphics.DrawString(My.Settings.companyname, headertitle1, Brushes.Black, xxy2, y + 30)
-        Dim xxy3 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString(My.Settings.companyaddress, receiptprice_font_B).Width / 2)
+        Dim xxy3 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString(My.Settings.companyaddress, headertitle1).Width / 2)
         e.Graphics.DrawString(My.Settings.companyaddress, headertitle1, Brushes.Black, xxy3, y + 50)
-        Dim xxy4 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "Email:" & My.Settings.shopemail, receiptprice_font_B).Width / 2)
+        Dim xxy4 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, footer_font).Width / 2)
         e.Graphics.DrawString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, footer_font, Brushes.Black, xxy4, y + 70)
 
         e.Graphics.DrawString("Receipt No.: " & Me.Label7.Text, header_font, Brushes.Black, x + 10, y + 70)
@@ -83,7 +83,7 @@ Partial Public Class counter_sales
         e.Graphics.DrawString("Date : " & DateTimePicker1.Text, headertitle1, Brushes.Black, x + 10, y + 130)
 
         e.Graphics.DrawString("Employee No. : " & Me.Label9.Text, headertitle1, Brushes.Black, x + 10, y + 150)
-        e.Graphics.DrawLine(Pens.Black, 10, y + 170, 10, y + 170)
+        e.Graphics.DrawLine(Pens.Black, 10, y + 170, 815, y + 170)
 
         ' The table starts at a fixed 200, below the header block, which ends at y + 170 (185).
         yPos = 200
@@ -113,7 +113,7 @@ Partial Public Class counter_sales
             ' Keeps room for two row heights before the page bottom. Otherwise it saves the
             ' position and asks for another page.
             If (yPos + maxHight + maxHight) > e.PageBounds.Height Then
-                CurrRow = rowIndex - 1
+                CurrRow = rowIndex
                 e.HasMorePages = True
                 yPos = yPos + maxHight + margin
                 Exit For
@@ -143,8 +143,13 @@ Partial Public Class counter_sales
         Next
 
 
-        ' The totals, barcode and closing line follow the last row drawn on this page, so they
-        ' appear on every page.
+        ' The totals, barcode and closing line follow the last row, so they appear only on the
+        ' last page. If they would not fit below the rows, they move to a further page.
+        If Not e.HasMorePages AndAlso yPos + 260 + e.Graphics.MeasureString("Thank You for Coming", fontReceipt_small).Height > e.PageBounds.Height Then
+            CurrRow = RowCount + 1
+            e.HasMorePages = True
+        End If
+        If Not e.HasMorePages Then
         yPos = yPos + 20
         e.Graphics.DrawString("Sub Total : GH₵" & TextBox8.Text, fontReceipt_small, Brush, x + 500, yPos + 10)
         e.Graphics.DrawString("Discount %: " & TextBox4.Text, fontReceipt_small, Brush, x + 500, yPos + 35)
@@ -175,10 +180,23 @@ Partial Public Class counter_sales
         End Try
 
         yPos = yPos + 120
-        Dim xxy100 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString("Thank You for Coming", receiptprice_font_B).Width / 2)
+        Dim xxy100 As Single = (e.PageBounds.Width / 2) - (e.Graphics.MeasureString("Thank You for Coming", fontReceipt_small).Width / 2)
 
         e.Graphics.DrawString("Thank You for Coming", fontReceipt_small, Brushes.Black, xxy100, yPos)
+        End If
 
+        header_font.Dispose()
+        header_fontbold.Dispose()
+        footer_font.Dispose()
+        headertitle1.Dispose()
+        topheader.Dispose()
+        fontReceipt_small.Dispose()
+        fontReceipt_small_B.Dispose()
+        receiptheader_Bold.Dispose()
+        receiptprice_font_B.Dispose()
+        pn.Dispose()
+        pn2.Dispose()
+        sf1.Dispose()
     End Sub
     ''' <summary>
     ''' Builds a fresh document for each receipt and prints it to the printer named in settings.
@@ -197,11 +215,13 @@ Partial Public Class counter_sales
             a4receipt.PrinterSettings.PrinterName = My.Settings.printername
             a4receipt.Print()
             a4receipt.Dispose()
-            ' This is reached only if printing raised no exception, because errors are swallowed
+            ' This is reached only if printing raised no exception, because errors are caught
             ' below.
             resetme()
         Catch ex As Exception
-
+            ' The sale is already saved, so the form is reset after a failed print too.
+            MsgBox(ex.Message)
+            resetme()
         End Try
 
     End Sub
