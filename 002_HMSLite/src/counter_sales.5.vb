@@ -160,9 +160,10 @@ Partial Public Class counter_sales
         For onpageitems = CurrRow To itemnum
 
             Dim newx As Integer = x + txth + txth
-            ' This stops before a row could reach the footer box, which starts 170 above the page
-            ' bottom. On the 1189-high paper, rows stop once x + 2 * txth passes 1014.
-            If newx > e.PageBounds.Height - 175 Then
+            ' This stops before a row or the 120-high totals block could reach the footer box, which
+            ' starts 170 above the page bottom. On the 1189-high paper, rows stop once x + 2 * txth
+            ' passes 894.
+            If newx + 120 > e.PageBounds.Height - 175 Then
 
                 'this is the key to page scrolling
                 'either viewing or printing
@@ -200,8 +201,9 @@ Partial Public Class counter_sales
             End Try
         Next
 
-        ' The totals and the thank-you box are drawn on every page, not only after the last row.
+        ' The thank-you box is drawn on every page, and the totals only after the last row.
         x = x + 20
+        If Not e.HasMorePages Then
         document.DrawString("Sub Total : GH₵" & TextBox8.Text, headfont, b, leftmargin + 500, x + 10)
         document.DrawString("Discount %: " & TextBox4.Text, headfont, b, leftmargin + 500, x + 35)
 
@@ -209,12 +211,13 @@ Partial Public Class counter_sales
 
         document.DrawString("Overall Total: GH₵" & Label2.Text, headfont2, b, leftmargin + 500, x + 70)
         e.Graphics.DrawLine(d1, 10, x + 100, 815, x + 100)
+        End If
 
         x = x + 120
         Dim centerx2 As Single
         Dim sza2 As SizeF
 
-        sza2 = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", headfontbiggy2)
+        sza2 = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", headfont)
         centerx2 = Convert.ToSingle(e.PageBounds.Width / 2 - (sza2.Width / 2))
         ' The footer is placed from the page bottom, not from x, so it sits at the same spot
         ' inside the box drawn below on every page.
@@ -223,6 +226,7 @@ Partial Public Class counter_sales
         ' second part 	draw overall rectangle box 
         Dim PrintRect2 As New Rectangle(10, e.PageBounds.Height - 170, 805, 30)
         e.Graphics.DrawRectangle(Pens.Black, PrintRect2)
+        If Not e.HasMorePages Then CurrRow = 0
 
     End Sub
     ''' <summary>
@@ -261,6 +265,7 @@ Partial Public Class counter_sales
             a4receiptnew.Dispose()
             resetme()
         Catch ex As Exception
+            MsgBox(ex.Message)
             resetme()
         End Try
 
@@ -302,6 +307,7 @@ Partial Public Class counter_sales
         'invoke print page
         ppd.Document = a4receiptnew
         ppd.ShowDialog()
+        ppd.Dispose()
         a4receiptnew.Dispose()
         ' The form is cleared once the preview is closed.
         resetme()
@@ -490,6 +496,8 @@ Partial Public Class counter_sales
             inserttologs2(Me.Text, Label9.Text, DateTime.Now.ToString("dd/MM/yyyy hh:mm tt"), "Sold items on Bill No. " & Label7.Text & " to " & ComboBox1.Text)
             resetme()
         Catch ex As Exception
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If mysqlconn IsNot Nothing AndAlso mysqlconn.State <> ConnectionState.Closed Then mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -537,6 +545,7 @@ Partial Public Class counter_sales
             sendtocounterbill.RunWorkerAsync()
 
         Catch ex As Exception
+            If mysqlconn IsNot Nothing AndAlso mysqlconn.State <> ConnectionState.Closed Then mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
 
