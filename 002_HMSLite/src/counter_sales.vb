@@ -41,8 +41,8 @@ Partial Public Class counter_sales
             Label7.Text = GenerateRandomString(5)
 
             Dim command As MySqlCommand
-            Dim reader As MySqlDataReader
-            Dim mysqlconn As MySqlConnection
+            Dim reader As MySqlDataReader = Nothing
+            Dim mysqlconn As MySqlConnection = Nothing
             Try
                 Dim overallnumberlookup As Integer = 0
                 Dim autosavedoverallnumberlookup As Integer = 0
@@ -93,6 +93,8 @@ Partial Public Class counter_sales
                 MsgBox(ex.ToString)
                 Exit Do
             Finally
+                If reader IsNot Nothing Then reader.Close()
+                If mysqlconn IsNot Nothing Then mysqlconn.Close()
             End Try
 
         Loop
@@ -136,7 +138,7 @@ Partial Public Class counter_sales
     Public Sub withorwithoutbasrcode(ByVal IDno As String)
         popcounterchange.Close()
         Dim command As MySqlCommand
-        Dim reader As MySqlDataReader
+        Dim reader As MySqlDataReader = Nothing
         Try
 
             Dim Query As String = ""
@@ -192,6 +194,8 @@ Partial Public Class counter_sales
             popcounterchange.ShowDialog()
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
 
@@ -215,7 +219,7 @@ Partial Public Class counter_sales
     ''' </summary>
     Public Sub editcounterbillrecord()
         Dim command As MySqlCommand
-        Dim reader As MySqlDataReader
+        Dim reader As MySqlDataReader = Nothing
         Try
             popcounterchange.Close()
             ' "Update" puts the dialog in edit mode for the focused row instead of adding a new
@@ -252,6 +256,8 @@ Partial Public Class counter_sales
             popcounterchange.ShowDialog()
 
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
 
@@ -265,7 +271,7 @@ Partial Public Class counter_sales
             If ITalk_Listview1.Items.Count > 0 Then
                 Dim dataGridView1Row As Integer
                 ' Renumbers rows from 1 after any add or removal. Rows 0, 3, 6 and so on are
-                ' tinted; other rows keep their current colour.
+                ' tinted; other rows get the list's own colour.
                 For dataGridView1Row = 0 To (ITalk_Listview1.Items.Count) - 1 Step 1
 
                     ITalk_Listview1.Items(dataGridView1Row).SubItems(0).Text = count
@@ -275,6 +281,8 @@ Partial Public Class counter_sales
 
                     If dataGridView1Row Mod 3 = 0 Then
                         ITalk_Listview1.Items(dataGridView1Row).BackColor = System.Drawing.Color.AliceBlue
+                    Else
+                        ITalk_Listview1.Items(dataGridView1Row).BackColor = ITalk_Listview1.BackColor
                     End If
                 Next dataGridView1Row
 
@@ -282,11 +290,10 @@ Partial Public Class counter_sales
                     Label2.Text = total
                 Else
                     ' The discount percentage uses the total before the discount: total 200,
-                    ' discount 15 gives 7.50, and Label2 shows 185. With no lines, or lines that
-                    ' sum to 0, a discount divides by zero. The empty Catch then leaves every
-                    ' field as it was.
-                    TextBox4.Text = Format((Convert.ToDecimal(TextBox5.Text) * 100) / total, "0.00")
-                    total = total - Convert.ToDecimal(TextBox5.Text)
+                    ' discount 15 gives 7.50, and Label2 shows 185. When the lines sum to 0 the
+                    ' percentage shows 0.00.
+                    TextBox4.Text = If(total = 0, "0.00", Format((ToAmount(TextBox5.Text) * 100) / total, "0.00"))
+                    total = total - ToAmount(TextBox5.Text)
                     Label2.Text = total
                 End If
             Else
@@ -299,7 +306,7 @@ Partial Public Class counter_sales
             Else
                 ' TextBox2 is the amount paid. A positive result is still owed and a negative one
                 ' is change: total 185 and paid 200 give -15, "Change".
-                TextBox3.Text = total - Convert.ToDecimal(TextBox2.Text)
+                TextBox3.Text = total - ToAmount(TextBox2.Text)
                 If Convert.ToDecimal(TextBox3.Text) > 0 Then
                     Label28.ForeColor = System.Drawing.Color.White
 
@@ -324,15 +331,22 @@ Partial Public Class counter_sales
         End Try
     End Sub
 
+    Private Function ToAmount(ByVal s As String) As Decimal
+        ' Text that is not a number, such as a lone decimal separator, counts as 0.
+        Dim d As Decimal
+        Decimal.TryParse(s, d)
+        Return d
+    End Function
+
     Private Sub ITalk_Listview1_KeyDown(sender As Object, e As KeyEventArgs) Handles ITalk_Listview1.KeyDown
         If e.KeyCode = Keys.Delete Then
             Dim count As Integer = 1
 
 
             Dim total As Decimal
-            ' This sets Label2 to the sum before any discount. TextBox3, TextBox4 and the
-            ' paid/change colours are left as they were.
-            ITalk_Listview1.FocusedItem.Remove()
+            ' This sets Label2 to the sum before any discount, then commitchanges_counterbill
+            ' brings the discount, change and item count up to date.
+            If ITalk_Listview1.FocusedItem IsNot Nothing Then ITalk_Listview1.FocusedItem.Remove()
 
             Dim dataGridView1Row As Integer
             For dataGridView1Row = 0 To (ITalk_Listview1.Items.Count) - 1 Step 1
@@ -346,10 +360,13 @@ Partial Public Class counter_sales
                 If dataGridView1Row Mod 3 = 0 Then
                     ITalk_Listview1.Items(dataGridView1Row).BackColor = System.Drawing.Color.AliceBlue
 
+                Else
+                    ITalk_Listview1.Items(dataGridView1Row).BackColor = ITalk_Listview1.BackColor
                 End If
             Next dataGridView1Row
 
             Label2.Text = total
+            commitchanges_counterbill()
         End If
     End Sub
 
