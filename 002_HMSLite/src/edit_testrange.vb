@@ -65,6 +65,7 @@ Public Class edit_testrange
             If Not (cmd Is Nothing) Then
                 cmd.Dispose()
             End If
+            mysqlconn.Dispose()
         End Try
 
     End Sub
