@@ -41,6 +41,9 @@ Partial Public Class lab_screen
             SplashScreenManager.CloseForm(False)
             Refresh()
         Catch ex As Exception
+            If cnn.State = ConnectionState.Open Then
+                cnn.Close()
+            End If
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
         End Try
@@ -97,6 +100,9 @@ Partial Public Class lab_screen
             SplashScreenManager.CloseForm(False)
             Refresh()
         Catch ex As Exception
+            If cnn.State = ConnectionState.Open Then
+                cnn.Close()
+            End If
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
         End Try
@@ -182,7 +188,9 @@ Partial Public Class lab_screen
             ' shown.
             bitmap1 = Image.FromFile((ListView2.FocusedItem.SubItems(10).Text))
             bitmap1.Save(ms, bitmap1.RawFormat)
-            bitmap = Image.FromStream(ms)
+            Using streamImage As Image = Image.FromStream(ms)
+                bitmap = New Bitmap(streamImage)
+            End Using
             bitmap1.Dispose()
             ms.Close()
             PictureBox4.Image = bitmap
