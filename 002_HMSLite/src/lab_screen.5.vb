@@ -15,6 +15,10 @@ Partial Public Class lab_screen
     ''' amount.
     ''' </summary>
     Private Sub loadtables_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles loadtables.DoWork
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Sub() loadtables_DoWork(sender, e)))
+            Return
+        End If
         ' Clear all six lists first so a reload replaces the previous results instead of appending
         ' to them.
         ListView3.Items.Clear()
