@@ -64,12 +64,16 @@ Partial Public Class lab_screen
 
         If (tc.SelectedIndex = e.Index) Then
             f = New System.Drawing.Font(f, System.Drawing.FontStyle.Regular)
+            sb.Dispose()
             sb = New System.Drawing.SolidBrush(System.Drawing.Color.Black)
             ' This is painted after the colour fill so white covers it, and the title is drawn
             ' last so it stays on top.
             g.FillRectangle(System.Drawing.Brushes.White, r)
         End If
         g.DrawString(title, f, sb, r, sf)
+        sb.Dispose()
+        sf2.Dispose()
+        If f IsNot tc.Font Then f.Dispose()
     End Sub
 
 End Class
