@@ -68,9 +68,9 @@ Partial Public Class main_form
         Dim autocs As New AutoCompleteStringCollection()
         Dim autocs1 As New AutoCompleteStringCollection()
         Dim autocs2 As New AutoCompleteStringCollection()
+        Dim sqlconn As New MySqlConnection
         Try
             Dim co As Integer = 0
-            Dim sqlconn As New MySqlConnection
             sqlconn.ConnectionString = connection
             If sqlconn.State = ConnectionState.Closed Then
                 sqlconn.Open()
@@ -94,6 +94,8 @@ Partial Public Class main_form
             scmd.Dispose()
         Catch myerror As MySqlException
             MsgBox(myerror.ToString)
+        Finally
+            sqlconn.Close()
         End Try
         Try
         Catch ex As Exception
@@ -167,6 +169,9 @@ Partial Public Class main_form
                 inserttologs(loginnamee, MetroTextBox5.Text, Date.Now.ToString("dd/MM/yyyy hh:mm tt"), "User Logged In to " + MetroComboBox1.Text, loginrole, sql, userlimits)
             End If
         Catch ex As Exception
+            If mysqlconn IsNot Nothing Then
+                mysqlconn.Close()
+            End If
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
         Finally
