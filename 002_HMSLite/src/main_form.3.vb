@@ -108,7 +108,7 @@ Partial Public Class main_form
                                 currentlyloggedIn = namee
                                 multi_new_countersales.ShowDialog()
                             Catch ex As Exception
-
+                                MsgBox(ex.ToString)
                             End Try
 
                         End If
@@ -153,6 +153,7 @@ Partial Public Class main_form
                     SplashScreenManager.CloseForm(False)
                     MsgBox(myerror.Message.ToString)
                 Finally
+                    conn.Close()
 
                 End Try
             End Using
@@ -252,7 +253,9 @@ Partial Public Class main_form
                     If File.Exists(datatable.Rows(i)("imageloc")) Then
                         Dim img As Image = Image.FromFile(datatable.Rows(i)("imageloc"))
                         img.Save(ms, img.RawFormat)
-                        pic = Image.FromStream(ms)
+                        Using fromms As Image = Image.FromStream(ms)
+                            pic = New Bitmap(fromms)
+                        End Using
                         img.Dispose()
                         ms.Close()
                     End If
@@ -292,7 +295,7 @@ Partial Public Class main_form
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
         Finally
-
+            conn.Close()
         End Try
     End Sub
 
@@ -330,7 +333,9 @@ Partial Public Class main_form
                     If File.Exists(datatable.Rows(i)("imageloc")) Then
                         Dim img As Image = Image.FromFile(datatable.Rows(i)("imageloc"))
                         img.Save(ms, img.RawFormat)
-                        pic = Image.FromStream(ms)
+                        Using fromms As Image = Image.FromStream(ms)
+                            pic = New Bitmap(fromms)
+                        End Using
                         img.Dispose()
                         ms.Close()
                     End If
@@ -362,7 +367,7 @@ Partial Public Class main_form
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
         Finally
-
+            conn.Close()
         End Try
     End Sub
 
@@ -426,15 +431,19 @@ Partial Public Class main_form
             dr = cmd.ExecuteReader(CommandBehavior.CloseConnection)
             While dr.Read
                 ' The table is named after the type value, and DISTINCT keeps names unique within
-                ' one read. Tables.Add throws if testranges already holds that name, so a repeat
-                ' call ends in the empty Catch at the first type and reloads nothing.
-                testranges.Tables.Add(dr("type"))
+                ' one read. A table that testranges already holds is reused, so a repeat call
+                ' reloads each type.
+                If Not testranges.Tables.Contains(dr("type").ToString) Then
+                    testranges.Tables.Add(dr("type"))
+                End If
                 create_test_template(dr("type"), dr("type"))
             End While
             dr.Close()
             cmd.Dispose()
         Catch ex As Exception
-
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            conn.Close()
+            MsgBox(ex.ToString)
         End Try
 
     End Sub
