@@ -12,11 +12,11 @@ Partial Public Class main_form
     ''' photo, 3 name, 4 gender, 5 age, 6 dob, 7 registration date.
     ''' </summary>
     Private Sub MetroGrid1_DoubleClick(sender As Object, e As EventArgs) Handles MetroGrid1.DoubleClick
-        viewregpatient(MetroGrid1.SelectedCells.Item(8).Value, MetroGrid1.SelectedCells.Item(2).Value, MetroGrid1.SelectedCells.Item(1).Value, MetroGrid1.SelectedCells.Item(3).Value, MetroGrid1.SelectedCells.Item(4).Value, MetroGrid1.SelectedCells.Item(5).Value, MetroGrid1.SelectedCells.Item(6).Value, MetroGrid1.SelectedCells.Item(7).Value)
+        If MetroGrid1.SelectedCells.Count > 8 Then viewregpatient(MetroGrid1.SelectedCells.Item(8).Value, MetroGrid1.SelectedCells.Item(2).Value, MetroGrid1.SelectedCells.Item(1).Value, MetroGrid1.SelectedCells.Item(3).Value, MetroGrid1.SelectedCells.Item(4).Value, MetroGrid1.SelectedCells.Item(5).Value, MetroGrid1.SelectedCells.Item(6).Value, MetroGrid1.SelectedCells.Item(7).Value)
     End Sub
 
     Private Sub MetroGrid1_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles MetroGrid1.CellMouseUp
-        If e.Button = Windows.Forms.MouseButtons.Right Then
+        If e.Button = Windows.Forms.MouseButtons.Right AndAlso e.RowIndex >= 0 Then
             MetroGrid1.Rows(e.RowIndex).Selected = True
             rowIndex = e.RowIndex
             ' Setting CurrentCell moves the current row to the right-clicked row, so menu actions
@@ -28,7 +28,7 @@ Partial Public Class main_form
     End Sub
 
     Private Sub MetroGrid2_CellMouseUp(sender As Object, e As DataGridViewCellMouseEventArgs) Handles MetroGrid2.CellMouseUp
-        If e.Button = Windows.Forms.MouseButtons.Right Then
+        If e.Button = Windows.Forms.MouseButtons.Right AndAlso e.RowIndex >= 0 Then
             MetroGrid2.Rows(e.RowIndex).Selected = True
             rowIndex = e.RowIndex
             MetroGrid2.CurrentCell = MetroGrid2.Rows(e.RowIndex).Cells(1)
@@ -82,7 +82,9 @@ Partial Public Class main_form
                     If File.Exists(dt.Rows(rws).Item("imageloc")) Then
                         Dim img100 As Image = Image.FromFile(dt.Rows(rws).Item("imageloc"))
                         img100.Save(ms, img100.RawFormat)
-                        contentImg = Image.FromStream(ms)
+                        Using tmpImg As Image = Image.FromStream(ms)
+                            contentImg = New Bitmap(tmpImg)
+                        End Using
                         img100.Dispose()
                         ms.Close()
                     End If
@@ -118,6 +120,7 @@ Partial Public Class main_form
             ' The wait form is closed here as well, so a failed query or image load does not leave
             ' it on screen.
             SplashScreenManager.CloseForm(False)
+            cnn.Close()
             MsgBox(ex.ToString)
         End Try
 
@@ -152,7 +155,7 @@ Partial Public Class main_form
     ''' A double-click on the visit grid and the context-menu item both open the vitals dialog.
     ''' </summary>
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles MetroGrid2.DoubleClick, ToolStripMenuItem1.Click
-        capturevitals()
+        If MetroGrid2.SelectedCells.Count > 7 Then capturevitals()
     End Sub
 
     ''' <summary>
@@ -216,7 +219,9 @@ Partial Public Class main_form
                     If File.Exists(dt.Rows(rws).Item("imageloc")) Then
                         Dim img100 As Image = Image.FromFile(dt.Rows(rws).Item("imageloc"))
                         img100.Save(ms, img100.RawFormat)
-                        contentImg = Image.FromStream(ms)
+                        Using tmpImg As Image = Image.FromStream(ms)
+                            contentImg = New Bitmap(tmpImg)
+                        End Using
                         img100.Dispose()
                         ms.Close()
                     End If
@@ -244,6 +249,7 @@ Partial Public Class main_form
             Me.Refresh()
         Catch ex As Exception
             SplashScreenManager.CloseForm(False)
+            cnn.Close()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -253,7 +259,7 @@ Partial Public Class main_form
     ''' layout.
     ''' </summary>
     Private Sub MetroGrid3_DoubleClick(sender As Object, e As EventArgs) Handles MetroGrid3.DoubleClick
-        showsummarydetails_patient(MetroGrid3.SelectedCells.Item(3).Value, MetroGrid3.SelectedCells.Item(2).Value)
+        If MetroGrid3.SelectedCells.Count > 3 Then showsummarydetails_patient(MetroGrid3.SelectedCells.Item(3).Value, MetroGrid3.SelectedCells.Item(2).Value)
     End Sub
 
 
