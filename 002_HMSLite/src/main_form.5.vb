@@ -70,13 +70,13 @@ Partial Public Class main_form
             End If
             dr.NextResult()
             If dr.Read Then
-                TextBox14.Text = dr.Item("chiefcomplaint")
-                TextBox1.Text = dr.Item("chiefnote")
-                TextBox2.Text = dr.Item("historynote")
-                TextBox3.Text = dr.Item("examnote")
-                TextBox4.Text = dr.Item("smoking_history")
-                TextBox5.Text = dr.Item("addedby")
-                othercheck = dr.Item("otherphysicalcheck")
+                TextBox14.Text = dr.Item("chiefcomplaint").ToString
+                TextBox1.Text = dr.Item("chiefnote").ToString
+                TextBox2.Text = dr.Item("historynote").ToString
+                TextBox3.Text = dr.Item("examnote").ToString
+                TextBox4.Text = dr.Item("smoking_history").ToString
+                TextBox5.Text = dr.Item("addedby").ToString
+                othercheck = dr.Item("otherphysicalcheck").ToString
 
             End If
             dr.NextResult()
@@ -96,9 +96,9 @@ Partial Public Class main_form
                 Else
                     Dim row As String() = New String() {CStr(xx),
                                                     dr.Item("allergy"),
-                                                    dr.Item("reaction"),
-                                                    dr.Item("severity"),
-                                                    dr.Item("comment"),
+                                                    dr.Item("reaction").ToString,
+                                                    dr.Item("severity").ToString,
+                                                    dr.Item("comment").ToString,
                                                     dr.Item("dateadded")}
 
                     DataGridView1.Rows.Add(row)
@@ -128,7 +128,8 @@ Partial Public Class main_form
             SplashScreenManager.CloseForm(False)
             MsgBox(myerror.ToString)
         Finally
-
+            If dr IsNot Nothing Then dr.Close()
+            SplashScreenManager.CloseForm(False)
         End Try
     End Sub
     ''' <summary>
@@ -150,8 +151,10 @@ Partial Public Class main_form
             ' One 48x48 calendar image, used by every item through ImageIndex 0.
             il.ImageSize = New Size(48, 48)
             il.Images.Add(My.Resources.calendar)
+            Dim oldil As ImageList = ListView1.SmallImageList
             ListView1.SmallImageList = il
             ListView1.LargeImageList = il
+            If oldil IsNot Nothing Then oldil.Dispose()
 
             If mysqlconn.State = ConnectionState.Closed Then
                 mysqlconn.Open()
