@@ -60,7 +60,9 @@ Partial Public Class main_form
                         ' file, can be released.
                         Dim n As Image = Image.FromFile(dtcurrentstock.Rows(i).Item("imageloc"))
                         n.Save(ms, n.RawFormat)
-                        pic1 = Image.FromStream(ms)
+                        Using copied As Image = Image.FromStream(ms)
+                            pic1 = New Bitmap(copied)
+                        End Using
                         n.Dispose()
                         ms.Close()
 
@@ -103,6 +105,7 @@ Partial Public Class main_form
         Catch ex As Exception
             ' The wait form is closed on the error path as well, so it does not stay up after a
             ' failure.
+            If connection.State = ConnectionState.Open Then connection.Close()
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
         End Try
@@ -223,38 +226,41 @@ Partial Public Class main_form
 
         connection.Open()
 
-        Dim reader As MySqlDataReader
+        Dim reader As MySqlDataReader = Nothing
         Dim i As Double = 0
-        MetroListView4.Items.Clear()
+        Try
+            MetroListView4.Items.Clear()
 
-        Dim selectQuery As String = "SELECT * FROM logintable"
-        Dim Command As New MySqlCommand(selectQuery, connection)
-        Dim count As Integer = 0
+            Dim selectQuery As String = "SELECT * FROM logintable"
+            Dim Command As New MySqlCommand(selectQuery, connection)
+            Dim count As Integer = 0
 
-        reader = Command.ExecuteReader
-        For j As Integer = 1 To reader.FieldCount
+            reader = Command.ExecuteReader
+            For j As Integer = 1 To reader.FieldCount
 
-            Me.MetroListView4.BeginUpdate()
-            Do While reader.Read
+                Me.MetroListView4.BeginUpdate()
+                Do While reader.Read
 
-                ' Column order is name, username, role, date added, modules. Other handlers read
-                ' SubItems(1) as the username, (2) as the role and (4) as the modules, so this
-                ' order must be kept.
-                With MetroListView4.Items.Add(reader.Item("namee"))
-                    .SubItems.Add(reader.Item("username"))
-                    .SubItems.Add(reader.Item("role"))
-                    .SubItems.Add(reader.Item("dateadded"))
-                    .SubItems.Add(reader.Item("modulesgranted"))
-                End With
-            Loop
-            Me.MetroListView4.EndUpdate()
+                    ' Column order is name, username, role, date added, modules. Other handlers read
+                    ' SubItems(1) as the username, (2) as the role and (4) as the modules, so this
+                    ' order must be kept.
+                    With MetroListView4.Items.Add(reader.Item("namee"))
+                        .SubItems.Add(reader.Item("username"))
+                        .SubItems.Add(reader.Item("role"))
+                        .SubItems.Add(reader.Item("dateadded"))
+                        .SubItems.Add(reader.Item("modulesgranted"))
+                    End With
+                Loop
+                Me.MetroListView4.EndUpdate()
 
 
-        Next
+            Next
 
-        reader.Dispose()
-        Command.Dispose()
-        connection.Close()
+            Command.Dispose()
+        Finally
+            If reader IsNot Nothing Then reader.Dispose()
+            connection.Close()
+        End Try
 
     End Sub
 
@@ -316,13 +322,13 @@ Partial Public Class main_form
     ''' "Update".
     ''' </summary>
     Private Sub EditToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles EditToolStripMenuItem1.Click
+        Dim connection As MySqlConnection = Nothing
+        Dim reader As MySqlDataReader = Nothing
         Try
             add_login.Close()
 
             Dim query As String
-            Dim connection As MySqlConnection
             Dim command As MySqlCommand
-            Dim reader As MySqlDataReader
 
             add_login.TextBox2.Text = MetroListView4.FocusedItem.SubItems(1).Text
             add_login.TextBox1.Text = MetroListView4.FocusedItem.SubItems(0).Text
@@ -343,10 +349,12 @@ Partial Public Class main_form
 
             reader = command.ExecuteReader
 
-            ' If no account matches, checkarraylist keeps its previous value, and that earlier
-            ' value is what gets split below.
+            ' If no account matches, checkarraylist is emptied, so no earlier user's modules are
+            ' split below.
             If reader.Read() Then
                 connection_module.checkarraylist = reader.Item("modulesgranted")
+            Else
+                connection_module.checkarraylist = ""
             End If
 
             reader.Close()
@@ -365,7 +373,8 @@ Partial Public Class main_form
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
-
+            If reader IsNot Nothing Then reader.Close()
+            If connection IsNot Nothing Then connection.Close()
         End Try
     End Sub
     ''' <summary>
@@ -409,7 +418,7 @@ Partial Public Class main_form
                 Catch err As MySqlException
                     MsgBox(err.Message.ToString)
                 Finally
-
+                    If connection.State = ConnectionState.Open Then connection.Close()
                 End Try
             End Using
 
