@@ -47,13 +47,18 @@ Partial Public Class main_form
     End Sub
 
     Private Sub userlogs_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles userlogs.DoWork
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(Sub() userlogs_DoWork(sender, e)))
+            Exit Sub
+        End If
         MetroListView1.Items.Clear()
         ListView5.Items.Clear()
+        ' This local hides the form-level mysqlconn, so the click handlers' connection is
+        ' untouched by this worker.
+        Dim mysqlconn As MySqlConnection = Nothing
+        Dim reader As MySqlDataReader = Nothing
         Try
 
-            ' This local hides the form-level mysqlconn, so the click handlers' connection is
-            ' untouched by this worker.
-            Dim mysqlconn As MySqlConnection
 
             mysqlconn = New MySqlConnection
             mysqlconn.ConnectionString = connection
@@ -70,7 +75,6 @@ Partial Public Class main_form
             Dim command As MySqlCommand
             command = New MySqlCommand(query, mysqlconn)
             Dim count As Int32 = 0
-            Dim reader As MySqlDataReader
             reader = command.ExecuteReader
             Dim ii As ListViewItem
             Dim iv As ListViewItem
@@ -112,6 +116,9 @@ Partial Public Class main_form
             mysqlconn.Close()
         Catch ex As Exception
                 MsgBox(ex.ToString)
+        Finally
+            If reader IsNot Nothing Then reader.Dispose()
+            If mysqlconn IsNot Nothing Then mysqlconn.Dispose()
         End Try
     End Sub
 
@@ -123,12 +130,17 @@ Partial Public Class main_form
     End Sub
 
     Private Sub loadaudit_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles loadaudit.DoWork
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(Sub() loadaudit_DoWork(sender, e)))
+            Exit Sub
+        End If
         ListView11.Items.Clear()
         ListView4.Items.Clear()
 
+        Dim mysqlconn As MySqlConnection = Nothing
+        Dim reader As MySqlDataReader = Nothing
         Try
 
-            Dim mysqlconn As MySqlConnection
 
             mysqlconn = New MySqlConnection
             mysqlconn.ConnectionString = connection
@@ -144,7 +156,6 @@ Partial Public Class main_form
             Dim command As MySqlCommand
             command = New MySqlCommand(query, mysqlconn)
             Dim count As Int32 = 0
-            Dim reader As MySqlDataReader
             reader = command.ExecuteReader
             Dim ii As ListViewItem
             Dim iv As ListViewItem
@@ -185,6 +196,9 @@ Partial Public Class main_form
             mysqlconn.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If reader IsNot Nothing Then reader.Dispose()
+            If mysqlconn IsNot Nothing Then mysqlconn.Dispose()
         End Try
     End Sub
 
@@ -292,7 +306,7 @@ Partial Public Class main_form
             Exit Sub
 
         Catch ex As Exception
-
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
         End Try
     End Sub
 
@@ -391,7 +405,7 @@ Partial Public Class main_form
             Exit Sub
 
         Catch ex As Exception
-
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
         End Try
     End Sub
 End Class
