@@ -119,8 +119,8 @@ Partial Public Class multi_counter_sales
                         query2.AppendLine(" ) ")
 
                         ' The quantity is joined into the SQL as a whole number, so it must parse
-                        ' as an integer. Any other text throws here, and the empty Catch below
-                        ' then ends the sale quietly. Rows already written for earlier items stay
+                        ' as an integer. Any other text throws here, and the Catch below then
+                        ' ends the sale with a message. Rows already written for earlier items stay
                         ' written, because nothing runs in a transaction.
                         Dim update_products As String = "update wholesale_inventory set qty=qty - " & Convert.ToInt32(item.SubItems(2).Text) & " where productname = @productname;" _
                             & "delete from sales_autosaved where billno=@billno and productname=@productname"
@@ -224,12 +224,18 @@ Partial Public Class multi_counter_sales
                 Dim description As String = "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & "."
                 Dim post_to_journal_dated As String = Date.Now.ToString("MM/dd/yyyy")
                 Dim post_to_journal_reference As String = "General Journal"
-                ' In .NET formats "mm" is minutes and "hh" is 12-hour. So this gives day, minute,
-                ' two-digit year, hour, minute, second. Each of the four entries reads Date.Now
-                ' again, so their vouchers differ if a second passes between calls.
-                Dim post_to_journal_voucherno As String = "CS" & Date.Now.ToString("ddmmyyhhmmss")
-                ' All four entries carry the bill total from Label2. Each debit has an equal
-                ' credit: cash against sales, and cost of goods against inventory.
+                ' In .NET formats "MM" is the month, "mm" minutes and "HH" the 24-hour clock. So this
+                ' gives day, month, two-digit year, hour, minute, second. Date.Now is read once, so
+                ' the four entries share one voucher.
+                Dim post_to_journal_voucherno As String = "CS" & Date.Now.ToString("ddMMyyHHmmss")
+                ' The cash and sales entries carry the bill total from Label2, the cost of goods and
+                ' inventory entries the items' cost (cost price times qty). post_to_journal takes the
+                ' credit before the debit, so post_to_journal_debit fills the credit column: cash and
+                ' cost of goods are debited, sales and inventory credited.
+                Dim post_to_journal_cost As Double = 0
+                For Each costitem As ListViewItem In ITalk_Listview1.Items
+                    post_to_journal_cost += CDbl(costitem.SubItems(6).Text) * CDbl(costitem.SubItems(2).Text)
+                Next
                 Dim post_to_journal_accountcode As String = "000001-CASH ACCOUNT"
                 Dim post_to_journal_debit As String = 0
                 Dim post_to_journal_credit As String = Label2.Text
@@ -237,7 +243,6 @@ Partial Public Class multi_counter_sales
 
                 post_to_journal_dated = Date.Now.ToString("MM/dd/yyyy")
                 post_to_journal_reference = "General Journal"
-                post_to_journal_voucherno = "CS" & Date.Now.ToString("ddmmyyhhmmss")
                 post_to_journal_accountcode = "000003-SALES ACCOUNT"
                 post_to_journal_debit = Label2.Text
                 post_to_journal_credit = 0
@@ -246,18 +251,16 @@ Partial Public Class multi_counter_sales
 
                 post_to_journal_dated = Date.Now.ToString("MM/dd/yyyy")
                 post_to_journal_reference = "General Journal"
-                post_to_journal_voucherno = "CS" & Date.Now.ToString("ddmmyyhhmmss")
                 post_to_journal_accountcode = "000004-COST OF GOODS"
                 post_to_journal_debit = 0
-                post_to_journal_credit = Label2.Text
+                post_to_journal_credit = Format(post_to_journal_cost, "0.00")
                 description = "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & "."
                 post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_debit, post_to_journal_credit, description, mcounterusername)
 
                 post_to_journal_dated = Date.Now.ToString("MM/dd/yyyy")
                 post_to_journal_reference = "General Journal"
-                post_to_journal_voucherno = "CS" & Date.Now.ToString("ddmmyyhhmmss")
                 post_to_journal_accountcode = "000002-INVENTORY ACCOUNT"
-                post_to_journal_debit = Label2.Text
+                post_to_journal_debit = Format(post_to_journal_cost, "0.00")
                 post_to_journal_credit = 0
                 description = "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & "."
                 post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_debit, post_to_journal_credit, description, mcounterusername)
@@ -276,6 +279,11 @@ Partial Public Class multi_counter_sales
                 End If
 
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+            Finally
+                If mysqlconn IsNot Nothing AndAlso mysqlconn.State = ConnectionState.Open Then
+                    mysqlconn.Close()
+                End If
             End Try
         End If
         ' These run after every call, including when a check above stopped the sale.
@@ -284,32 +292,36 @@ Partial Public Class multi_counter_sales
     End Sub
 
     ''' <summary>
-    ''' Pay runs only when no listed product has a stock of exactly zero. A product with no
-    ''' inventory row, a negative stock or a failed lookup is not listed and does not block. Stock
-    ''' is read from inventory only, also for rows marked From Wholesale.
+    ''' Pay runs only when no listed product has a stock below the quantity sold. A product with no
+    ''' inventory row is not listed and does not block; a failed lookup is listed and blocks. Stock
+    ''' is read from wholesale_inventory for rows marked From Wholesale and from inventory otherwise.
     ''' </summary>
     Public Sub payabsolute()
         Dim stubA As New List(Of String)
 
         For Each item As ListViewItem In ITalk_Listview1.Items
+            Dim mysqlconn3 As MySqlConnection = Nothing
             Try
                 Dim msgQty As String = ""
                 Dim findqty As String = ""
-                Dim mysqlconn3 As MySqlConnection
                 mysqlconn3 = New MySqlConnection
                 mysqlconn3.ConnectionString = connection
                 If mysqlconn3.State = ConnectionState.Closed Then
                     mysqlconn3.Open()
                 End If
-                findqty = "select qty from inventory where productname=@productname"
+                If item.SubItems(7).Text = "From Wholesale" Then
+                    findqty = "select qty from wholesale_inventory where productname=@productname"
+                Else
+                    findqty = "select qty from inventory where productname=@productname"
+                End If
                 Dim cmd3 As New MySqlCommand
                 cmd3.CommandText = findqty
                 cmd3.Parameters.AddWithValue("@productname", item.SubItems(1).Text)
                 cmd3.Connection = mysqlconn3
                 Dim reader3 As MySqlDataReader = cmd3.ExecuteReader()
                 If reader3.Read Then
-                    ' Only zero blocks here. Stock lower than the quantity asked for does not.
-                    If reader3("qty") = 0 Then
+                    ' A stock below the quantity sold blocks the sale.
+                    If reader3("qty") < Convert.ToDecimal(item.SubItems(2).Text) Then
                         stubA.Add(item.SubItems(1).Text)
                     End If
                 End If
@@ -318,6 +330,10 @@ Partial Public Class multi_counter_sales
                 cmd3.Dispose()
 
             Catch ex As Exception
+                stubA.Add(item.SubItems(1).Text)
+                If mysqlconn3 IsNot Nothing Then
+                    mysqlconn3.Close()
+                End If
             End Try
         Next
 
@@ -374,6 +390,7 @@ Partial Public Class multi_counter_sales
         mysqlconn2 = New MySqlConnection
         mysqlconn2.ConnectionString = connection
         mysqlconn2.Open()
+        Try
         starting = 1
         ITalk_Listview2.Items.Clear()
         ' Only the sales table is read, so wholesale rows are not in this list or its total.
@@ -402,9 +419,11 @@ Partial Public Class multi_counter_sales
             Loop
             ITalk_Listview2.EndUpdate()
         Next
-        mysqlconn2.Close()
-        cmd3.Dispose()
-        reader.Dispose()
+        Finally
+            mysqlconn2.Close()
+            If cmd3 IsNot Nothing Then cmd3.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
+        End Try
         For x As Integer = 0 To ITalk_Listview2.Items.Count - 1
             ' SubItems(2) is qty and SubItems(5) is price in this list. The total is their product
             ' per row, not the stored bill total. For example, 2 at 1.50 plus 1 at 4.00 gives
