@@ -14,7 +14,7 @@ Partial Public Class multi_counter_sales
     Private Sub counter_sales_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             Case Keys.F2
-                payabsolute()
+                ITalk_Button_22_Click(Me, EventArgs.Empty)
             Case Keys.F1
                 If CheckBox1.Checked = True Then
                     CheckBox1.Checked = False
@@ -243,6 +243,14 @@ Partial Public Class multi_counter_sales
         CSng(width5 - StrSize.Width / 2)
         'Draw the CompStr;
         e.Graphics.DrawString("Receipt Powered By Northwind Systems", SmallFont, Brushes.Black, CompStrOffset, Ypos + 150)
+        normalFont.Dispose()
+        fontFamily.Dispose()
+        normaFont.Dispose()
+        SmallFont.Dispose()
+        myFont_.Dispose()
+        myCompnameFont.Dispose()
+        linepen.Dispose()
+        dataPen.Dispose()
 
         pdroller.Dispose()
     End Sub
@@ -269,15 +277,21 @@ Partial Public Class multi_counter_sales
         CurrRow = 0
         PrintPreview.Document = pdroller
         PrintPreview.ShowDialog()
+        PrintPreview.Dispose()
         pdroller.Dispose()
         ' Runs after the dialog closes, whether or not anything was printed from it.
         resetme()
 
     End Sub
     Public Sub Printroller()
-        ' Print errors are swallowed, and resetme still runs after a failed print.
+        ' Print errors are shown in a message box, and resetme still runs after a failed print.
         Try
             pdroller = New System.Drawing.Printing.PrintDocument
+            With pdroller.DefaultPageSettings
+                .Color = False
+                .PaperSize = New PaperSize("Roll Paper", 314, 500)
+                .Landscape = False
+            End With
             pdroller.DocumentName = "Print of Receipt " & Label7.Text
             Ratio = 1.0F
             CurrRow = 0
@@ -285,7 +299,7 @@ Partial Public Class multi_counter_sales
             pdroller.Print()
             pdroller.Dispose()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
         resetme()
     End Sub
