@@ -63,11 +63,11 @@ Partial Public Class multi_counter_sales
 
         e.Graphics.DrawString("Payment Receipt ", rptHeading, System.Drawing.Brushes.Black, mLeft + 310, mTop)
         ' Centres text: on an 827-wide page, 200-wide text starts at 413.5 − 100 = 313.5.
-        Dim p_exc_x As Single = CSng(e.PageBounds.Width / 2 - e.Graphics.MeasureString(My.Settings.companyname, textFont).Width / 2)
+        Dim p_exc_x As Single = CSng(e.PageBounds.Width / 2 - e.Graphics.MeasureString(My.Settings.companyname, TelEmailCoyFont).Width / 2)
         e.Graphics.DrawString(My.Settings.companyname, TelEmailCoyFont, System.Drawing.Brushes.Black, p_exc_x, mTop + 30)
-        p_exc_x = CSng(e.PageBounds.Width / 2 - e.Graphics.MeasureString(My.Settings.companyaddress, textFont).Width / 2)
+        p_exc_x = CSng(e.PageBounds.Width / 2 - e.Graphics.MeasureString(My.Settings.companyaddress, TelEmailCoyFont).Width / 2)
         e.Graphics.DrawString(My.Settings.companyaddress, TelEmailCoyFont, System.Drawing.Brushes.Black, p_exc_x, mTop + 50)
-        p_exc_x = CSng(e.PageBounds.Width / 2 - e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "Email:" & My.Settings.shopemail, textFont).Width / 2)
+        p_exc_x = CSng(e.PageBounds.Width / 2 - e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, CompanyFont).Width / 2)
         e.Graphics.DrawString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, CompanyFont, System.Drawing.Brushes.Black, p_exc_x, mTop + 70)
         e.Graphics.DrawString("Receipt No.: " & Label7.Text, _Font, System.Drawing.Brushes.Black, mLeft + 10, mTop + 70)
         e.Graphics.DrawLine(System.Drawing.Pens.Black, 10, mTop + 90, 815, mTop + 90)
@@ -77,8 +77,11 @@ Partial Public Class multi_counter_sales
         e.Graphics.DrawString("Customer : " & ComboBox1.Text, TelEmailCoyFont, System.Drawing.Brushes.Black, mLeft + 10, mTop + 110)
         e.Graphics.DrawString("Date : " & DateTimePicker1.Text, TelEmailCoyFont, System.Drawing.Brushes.Black, mLeft + 10, mTop + 130)
         e.Graphics.DrawString("Employee No. : " & Label9.Text, TelEmailCoyFont, System.Drawing.Brushes.Black, mLeft + 10, mTop + 150)
-        e.Graphics.DrawLine(System.Drawing.Pens.Black, 10, mTop + 170, 10, mTop + 170)
+        e.Graphics.DrawLine(System.Drawing.Pens.Black, 10, mTop + 170, 815, mTop + 170)
         ContentYPos = 200
+        For Each hc As Object In ITalk_Listview1.Columns
+            RowHeight = Math.Max(RowHeight, g.MeasureString(hc.Text, _Font, hc.Width).Height)
+        Next
         For Each clm As Object In ITalk_Listview1.Columns
             ' Header height is the tallest column title wrapped to its column width.
             RowHeight = Math.Max(RowHeight, g.MeasureString(clm.Text, _Font, clm.Width).Height)
@@ -104,9 +107,9 @@ Partial Public Class multi_counter_sales
         ' Rows resume from CurrRow, so a following page continues where the last one stopped; the
         ' heading block is drawn again on every page.
         For tmpRow = CurrRow To MaxRows
-            ' Breaks while two more rows of the last measured height still fit, judged against the
-            ' full page height.
-            If ContentYPos + RowHeight + RowHeight > e.PageBounds.Height Then
+            ' Breaks unless two more rows of the last measured height and the footer block still fit,
+            ' judged against the full page height.
+            If ContentYPos + RowHeight + RowHeight + 260 + itemdesc.Height > e.PageBounds.Height Then
                 ' Saves the first unprinted row for the next PrintPage call.
                 CurrRow = tmpRow
                 e.HasMorePages = True
@@ -139,6 +142,7 @@ Partial Public Class multi_counter_sales
 
             End Try
         Next tmpRow
+        If Not e.HasMorePages Then
         ContentYPos = ContentYPos + 20
         g.DrawString("Sub Total : GH₵" & TextBox8.Text, itemdesc, FontBrush, mLeft + 500, ContentYPos + 10)
         g.DrawString("Discount %: " & TextBox4.Text, itemdesc, FontBrush, mLeft + 500, ContentYPos + 35)
@@ -168,6 +172,13 @@ Partial Public Class multi_counter_sales
         ContentYPos = ContentYPos + 120
         Dim x1_exc_x As Single = CSng(e.PageBounds.Width / 2 - e.Graphics.MeasureString("Thank You for Coming", textFont).Width / 2)
         e.Graphics.DrawString("Thank You for Coming", itemdesc, System.Drawing.Brushes.Black, x1_exc_x, ContentYPos)
+        End If
+        For Each f As Font In {_Font, ItemNameFont, CompanyFont, TelEmailCoyFont, rabFont, itemdesc, tabheader, rptHeading, textFont}
+            f.Dispose()
+        Next
+        DashPattern.Dispose()
+        ptPen.Dispose()
+        sFormat.Dispose()
     End Sub
     ''' <summary>
     ''' Prepares a new document each time, starts at the first item row and prints to the saved
