@@ -84,7 +84,7 @@ Partial Public Class multi_counter_sales
         ''
         Dim gg3 = e.PageBounds
         Dim centerOfPage3 = gg3.Width / 2
-        Dim stringWidth3 = e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "Email:" & My.Settings.shopemail, smallestFont)
+        Dim stringWidth3 = e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, smallestFont)
         Dim startingXPoint3 As Single = Convert.ToSingle(centerOfPage3 - stringWidth3.Width / 2)
         e.Graphics.DrawString("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail, smallestFont, Brushes.Black, startingXPoint3, topMargin + 70)
 
@@ -139,11 +139,11 @@ Partial Public Class multi_counter_sales
         ' Rows start at CurrRow, not 0, so every caller has to reset CurrRow before a new print or
         ' preview.
         For RowIndex As Integer = CurrRow To ITalk_Listview1.Items.Count - 1
-            ' A row is drawn only if two row heights still fit above the footer band, which starts
-            ' 175 units above the page bottom. With a page height of 1189 the limit is 1014, so at
-            ' VerticalPos 980 and a height of 20 the check gives 1020 and the page breaks. The row
-            ' is then kept in CurrRow so the next PrintPage call starts from it.
-            If (VerticalPos + MaxRowHeight + MaxRowHeight) > (e.PageBounds.Height - 175) Then
+            ' A row is drawn only if two row heights and the 120-high totals block still fit above the
+            ' footer band, which starts 175 units above the page bottom. With a page height of 1189
+            ' the limit is 1014, so at VerticalPos 860 and a height of 20 the check gives 1020 and the
+            ' page breaks. The row is then kept in CurrRow so the next PrintPage call starts from it.
+            If (VerticalPos + MaxRowHeight + MaxRowHeight + 120) > (e.PageBounds.Height - 175) Then
                 CurrRow = RowIndex
                 e.HasMorePages = True
                 VerticalPos = VerticalPos + (MaxRowHeight + bullet_tb)
@@ -172,18 +172,20 @@ Partial Public Class multi_counter_sales
             End Try
         Next
 
-        ' The totals block and footer are drawn on every page, including pages that continue onto
-        ' another. The block starts 20 below the last row drawn.
+        ' The footer is drawn on every page, and the totals block only on the last page. The block
+        ' starts 20 below the last row drawn.
         VerticalPos = VerticalPos + 20
         ' -------total------------------------------
 
         ' -------------------------------------------------------------------------------
         '-----total------------------------------------------------------------
-        e.Graphics.DrawString("Sub Total : GH₵" & TextBox8.Text, normalFont, Brushes.Black, leftMargin + 500, 10 + VerticalPos)
-        e.Graphics.DrawString("Discount %: " & TextBox4.Text, normalFont, Brushes.Black, leftMargin + 500, 35 + VerticalPos)
-        e.Graphics.DrawLine(linePen, 10, 60 + VerticalPos, 815, 60 + VerticalPos)
-        e.Graphics.DrawString("Overall Total: GH₵" & Label2.Text, normalFont5, Brushes.Black, leftMargin + 500, 70 + VerticalPos)
-        e.Graphics.DrawLine(linePen, 10, 60 + 40 + VerticalPos, 815, 60 + 40 + VerticalPos)
+        If Not e.HasMorePages Then
+            e.Graphics.DrawString("Sub Total : GH₵" & TextBox8.Text, normalFont, Brushes.Black, leftMargin + 500, 10 + VerticalPos)
+            e.Graphics.DrawString("Discount %: " & TextBox4.Text, normalFont, Brushes.Black, leftMargin + 500, 35 + VerticalPos)
+            e.Graphics.DrawLine(linePen, 10, 60 + VerticalPos, 815, 60 + VerticalPos)
+            e.Graphics.DrawString("Overall Total: GH₵" & Label2.Text, normalFont5, Brushes.Black, leftMargin + 500, 70 + VerticalPos)
+            e.Graphics.DrawLine(linePen, 10, 60 + 40 + VerticalPos, 815, 60 + 40 + VerticalPos)
+        End If
 
         '' '--------------------------footer-------------------------------------------------------
         VerticalPos = VerticalPos + 60 + 60
@@ -191,7 +193,7 @@ Partial Public Class multi_counter_sales
 
         Dim rr = e.PageBounds
         Dim centerOfPage9 = rr.Width / 2
-        Dim stringWidth9 = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", normalFont9)
+        Dim stringWidth9 = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", normalFont)
         Dim startingXPoint9 As Single = Convert.ToSingle(centerOfPage9 - stringWidth9.Width / 2)
         e.Graphics.DrawString("Thank You for your business. We are always at your Service", normalFont, Brushes.Black, startingXPoint9, e.PageBounds.Height - 165)
 
@@ -202,13 +204,13 @@ Partial Public Class multi_counter_sales
 
         Dim ff56 = e.PageBounds
         Dim centerOfPage65 = ff.Width / 2
-        Dim stringWidth65 = e.Graphics.MeasureString(My.Settings.companyname, normalFont9)
+        Dim stringWidth65 = e.Graphics.MeasureString(My.Settings.companyname, smallestFont2)
         Dim startingXPoint65 As Single = Convert.ToSingle(centerOfPage65 - stringWidth65.Width / 2)
         e.Graphics.DrawString(My.Settings.companyname, smallestFont2, Brushes.Black, startingXPoint65, e.PageBounds.Height - 100)
         'company_address
         Dim uu76 = e.PageBounds
         Dim centerOfPage75 = uu76.Width / 2
-        Dim stringWidth75 = e.Graphics.MeasureString(My.Settings.companyaddress, normalFont9)
+        Dim stringWidth75 = e.Graphics.MeasureString(My.Settings.companyaddress, smallestFont2)
         Dim startingXPoint75 As Single = Convert.ToSingle(centerOfPage75 - stringWidth75.Width / 2)
         e.Graphics.DrawString(My.Settings.companyaddress, smallestFont2, Brushes.Black, startingXPoint75, e.PageBounds.Height - 80)
         ''
@@ -217,6 +219,9 @@ Partial Public Class multi_counter_sales
         Dim stringWidth365 = e.Graphics.MeasureString("Tel:" & My.Settings.shoptelno & "  Email:" & My.Settings.shopemail & "", smallestFont)
         Dim startingXPoint365 As Single = Convert.ToSingle(centerOfPage365 - stringWidth365.Width / 2)
         e.Graphics.DrawString("Tel:" & My.Settings.shoptelno & "  Email:" & My.Settings.shopemail & "", smallestFont, Brushes.Black, startingXPoint365, e.PageBounds.Height - 60)
+        TextFont.Dispose() : normalFont2.Dispose() : normalFont3.Dispose() : smallestFont.Dispose() : smallestFont2.Dispose()
+        normalFont4.Dispose() : normalFont.Dispose() : normalFont5.Dispose() : normalFont22.Dispose() : normalFont9.Dispose()
+        myPen.Dispose() : linePen.Dispose() : f.Dispose()
     End Sub
     Public Sub Printrollera5()
         Try
@@ -240,6 +245,7 @@ Partial Public Class multi_counter_sales
             resetme() ''resets the value of everywhere after truncation
 
         Catch ex As Exception
+            MsgBox(ex.Message)
             ' resetme also runs when printing throws, so the form is cleared either way.
             resetme() ''resets the value of everywhere after truncation
         End Try
@@ -268,8 +274,13 @@ Partial Public Class multi_counter_sales
         CurrRow = 0
         print.Document = a4receiptnew
         print.ShowDialog()
+        print.Dispose()
         a4receiptnew.Dispose()
         resetme()
+    End Sub
+
+    Private Sub a4receiptnew_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles a4receiptnew.BeginPrint
+        CurrRow = 0
     End Sub
 
     Private Sub EditRecordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditRecordToolStripMenuItem.Click
