@@ -134,6 +134,8 @@ Partial Public Class multi_counter_sales
                     inserttologs2(mcounterusername, Label9.Text, DateTime.Now.ToString("dd/MM/yyyy hh:mm tt"), "Sold items on Bill No. " & Label7.Text & " to " & ComboBox1.Text)
                     resetme()
                 Catch ex As Exception
+                    If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+                    If mysqlconn IsNot Nothing AndAlso mysqlconn.State = ConnectionState.Open Then mysqlconn.Close()
                     MsgBox(ex.ToString)
                 End Try
             End If
@@ -193,19 +195,21 @@ Partial Public Class multi_counter_sales
         Dim columid As Integer = 1
         Dim command As MySqlCommand
         Dim reader As MySqlDataReader
-        ITalk_Listview1.Items.Clear()
+        Me.Invoke(New MethodInvoker(Sub() ITalk_Listview1.Items.Clear()))
+        Dim billno As String = CStr(Me.Invoke(New Func(Of String)(Function() Label7.Text)))
         Dim query As String
         query = "select productname,qty,uom,expiringdate,price,totalamount,fromwhere,amountpaid,costprice from sales_autosaved where billno = @billno order by productname"
         command = New MySqlCommand(query, mysqlconn)
-        command.Parameters.AddWithValue("@billno", Label7.Text)
+        command.Parameters.AddWithValue("@billno", billno)
         reader = command.ExecuteReader
         Dim id = 1
         For i As Integer = id To reader.FieldCount
 
-            ITalk_Listview1.BeginUpdate()
+            Me.Invoke(New MethodInvoker(Sub() ITalk_Listview1.BeginUpdate()))
             While (reader.Read())
                 ' columid numbers the rows from 1, and that number becomes the first column's
                 ' text.
+                Me.Invoke(New MethodInvoker(Sub()
                 With ITalk_Listview1.Items.Add(columid)
                     .SubItems.Add(reader("productname"))
                     .SubItems.Add(reader("qty"))
@@ -222,8 +226,9 @@ Partial Public Class multi_counter_sales
                     TextBox2.Text = reader.Item("amountpaid")
                     columid = columid + 1
                 End With
+                                            End Sub))
             End While
-            ITalk_Listview1.EndUpdate()
+            Me.Invoke(New MethodInvoker(Sub() ITalk_Listview1.EndUpdate()))
         Next
         mysqlconn.Close()
         command.Dispose()
@@ -231,6 +236,10 @@ Partial Public Class multi_counter_sales
     End Sub
 
     Private Sub sendtocounterbill_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles sendtocounterbill.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            Exit Sub
+        End If
         commitchanges_counterbill()
     End Sub
     Sub genereatecustomeralone()
@@ -418,7 +427,7 @@ Partial Public Class multi_counter_sales
                 Dim filter As String = String.Format("{0}{1}", ComboBox2.Text, e.KeyChar.ToString())
                 ' If the filter expression fails, the exception is swallowed before the list is
                 ' cleared, so the previous suggestions remain.
-                Dim articles As DataRow() = stocklistdt.Select(String.Format("productname LIKE '%{0}%'", filter))
+                Dim articles As DataRow() = stocklistdt.Select(String.Format("productname LIKE '%{0}%'", filter.Replace("'", "''")))
                 ListBox1.Items.Clear()
                 For Each article As DataRow In articles
                     ' Column 0 of stocklistdt is shown as the suggestion and is passed on when one
