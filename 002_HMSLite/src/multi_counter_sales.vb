@@ -32,11 +32,13 @@ Partial Public Class multi_counter_sales
             ' Label7 is written before the check, so it briefly holds a number that may already be
             ' taken.
             Label7.Text = GenerateRandomString(5)
+            Dim mysql1conn As MySqlConnection = Nothing
+            Dim reader1 As MySqlDataReader = Nothing
             Try
                 Dim ridexist As Integer = 0
                 Dim ridexist1 As Integer = 0
                 Dim stmt1, stmt2, stmt3 As String
-                Dim mysql1conn As New MySqlConnection
+                mysql1conn = New MySqlConnection
                 mysql1conn.ConnectionString = connection
                 If mysql1conn.State = ConnectionState.Closed Then
                     mysql1conn.Open()
@@ -45,7 +47,6 @@ Partial Public Class multi_counter_sales
                 ' calls below depend on that order.
                 stmt1 = "SELECT count(*) as ridexist FROM sales where billno = @billno;SELECT count(*) as ridexist FROM sales_autosaved where billno = @billno;select count(*) as ghj,id as drtd from sales where id = (select max(id) from sales where invno ='')"
                 Dim cmd1 As New MySqlCommand
-                Dim reader1 As MySqlDataReader
                 cmd1.CommandText = stmt1
                 cmd1.Parameters.AddWithValue("@billno", Label7.Text)
                 cmd1.Connection = mysql1conn
@@ -76,6 +77,8 @@ Partial Public Class multi_counter_sales
                 ' A database error ends the loop. Label7 then keeps an unchecked number and
                 ' ComboBox1 is left unchanged.
                 MsgBox(ex.ToString())
+                If reader1 IsNot Nothing Then reader1.Close()
+                If mysql1conn IsNot Nothing Then mysql1conn.Close()
                 Exit Do
             Finally
             End Try
@@ -124,12 +127,14 @@ Partial Public Class multi_counter_sales
     Public Sub withorwithoutbasrcode(ByVal IDno As String)
         multi_popcounterchange.Close()
         AddHandler multi_popcounterchange.EVENTNAME, AddressOf FUNCTIONAME
+        Dim mysqlconn As MySqlConnection = Nothing
+        Dim reader As MySqlDataReader = Nothing
         Try
             Dim fillprices As String
             fillprices = ""
             Dim cmdstring As String
             cmdstring = ""
-            Dim mysqlconn As New MySqlConnection
+            mysqlconn = New MySqlConnection
             mysqlconn.ConnectionString = connection
             If (mysqlconn.State = ConnectionState.Closed) Then
                 mysqlconn.Open()
@@ -143,7 +148,6 @@ Partial Public Class multi_counter_sales
             End If
 
             Dim cmd As New MySqlCommand
-            Dim reader As MySqlDataReader
             cmd.CommandText = cmdstring
             ' Both parameters are always added, so whichever query text was chosen finds its value
             ' bound.
@@ -185,6 +189,8 @@ Partial Public Class multi_counter_sales
             multi_popcounterchange.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.ToString())
+            If reader IsNot Nothing Then reader.Close()
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
         End Try
     End Sub
 
@@ -203,6 +209,7 @@ Partial Public Class multi_counter_sales
     ''' from the line, while item code, generic name and stock come from inventory.
     ''' </summary>
     Sub editcounterbillrecord()
+        Dim reader As MySqlDataReader = Nothing
         Try
             multi_popcounterchange.Close()
 
@@ -223,7 +230,6 @@ Partial Public Class multi_counter_sales
             End If
             cmdstring = "select itemcode,genericname,qty from inventory where productname=@productname"
             Dim cmd As New MySqlCommand
-            Dim reader As MySqlDataReader
             cmd.CommandText = cmdstring
             cmd.Parameters.AddWithValue("@productname", ITalk_Listview1.FocusedItem.SubItems(1).Text)
             cmd.Connection = mysqlconn
@@ -243,6 +249,8 @@ Partial Public Class multi_counter_sales
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            If reader IsNot Nothing Then reader.Close()
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
         End Try
     End Sub
     ''' <summary>
@@ -270,16 +278,18 @@ Partial Public Class multi_counter_sales
                     If (i Mod 3) = 0 Then
                         ' i Mod 3 = 0 marks the rows numbered 1, 4, 7 and so on.
                         ITalk_Listview1.Items(i).BackColor = Color.AliceBlue
+                    Else
+                        ITalk_Listview1.Items(i).BackColor = ITalk_Listview1.BackColor
                     End If
                 Next
                 If String.IsNullOrWhiteSpace(TextBox5.Text) = True Then
                     Label2.Text = totals
                 Else
                     ' The discount is shown as a percentage of the gross total. For example, 15
-                    ' off 200 gives 7.50, and the net becomes 185. A non-empty bill whose lines
-                    ' total 0 makes this division throw.
-                    TextBox4.Text = Format(((Convert.ToDecimal(TextBox5.Text) * 100) / totals), "0.00")
-                    totals = totals - Convert.ToDecimal(TextBox5.Text)
+                    ' off 200 gives 7.50, and the net becomes 185. When the lines total 0 the
+                    ' percentage shows 0.00.
+                    TextBox4.Text = If(totals = 0, "0.00", Format(((ToAmount(TextBox5.Text) * 100) / totals), "0.00"))
+                    totals = totals - ToAmount(TextBox5.Text)
                     Label2.Text = totals
                 End If
             Else
@@ -292,7 +302,7 @@ Partial Public Class multi_counter_sales
             Else
                 ' TextBox3 is the total minus the amount tendered. For example, 185 - 200 = -15,
                 ' which shows "Change". A positive value means the payment falls short.
-                TextBox3.Text = totals - Convert.ToDecimal(TextBox2.Text)
+                TextBox3.Text = totals - ToAmount(TextBox2.Text)
                 If Convert.ToDecimal(TextBox3.Text) > 0 Then
                     Label28.ForeColor = Color.White
                     Label28.Text = "Missing"
@@ -313,13 +323,20 @@ Partial Public Class multi_counter_sales
         End Try
     End Sub
 
+    Private Function ToAmount(ByVal s As String) As Decimal
+        ' Text that is not a number, such as a lone decimal separator, counts as 0.
+        Dim d As Decimal
+        Decimal.TryParse(s, d)
+        Return d
+    End Function
+
     Private Sub ITalk_Listview1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ITalk_Listview1.KeyDown
         If (e.KeyCode = Keys.Delete) Then
-            ' This recount covers only numbering and the gross total. Discount, change and the
-            ' line count stay as they were until commitchanges_counterbill runs again.
+            ' This recount sets numbering and the gross total, then commitchanges_counterbill
+            ' brings the discount, change and line count up to date.
             Dim version As Integer = 1
             Dim totals As Decimal = 0
-            ITalk_Listview1.FocusedItem.Remove()
+            If ITalk_Listview1.FocusedItem IsNot Nothing Then ITalk_Listview1.FocusedItem.Remove()
             For i = 0 To ITalk_Listview1.Items.Count - 1
                 ' Add a consecutive number to the list items. 
                 ITalk_Listview1.Items(i).SubItems(0).Text = version
@@ -328,9 +345,12 @@ Partial Public Class multi_counter_sales
                 ' Color every third row differently for visual clarity. 
                 If (i Mod 3) = 0 Then
                     ITalk_Listview1.Items(i).BackColor = Color.AliceBlue
+                Else
+                    ITalk_Listview1.Items(i).BackColor = ITalk_Listview1.BackColor
                 End If
             Next
             Label2.Text = totals
+            commitchanges_counterbill()
         End If
     End Sub
 
