@@ -32,19 +32,23 @@ Partial Public Class pharmacy_main
                 ' Qty is converted to an integer before it is spliced into the SQL, so only a
                 ' whole number reaches the statement text. A non-integer throws, the inner Catch
                 ' skips that item, and its sale row and stock stay untouched.
-                sqlquery2 = "update inventory set qty=qty + (" & Convert.ToInt32(item.SubItems(2).Text) & ") where productname = @productname"
                 Try
+                    sqlquery2 = "update inventory set qty=qty + (" & Convert.ToInt32(item.SubItems(2).Text) & ") where productname = @productname"
                     Dim com As New MySqlCommand
                     If conn.State = ConnectionState.Closed Then
                     conn.Open()
                     End If
-                    ' Both updates go in one command and share @productname. The sale is marked
-                    ' returned and the quantity is added back to inventory in the same round trip.
-                    com = New MySqlCommand(sqlquery & ";" & sqlquery2, conn)
+                    ' Both updates share @productname. The quantity is added back to inventory only
+                    ' when a sale row was marked returned.
+                    com = New MySqlCommand(sqlquery, conn)
                     com.Parameters.AddWithValue("@productname", item.SubItems(1).Text)
                     com.Parameters.AddWithValue("@datereturned", Date.Now.ToString("MM/dd/yyyy"))
                     com.Parameters.AddWithValue("@markedby", currentlyloggedInusername)
                     com.Parameters.AddWithValue("@billref", ComboBox5.Text)
+                    If com.ExecuteNonQuery() = 0 Then
+                        Continue For
+                    End If
+                    com.CommandText = sqlquery2
                     com.ExecuteNonQuery()
 
                     ' Totals grow only after the updates succeed, so a failed item never reaches
@@ -59,15 +63,16 @@ Partial Public Class pharmacy_main
                     MsgBox(ex.ToString)
                 End Try
             Next
+            conn.Close()
             'Cash Account
-            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000001-CASH ACCOUNT", totalsp, 0, "Sales Return by " & Label36.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
+            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddMMyyHHmmss"), "000001-CASH ACCOUNT", totalsp, 0, "Sales Return by " & Label36.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
 
             'Sales Returns Account
-            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000010-SALES RETURNS AND ALLOWANCES", 0, totalsp, "Sales Return by " & ComboBox1.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
+            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddMMyyHHmmss"), "000010-SALES RETURNS AND ALLOWANCES", 0, totalsp, "Sales Return by " & Label36.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
             'Cost Of Goods Account
-            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000004-COST OF GOODS", totalcp, 0, "Sales Return by " & Label36.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
+            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddMMyyHHmmss"), "000004-COST OF GOODS", totalcp, 0, "Sales Return by " & Label36.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
             'Inventory Account
-            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000002-INVENTORY ACCOUNT", 0, totalcp, "Sales Return by " & Label36.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
+            post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddMMyyHHmmss"), "000002-INVENTORY ACCOUNT", 0, totalcp, "Sales Return by " & Label36.Text & " on Bill No." & ComboBox5.Text & ".", currentlyloggedInusername)
             MsgBox("Process Completed Successfully", MsgBoxStyle.Information, "")
             loadstores2()
         Catch ex As System.Net.WebException
@@ -135,7 +140,9 @@ Partial Public Class pharmacy_main
         dr.Dispose()
     End Sub
     Private Sub ITalk_Button_118_Click(sender As Object, e As EventArgs) Handles ITalk_Button_118.Click
-        returnedills.RunWorkerAsync()
+        If Not returnedills.IsBusy Then
+            returnedills.RunWorkerAsync()
+        End If
     End Sub
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         search_customer.Close()
@@ -202,7 +209,7 @@ Partial Public Class pharmacy_main
                 ' KeyPress fires before the key reaches the text, so the pending character is
                 ' appended by hand. "Parac" is searched when "c" is typed after "Para".
                 Dim usernamewithcharacter As String = String.Format("{0}{1}", ComboBox2.Text, e.KeyChar.ToString)
-                Dim drr() As DataRow = stocklistdt.Select(String.Format("productname LIKE '%{0}%'", usernamewithcharacter))
+                Dim drr() As DataRow = stocklistdt.Select(String.Format("productname LIKE '%{0}%'", EscapeLikeValue(usernamewithcharacter)))
                 ListBox2.Items.Clear()
 
                 For Each dr As DataRow In drr
@@ -214,6 +221,21 @@ Partial Public Class pharmacy_main
         End Try
 
     End Sub
+
+    Private Function EscapeLikeValue(ByVal value As String) As String
+        Dim sb As New Text.StringBuilder
+        For Each c As Char In value
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
 
     Private Sub CheckBox7_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox7.CheckedChanged
         If CheckBox7.Checked Then
@@ -455,6 +477,9 @@ Partial Public Class pharmacy_main
         If e.KeyCode = Keys.Delete Then
             Dim line As Integer = 1
             Dim subt As Decimal = 0.0
+            If ITalk_Listview6.FocusedItem Is Nothing Then
+                Exit Sub
+            End If
             ITalk_Listview6.FocusedItem.Remove()
             For i As Integer = 0 To ITalk_Listview6.Items.Count - 1
                 ITalk_Listview6.Items(i).SubItems(0).Text = line
@@ -463,6 +488,8 @@ Partial Public Class pharmacy_main
                 ' Rows at index 0, 3, 6 and so on are shaded.
                 If i Mod 3 = 0 Then
                     ITalk_Listview6.Items(i).BackColor = Color.AliceBlue
+                Else
+                    ITalk_Listview6.Items(i).BackColor = ITalk_Listview6.BackColor
                 End If
             Next
             ' An empty list leaves the total at 0.
