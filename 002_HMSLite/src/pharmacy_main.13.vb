@@ -25,6 +25,7 @@ Partial Public Class pharmacy_main
             End If
             oBook = oExcel.Workbooks.Add(oMissing)
             oSheet = oBook.Sheets("sheet1")
+            Try
             Dim i As Integer
             Dim j As Integer
             Dim intCol As Integer = 1
@@ -70,6 +71,8 @@ Partial Public Class pharmacy_main
                 oSheet.SaveAs([xpath])
 
             End If
+            Finally
+            SplashScreenManager.CloseForm(False)
             oBook.Close()
 
             oExcel.Quit()
@@ -77,6 +80,7 @@ Partial Public Class pharmacy_main
             releaseObject(oExcel)
             releaseObject(oBook)
             releaseObject(oSheet)
+            End Try
 
         Else
             SplashScreenManager.CloseForm(False)
@@ -193,7 +197,7 @@ Partial Public Class pharmacy_main
                     ' advances only when a row's date differs from the previous row's, and wraps
                     ' to 0 at the end of colorListlistview. With four colours, dates in turn get
                     ' indexes 1, 2, 3, 0, 1.
-                    If i = 0 Then
+                    If i = 0 AndAlso ddatetimeprocessed Is Nothing Then
                         ddatetimeprocessed = searchdr2.Item("datetimeprocessed")
                         i += 1
                     End If
