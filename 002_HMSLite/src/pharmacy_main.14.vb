@@ -77,6 +77,7 @@ Partial Public Class pharmacy_main
             Me.Refresh()
         Catch ex As Exception
             SplashScreenManager.CloseForm(False)
+            con.Close()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -101,7 +102,10 @@ Partial Public Class pharmacy_main
         ITalk_Listview3.Items.Clear()
 
 
-        ' If no file exists at the stored path, PictureBox5 keeps the previous patient's photo.
+        ' If no file exists at the stored path, PictureBox5 shows the no-image picture.
+        Dim previousImage As Image = PictureBox5.Image
+        PictureBox5.Image = Nothing
+        If previousImage IsNot Nothing Then previousImage.Dispose()
         If System.IO.File.Exists(ListView2.FocusedItem.SubItems(10).Text) Then
             ' Image.FromFile keeps the file open until the image is disposed, so the image is
             ' copied into memory and the file-backed one is disposed.
@@ -111,11 +115,13 @@ Partial Public Class pharmacy_main
             'save image to stream
             imageNormal.Save(stream, imageNormal.RawFormat)
             'get image from stream
-            Dim imageTumbnail As Image = Image.FromStream(stream)
+            Dim imageTumbnail As Image = Image.FromStream(New IO.MemoryStream(stream.ToArray()))
 
             imageNormal.Dispose()
             stream.Close()
             PictureBox5.Image = imageTumbnail
+        Else
+            PictureBox5.Image = My.Resources.no_image
         End If
     End Sub
 
