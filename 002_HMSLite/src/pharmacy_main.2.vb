@@ -89,8 +89,8 @@ Partial Public Class pharmacy_main
     Private Sub pharmacy_main_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             Case Keys.F2
-                ' F2 always goes through the stock check before pay().
-                payabsolute()
+                ' F2 runs the same negative-total check as the pay button.
+                ITalk_Button_22_Click(Me, EventArgs.Empty)
             Case Keys.F1
                 ' F1 toggles CheckBox7, and PictureBox18 is shown only while the box is checked.
                 If CheckBox7.Checked = True Then
@@ -103,8 +103,8 @@ Partial Public Class pharmacy_main
         End Select
     End Sub
     ''' <summary>
-    ''' Checks every line of the current sale against inventory and calls pay() only when no line
-    ''' has a stock of exactly zero. Otherwise it lists those product names and stops.
+    ''' Checks every line of the current sale against the inventory table of its source and calls
+    ''' pay() only when no line is short of stock. Otherwise it lists those product names and stops.
     ''' </summary>
     Sub payabsolute()
         Dim outofstock As New List(Of String)
@@ -115,12 +115,16 @@ Partial Public Class pharmacy_main
 
                 Dim constring As String = ""
                 Dim query As String = ""
-                Dim connect As New MySqlConnection
+                Using connect As New MySqlConnection
                 connect.ConnectionString = connection_module.connection
                 If connect.State = ConnectionState.Closed Then
                     connect.Open()
                 End If
-                query = "select qty from inventory where productname=@productname"
+                If item.SubItems(7).Text = "From Wholesale" Then
+                    query = "select qty from wholesale_inventory where productname=@productname"
+                Else
+                    query = "select qty from inventory where productname=@productname"
+                End If
                 Dim command As New MySqlCommand
                 command.CommandText = query
                 ' Lines are matched to inventory by the product name in the second column, not by
@@ -130,9 +134,8 @@ Partial Public Class pharmacy_main
                 Dim reader = command.ExecuteReader
                 ' If several rows share a name, only the first one read is checked.
                 If reader.Read Then
-                    ' Only a quantity of exactly zero counts as out of stock. The amount being
-                    ' sold is not compared with qty.
-                    If reader.Item("qty") = 0 Then
+                    ' A stock below the quantity sold counts as out of stock.
+                    If reader.Item("qty") < Convert.ToDecimal(item.SubItems(2).Text) Then
                         outofstock.Add(item.SubItems(1).Text)
                     End If
 
@@ -140,11 +143,13 @@ Partial Public Class pharmacy_main
                 connect.Close()
                 reader.Close()
                 command.Dispose()
+                End Using
 
             Catch ex As Exception
                 ' A failing lookup shows the error and the loop goes on to the next line. That
-                ' line is not added to outofstock.
+                ' line is added to outofstock.
                 MsgBox(ex.ToString)
+                outofstock.Add(item.SubItems(1).Text)
             End Try
         Next
 
