@@ -40,8 +40,10 @@ Partial Public Class pharmacy_main
                 MsgBox("Bill No. cannot be empty", MsgBoxStyle.Exclamation, "Missing Bill No.")
             Else
 
+                Dim tx As MySqlTransaction = Nothing
                 Try
                     Dim description As String = ""
+                    Dim costTotal As Decimal = 0
 
                     mysqlconn = New MySqlConnection
                     mysqlconn.ConnectionString = connection
@@ -52,11 +54,12 @@ Partial Public Class pharmacy_main
                     If mysqlconn.State = ConnectionState.Closed Then
                         mysqlconn.Open()
                     End If
+                    tx = mysqlconn.BeginTransaction()
 
 
-                    ' Each item is its own command with no surrounding transaction. An exception
-                    ' partway through leaves the earlier items' sales, stock deductions and
-                    ' autosave deletions in place.
+                    ' Each item is its own command inside one transaction. An exception
+                    ' partway through rolls back the earlier items' sales, stock deductions and
+                    ' autosave deletions.
                     For Each item As ListViewItem In ITalk_Listview6.Items
 
                         ' Only the exact text "From Wholesale" goes to the wholesale tables. Any
@@ -106,6 +109,7 @@ Partial Public Class pharmacy_main
                             ' also select the stock row to deduct and the autosaved line to
                             ' delete.
                             cmd = New MySqlCommand(insertdata2.ToString() & ";" & insertdata3, mysqlconn)
+                            cmd.Transaction = tx
 
                             cmd.Parameters.AddWithValue("@productname", item.SubItems(1).Text)
                             cmd.Parameters.AddWithValue("@billno", Label7.Text)
@@ -167,6 +171,7 @@ Partial Public Class pharmacy_main
                             Dim insertdata10000 As String = "update inventory set qty=qty - " & Convert.ToInt32(item.SubItems(2).Text) & " where productname = @productname" & ";" & "delete from sales_autosaved where billno=@billno and productname=@productname"
 
                             cmd = New MySqlCommand(insertdata.ToString() & ";" & insertdata10000, mysqlconn)
+                            cmd.Transaction = tx
 
                             cmd.Parameters.AddWithValue("@productname", item.SubItems(1).Text)
                             cmd.Parameters.AddWithValue("@billno", Label7.Text)
@@ -184,8 +189,11 @@ Partial Public Class pharmacy_main
                             cmd.ExecuteNonQuery()
 
                         End If
+                        costTotal += Convert.ToDecimal(item.SubItems(6).Text) * Convert.ToDecimal(item.SubItems(2).Text)
 
                     Next
+                    tx.Commit()
+                    tx = Nothing
 
                     If mysqlconn.State = ConnectionState.Open Then
                         mysqlconn.Close()
@@ -194,16 +202,16 @@ Partial Public Class pharmacy_main
                     ' Log time uses day/month/year and a 12-hour clock.
                     inserttologs2(currentlyloggedIn, currentlyloggedInusername, Date.Now.ToString("dd/MM/yyyy hh:mm tt"), "Sold items on Bill No. " & Label7.Text & " to " & ComboBox1.Text)
 
-                    ' In "ddmmyyhhmmss", "mm" is minutes and "hh" is 12-hour. At 3:07:45 PM on 9
-                    ' March 2024 the reference is "CS090724030745". Each call reads Date.Now
-                    ' again, so the four references match only if all four calls fall in the same
-                    ' second.
-                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000001-CASH ACCOUNT", 0, Label10.Text, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
-                    ' All four entries carry the same bill total from Label10.Text. The per-item
-                    ' cost prices are not summed here.
-                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000003-SALES ACCOUNT", Label10.Text, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
-                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000004-COST OF GOODS", 0, Label10.Text, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
-                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", "CS" & Date.Now.ToString("ddmmyyhhmmss"), "000002-INVENTORY ACCOUNT", Label10.Text, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
+                    ' In "ddMMyyHHmmss", "MM" is month and "HH" is 24-hour. At 3:07:45 PM on 9
+                    ' March 2024 the reference is "CS090324150745". Date.Now is read once, so
+                    ' the four references always match.
+                    Dim journalref As String = "CS" & Date.Now.ToString("ddMMyyHHmmss")
+                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000001-CASH ACCOUNT", 0, Label10.Text, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
+                    ' Cash and sales carry the bill total from Label10.Text; cost of goods and
+                    ' inventory carry the items' cost (cost price times qty).
+                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000003-SALES ACCOUNT", Label10.Text, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
+                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000004-COST OF GOODS", 0, costTotal, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
+                    post_to_journal(Date.Now.ToString("MM/dd/yyyy"), "General Journal", journalref, "000002-INVENTORY ACCOUNT", costTotal, 0, "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & ".", currentlyloggedIn)
 
                     ' resetme runs only when receipts are off. A whatprint value other than "mini"
                     ' or "A4" neither prints nor resets.
@@ -219,9 +227,19 @@ Partial Public Class pharmacy_main
 
 
                 Catch ex As Exception
-                    ' Rows committed before the failure stay written.
+                    ' Item rows not yet committed are rolled back; steps after the commit stay written.
+                    If tx IsNot Nothing Then
+                        Try
+                            tx.Rollback()
+                        Catch
+                        End Try
+                    End If
                     MsgBox(ex.ToString)
 
+                Finally
+                    If mysqlconn IsNot Nothing AndAlso mysqlconn.State = ConnectionState.Open Then
+                        mysqlconn.Close()
+                    End If
                 End Try
             End If
         End If
@@ -301,7 +319,7 @@ Partial Public Class pharmacy_main
 
         e.Graphics.DrawString("Date : " & Today & vbTab.ToString & vbTab.ToString & vbTab.ToString, WithValues6, Brushes.Black, p + 5, q + 100)
         e.Graphics.DrawString("Time: " & Now.ToString("hh:mm:ss tt"), WithValues6, Brushes.Black, p + 143, q + 100)
-        If Label1.Text.Length > 30 Then
+        If currentlyloggedInusername.Length > 30 Then
             e.Graphics.DrawString("Employee : " & currentlyloggedInusername.Substring(0, 30).ToUpper, WithValues6, Brushes.Black, p + 5, q + 120)
         Else
             e.Graphics.DrawString("Employee : " & currentlyloggedInusername.ToUpper, WithValues6, Brushes.Black, p + 5, q + 120)
@@ -396,6 +414,14 @@ Partial Public Class pharmacy_main
         Dim TextSize1234 As SizeF = e.Graphics.MeasureString("Receipt Powered By GarreZo Softwares", WithValues8)
         Dim XPosition1234 As Single = PageWidth1234 - TextSize1234.Width / 2
         e.Graphics.DrawString("Receipt Powered By GarreZo Softwares", WithValues8, Brushes.Black, XPosition1234, y + 150)
+        WithValues2.Dispose()
+        WithValues4.Dispose()
+        WithValues5.Dispose()
+        WithValues6.Dispose()
+        WithValues7.Dispose()
+        WithValues8.Dispose()
+        p1.Dispose()
+        p8.Dispose()
         pdroller.Dispose()
 
     End Sub

@@ -114,7 +114,7 @@ Public Class SalesTests
         Assert.Equal(5D, CDec(Scalar("select sum(qty) from sales where billno=@p0", bill)))
         Assert.Equal(4, Count("select count(*) from journalposting where description like @p0", "%Bill No." & bill & ".%"))
         For Each acc In {"000001-CASH ACCOUNT", "000003-SALES ACCOUNT", "000004-COST OF GOODS", "000002-INVENTORY ACCOUNT"}
-            Assert.Equal(20D, CDec(Scalar("select debit + credit from journalposting where accountname=@p0 and description like @p1", acc, "%Bill No." & bill & ".%")))
+            Assert.Equal(If(acc = "000004-COST OF GOODS" OrElse acc = "000002-INVENTORY ACCOUNT", 11D, 20D), CDec(Scalar("select debit + credit from journalposting where accountname=@p0 and description like @p1", acc, "%Bill No." & bill & ".%"))) ' cost: 3 x 3.00 + 2 x 1.00
         Next
         Dim receipt = PrintedPdf(started, "Transaction #:" & bill)
         Assert.Contains("Amoxil 500", receipt)
