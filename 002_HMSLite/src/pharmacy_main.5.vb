@@ -20,6 +20,9 @@ Partial Public Class pharmacy_main
         Me.Invoke(New FunctionCall(AddressOf ao), "")
         ITalk_Listview2.Items.Clear()
         Dim Connection As New MySqlConnection
+        Dim cmd As MySqlCommand = Nothing
+        Dim reader As MySqlDataReader = Nothing
+        Try
         Connection.ConnectionString = connection_module.connection
         Connection.Open()
         Dim sql1 As String = ("select * from inventory order by productname")
@@ -28,8 +31,7 @@ Partial Public Class pharmacy_main
         Dim sql2 As String = "SELECT itemcode,inventory.productname,genericname,qty,sellingprice,expiringdate,critical FROM inventory INNER JOIN(SELECT productname FROM inventory GROUP BY productname HAVING COUNT(productname) >1)temp ON inventory.productname= temp.productname ORDER BY inventory.productname"
         ' Both queries go in one command, so the reader returns two result sets: all inventory
         ' rows first, then the duplicate-name rows read after NextResult.
-        Dim cmd As New MySqlCommand(sql1 & ";" & sql2, Connection)
-        Dim reader As MySqlDataReader
+        cmd = New MySqlCommand(sql1 & ";" & sql2, Connection)
         reader = cmd.ExecuteReader
         ' The While inside drains the first result set on the first pass, so rows are added only
         ' once; later passes read nothing.
@@ -141,9 +143,14 @@ Partial Public Class pharmacy_main
                 ITalk_Listview2.EndUpdate()
             Next
         End If
-        Connection.Close()
-        cmd.Dispose()
-        reader.Dispose()
+        Catch
+            SplashScreenManager.CloseForm(False)
+            Throw
+        Finally
+            Connection.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
+        End Try
         Dim bp3 As Integer = 0
         bp3 = inventory_list.Items.Count
         ' This counts the rows of this load, as ao emptied the list first.
@@ -281,13 +288,15 @@ Partial Public Class pharmacy_main
         Dim sql As String = ""
         lisstinventory.Items.Clear()
         Dim Connection As New MySqlConnection
+        Dim cmd As MySqlCommand = Nothing
+        Dim reader As MySqlDataReader = Nothing
+        Try
         Connection.ConnectionString = connection_module.connection
         Connection.Open()
         ' The fields read below, such as barcode, uom and reorderlevel, must exist in the
         ' inventory table.
         Dim sql1 As String = ("select * from inventory order by productname")
-        Dim cmd As New MySqlCommand(sql1, Connection)
-        Dim reader As MySqlDataReader
+        cmd = New MySqlCommand(sql1, Connection)
         reader = cmd.ExecuteReader
         For r = 1 To reader.FieldCount
             Dim it As ListViewItem
@@ -310,9 +319,14 @@ Partial Public Class pharmacy_main
             End While
             lisstinventory.EndUpdate()
         Next
-        Connection.Close()
-        cmd.Dispose()
-        reader.Dispose()
+        Catch
+            SplashScreenManager.CloseForm(False)
+            Throw
+        Finally
+            Connection.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
+            If reader IsNot Nothing Then reader.Dispose()
+        End Try
 
         ' The export runs straight after loading. The wait form opened at the start of this method
         ' is closed inside the export.
