@@ -42,6 +42,7 @@ Partial Public Class pharmacy_main
 
         ' All rows are consumed on the first pass. Later passes find the reader exhausted and add
         ' nothing.
+        Try
         For count = 1 To noofcolumns
             receivestock_list.BeginUpdate()
             While mysqlread.Read
@@ -108,10 +109,14 @@ Partial Public Class pharmacy_main
             End While
             receivestock_list.EndUpdate()
         Next count
-
+        Catch
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
+            Throw
+        Finally
         mysqlconn.Close()
         mysqlcmd.Dispose()
         mysqlread.Dispose()
+        End Try
 
 
         ' The total comes from the list's row count rather than from a separate counter.
@@ -276,7 +281,7 @@ Partial Public Class pharmacy_main
 
 
 
-        mysqlconn = New MySqlConnection
+        Dim mysqlconn As New MySqlConnection
         mysqlconn.ConnectionString = connection
         mysqlconn.Open()
 
@@ -290,6 +295,7 @@ Partial Public Class pharmacy_main
         Dim noofcolumns As Integer = mysqlread.FieldCount
         Dim My_listview As ListViewItem
 
+        Me.Invoke(Sub()
         For count = 1 To noofcolumns
 
             ITalk_Listview5.BeginUpdate()
@@ -325,6 +331,7 @@ Partial Public Class pharmacy_main
 
 
         Next count
+                  End Sub)
 
         mysqlconn.Close()
         mysqlcmd.Dispose()
