@@ -286,43 +286,50 @@ Partial Public Class pharmacy_main
         Dim productname As String = ""
         Dim returnsconn As MySqlConnection = New MySqlConnection
         returnsconn.ConnectionString = connection
-        returnsconn.Open()
-        Dim count As Integer = 1
-        Me.ITalk_Listview9.Items.Clear()
-        Dim query As String
-        ' Only sales marked returned are listed, oldest first by id.
-        query = "select billno,datereturned,productname,qty,uom,expiringdate,price,totalamount,customername,employeename,markedby from sales where status = 'returned' order by id Asc "
-        Dim command As MySqlCommand = New MySqlCommand(query, returnsconn)
-        Dim adapter As MySqlDataReader = command.ExecuteReader
-        Dim cc = adapter.FieldCount
-        For count = 1 To cc
-            Me.ITalk_Listview9.BeginUpdate()
-            While adapter.Read
-                ' The list order differs from the select order: datereturned goes in after
-                ' totalamount, at subitem index 7.
-                Dim item As ListViewItem = Me.ITalk_Listview9.Items.Add(adapter.Item("billno"))
-                item.SubItems.Add(adapter("productname"))
-                item.SubItems.Add(adapter("qty"))
-                item.SubItems.Add(adapter("uom"))
-                item.SubItems.Add(adapter("expiringdate"))
-                item.SubItems.Add(adapter("price"))
-                item.SubItems.Add(adapter("totalamount"))
-                item.SubItems.Add(adapter("datereturned"))
-                item.SubItems.Add(adapter("customername"))
-                item.SubItems.Add(adapter("employeename"))
-                item.SubItems.Add(adapter("markedby"))
+        Dim adapter As MySqlDataReader = Nothing
+        Try
+            returnsconn.Open()
+            Dim count As Integer = 1
+            Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview9.Items.Clear()))
+            Dim query As String
+            ' Only sales marked returned are listed, oldest first by id.
+            query = "select billno,datereturned,productname,qty,uom,expiringdate,price,totalamount,customername,employeename,markedby from sales where status = 'returned' order by id Asc "
+            Dim command As MySqlCommand = New MySqlCommand(query, returnsconn)
+            adapter = command.ExecuteReader
+            Dim cc = adapter.FieldCount
+            For count = 1 To cc
+                Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview9.BeginUpdate()))
+                While adapter.Read
+                    ' The list order differs from the select order: datereturned goes in after
+                    ' totalamount, at subitem index 7.
+                    Dim item As New ListViewItem(CStr(adapter.Item("billno")))
+                    item.SubItems.Add(adapter("productname"))
+                    item.SubItems.Add(adapter("qty"))
+                    item.SubItems.Add(adapter("uom"))
+                    item.SubItems.Add(adapter("expiringdate"))
+                    item.SubItems.Add(adapter("price"))
+                    item.SubItems.Add(adapter("totalamount"))
+                    item.SubItems.Add(adapter("datereturned"))
+                    item.SubItems.Add(adapter("customername"))
+                    item.SubItems.Add(adapter("employeename"))
+                    item.SubItems.Add(adapter("markedby"))
+                    Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview9.Items.Add(item)))
 
+                End While
+                Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview9.EndUpdate()))
+            Next
 
-            End While
-            Me.ITalk_Listview9.EndUpdate()
-        Next
-
-        returnsconn.Close()
-        command.Dispose()
-        adapter.Dispose()
+            returnsconn.Close()
+            command.Dispose()
+            adapter.Dispose()
+        Finally
+            If adapter IsNot Nothing Then adapter.Dispose()
+            returnsconn.Close()
+        End Try
     End Sub
 
     Sub sendtocounter(dfg As String)
+        Dim adapter20 As MySqlDataReader = Nothing
         Try
             Dim ukl As String = ""
             Dim lkm As String = ""
@@ -340,7 +347,7 @@ Partial Public Class pharmacy_main
             command.CommandText = lkm
             command.Connection = mysqlconn
             command.Parameters.AddWithValue("@billno", dfg)
-            Dim adapter20 As MySqlDataReader = command.ExecuteReader
+            adapter20 = command.ExecuteReader
 
             ' When the bill has no autosaved row, the customer, employee and date fields keep
             ' their previous values.
@@ -355,15 +362,30 @@ Partial Public Class pharmacy_main
 
             mysqlconn.Close()
             adapter20.Close()
-            ' If the worker is still running from an earlier bill, RunWorkerAsync throws and the
-            ' catch below shows the error.
-            sendtocounterbill.RunWorkerAsync()
+            ' If the worker is still running from an earlier bill, it runs again for this bill
+            ' once it completes.
+            If sendtocounterbill.IsBusy Then
+                sendtocounterbill_pending = True
+            Else
+                sendtocounterbill.RunWorkerAsync()
+            End If
             MetroTabControl3.Visible = True
             MetroTabPage7.Parent = MetroTabControl3
             MetroTabControl3.SelectedTab = MetroTabPage7
             Label43.Text = "COUNTER SALE"
         Catch ex As Exception
+            If adapter20 IsNot Nothing Then adapter20.Close()
+            If mysqlconn IsNot Nothing Then mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
+    End Sub
+
+    Private sendtocounterbill_pending As Boolean = False
+
+    Private Sub sendtocounterbill_rerun(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles sendtocounterbill.RunWorkerCompleted
+        If sendtocounterbill_pending Then
+            sendtocounterbill_pending = False
+            sendtocounterbill.RunWorkerAsync()
+        End If
     End Sub
 End Class
