@@ -10,23 +10,25 @@ Partial Public Class pharmacy_main
     Private Sub sendtocounterbill_DoWork(sender As Object, e As DoWorkEventArgs) Handles sendtocounterbill.DoWork
 
         Dim query As String = ""
-        mysqlconn = New MySqlConnection
+        Dim mysqlconn As New MySqlConnection
         mysqlconn.ConnectionString = connection
         mysqlconn.Open()
-        Dim mysqlcomm As MySqlCommand
-        Dim readerx As MySqlDataReader
+        Dim mysqlcomm As MySqlCommand = Nothing
+        Dim readerx As MySqlDataReader = Nothing
         Dim i = 1
+        Try
 
-        ITalk_Listview6.Items.Clear()
+        Me.Invoke(Sub() ITalk_Listview6.Items.Clear())
 
         ' The bill number comes from Label7.
         query = "select productname,qty,uom,expiringdate,price,totalamount,fromwhere,amountpaid,costprice from sales_autosaved where billno = @billno order by productname"
         mysqlcomm = New MySqlCommand(query, mysqlconn)
-        mysqlcomm.Parameters.AddWithValue("@billno", Label7.Text)
+        mysqlcomm.Parameters.AddWithValue("@billno", Me.Invoke(Function() Label7.Text))
         readerx = mysqlcomm.ExecuteReader
 
         ' The inner loop drains the reader on the first pass, so later passes of this loop add no
         ' rows and each bill line is listed once.
+        Me.Invoke(Sub()
         For a As Integer = 1 To readerx.FieldCount Step 1
             ITalk_Listview6.BeginUpdate()
 
@@ -54,15 +56,22 @@ Partial Public Class pharmacy_main
             Loop
             ITalk_Listview6.EndUpdate()
         Next
+                  End Sub)
 
-        mysqlconn.Close()
-        mysqlcomm.Dispose()
-        readerx.Dispose()
+        Finally
+            If readerx IsNot Nothing Then readerx.Dispose()
+            If mysqlcomm IsNot Nothing Then mysqlcomm.Dispose()
+            mysqlconn.Close()
+        End Try
 
 
     End Sub
 
     Private Sub sendtocounterbill_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles sendtocounterbill.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            Exit Sub
+        End If
         ' This runs after the worker has filled ITalk_Listview6, so the totals come from the
         ' loaded rows. The saved-bill selection is cleared afterwards.
         commitchanges_counterbill()
@@ -95,6 +104,8 @@ Partial Public Class pharmacy_main
                     ' Rows 0, 3, 6 and so on are shaded to help read the list.
                     If b Mod 3 = 0 Then
                         ITalk_Listview6.Items(b).BackColor = Color.AliceBlue
+                    Else
+                        ITalk_Listview6.Items(b).BackColor = ITalk_Listview6.BackColor
                     End If
                 Next
 
@@ -294,11 +305,25 @@ Partial Public Class pharmacy_main
             mysqlreader.Close()
 
             ' The header labels are filled before the worker starts listing the bill's items.
-            autosaved_worker.RunWorkerAsync()
+            If autosaved_worker.IsBusy Then
+                autosaved_pending = True
+            Else
+                autosaved_worker.RunWorkerAsync()
+            End If
 
         Catch ex As Exception
+            mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
+    End Sub
+
+    Private autosaved_pending As Boolean = False
+
+    Private Sub autosaved_worker_rerun(sender As Object, e As RunWorkerCompletedEventArgs) Handles autosaved_worker.RunWorkerCompleted
+        If autosaved_pending Then
+            autosaved_pending = False
+            autosaved_worker.RunWorkerAsync()
+        End If
     End Sub
 
 #End Region
@@ -338,11 +363,25 @@ Partial Public Class pharmacy_main
             mysqlreader.Close()
 
 
-            autosaved2_worker.RunWorkerAsync()
+            If autosaved2_worker.IsBusy Then
+                autosaved2_pending = True
+            Else
+                autosaved2_worker.RunWorkerAsync()
+            End If
         Catch ex As Exception
+            mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
 
+    End Sub
+
+    Private autosaved2_pending As Boolean = False
+
+    Private Sub autosaved2_worker_rerun(sender As Object, e As RunWorkerCompletedEventArgs) Handles autosaved2_worker.RunWorkerCompleted
+        If autosaved2_pending Then
+            autosaved2_pending = False
+            autosaved2_worker.RunWorkerAsync()
+        End If
     End Sub
 
     Sub commitchanges2_counterbill()
@@ -465,6 +504,11 @@ Partial Public Class pharmacy_main
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
+        WithValues4.Dispose()
+        WithValues5.Dispose()
+        WithValues6.Dispose()
+        p1.Dispose()
+        p8.Dispose()
     End Sub
 
     Private Sub autosaved2_worker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles autosaved2_worker.RunWorkerCompleted
@@ -488,14 +532,15 @@ Partial Public Class pharmacy_main
         Dim mysqlcomm As MySqlCommand
         Dim readerx As MySqlDataReader
         Dim i = 1
-        savedbills_list.Items.Clear()
+        Me.Invoke(Sub() savedbills_list.Items.Clear())
         ' Only rows with status 'Processed' are listed here, while the query for
         ' processedbills_list has no status filter.
         query = "select productname,qty,uom,expiringdate,price,totalamount,costprice from sales where concat(billno,' >> ',datetimeprocessed) = @billinfo and status = 'Processed' order by productname "
         mysqlcomm = New MySqlCommand(query, mysqlconn)
-        mysqlcomm.Parameters.AddWithValue("@billinfo", ComboBox5.Text)
+        mysqlcomm.Parameters.AddWithValue("@billinfo", Me.Invoke(Function() ComboBox5.Text))
         readerx = mysqlcomm.ExecuteReader
 
+        Me.Invoke(Sub()
         For a As Integer = 1 To readerx.FieldCount Step 1
             savedbills_list.BeginUpdate()
 
@@ -519,6 +564,7 @@ Partial Public Class pharmacy_main
             Loop
             savedbills_list.EndUpdate()
         Next
+                  End Sub)
 
         mysqlconn.Close()
         mysqlcomm.Dispose()
@@ -535,13 +581,14 @@ Partial Public Class pharmacy_main
         Dim readerx As MySqlDataReader
         Dim i = 1
 
-        processedbills_list.Items.Clear()
+        Me.Invoke(Sub() processedbills_list.Items.Clear())
 
         query = "select productname,qty,uom,expiringdate,price,totalamount from sales where concat(billno,' >> ',datetimeprocessed) = @billinfo order by productname "
         mysqlcomm = New MySqlCommand(query, mysqlconn)
-        mysqlcomm.Parameters.AddWithValue("@billinfo", ComboBox7.Text)
+        mysqlcomm.Parameters.AddWithValue("@billinfo", Me.Invoke(Function() ComboBox7.Text))
         readerx = mysqlcomm.ExecuteReader
 
+        Me.Invoke(Sub()
         For a As Integer = 1 To readerx.FieldCount Step 1
             processedbills_list.BeginUpdate()
 
@@ -563,6 +610,7 @@ Partial Public Class pharmacy_main
             Loop
             processedbills_list.EndUpdate()
         Next
+                  End Sub)
 
 
         mysqlconn.Close()
