@@ -197,9 +197,9 @@ Public Class quickstockadd
                 ' this receipt.
                 Dim sql As String = "update inventory set genericname=@genericname,productname=@productname,uom=@uom" & _
                                     ",qty = qty + " & Convert.ToInt32(NumericUpDown4.Value) & _
-                                        ",costprice='" & NumericUpDown5.Value & "',oldsp='" & sellingpricex & _
+                                        ",costprice='" & NumericUpDown5.Value.ToString(CultureInfo.InvariantCulture) & "',oldsp='" & sellingpricex.ToString(CultureInfo.InvariantCulture) & _
                                         "' ,critical=@critical" & _
-                                        ",minilevel='1',maxlevel='10',barcode='n/a',reorderlevel='5',sellingprice='" & NumericUpDown6.Value & "',expiringdate=@expiringdate" & _
+                                        ",minilevel='1',maxlevel='10',barcode='n/a',reorderlevel='5',sellingprice='" & NumericUpDown6.Value.ToString(CultureInfo.InvariantCulture) & "',expiringdate=@expiringdate" & _
                                         ",dateupdated='" & timenow.ToString("yyyy-MM-dd") & "',barcode=@barcode,updatedby=@updatedby,productcategory=@productcategory where itemcode = @itemcode"
 
 
@@ -260,10 +260,10 @@ Public Class quickstockadd
                 sqlz.AppendLine(" ,@genericname ")
                 sqlz.AppendLine(" ,@productname ")
                 sqlz.AppendLine(" ,@uom ")
-                sqlz.AppendLine(" ,'" & NumericUpDown4.Value & "' ")
-                sqlz.AppendLine(" ,'" & NumericUpDown5.Value & "' ")
-                sqlz.AppendLine(" ,'" & sellingpricex & "' ")
-                sqlz.AppendLine(" ,'" & NumericUpDown6.Value & "' ")
+                sqlz.AppendLine(" ,'" & NumericUpDown4.Value.ToString(CultureInfo.InvariantCulture) & "' ")
+                sqlz.AppendLine(" ,'" & NumericUpDown5.Value.ToString(CultureInfo.InvariantCulture) & "' ")
+                sqlz.AppendLine(" ,'" & sellingpricex.ToString(CultureInfo.InvariantCulture) & "' ")
+                sqlz.AppendLine(" ,'" & NumericUpDown6.Value.ToString(CultureInfo.InvariantCulture) & "' ")
                 sqlz.AppendLine(" ,@critical ")
                 sqlz.AppendLine(" ,'1' ")
                 sqlz.AppendLine(" ,'10' ")
@@ -333,6 +333,7 @@ Public Class quickstockadd
                     commandd.ExecuteNonQuery()
 
                     mysqlconn.Close()
+                    MsgBox("Stock successfully been received into shop", MsgBoxStyle.Information, "")
 
                 Catch ex As MySqlException
                     SplashScreenManager.CloseForm(False)
@@ -341,8 +342,6 @@ Public Class quickstockadd
                 Finally
                 End Try
             End Using
-
-            MsgBox("Stock successfully been received into shop", MsgBoxStyle.Information, "")
         Catch ex As Exception
             SplashScreenManager.CloseForm(False)
             MsgBox(ex.ToString)
@@ -371,7 +370,7 @@ Public Class quickstockadd
         Dim dt As New DataTable
         Dim ds As New DataSet
 
-        mysqlconn = New MySqlConnection
+        Dim mysqlconn As New MySqlConnection
         mysqlconn.ConnectionString = connection
 
         Dim da As MySqlDataAdapter
@@ -431,8 +430,8 @@ Public Class quickstockadd
         ComboBox3.Items.Add(co)
     End Sub
     ''' <summary>
-    ''' Runs last in the load and clears every input, so it must not run after the user has begun
-    ''' typing.
+    ''' Runs last in the load and sets up the lookup lists; inputs are cleared before the load
+    ''' starts.
     ''' </summary>
     Sub autocompletemethod(ByVal c As AutoCompleteStringCollection, ByVal col As AutoCompleteStringCollection, ByVal co As AutoCompleteStringCollection, ByVal coll As AutoCompleteStringCollection, ByVal co2 As AutoCompleteStringCollection)
         ComboBox1.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
@@ -453,18 +452,10 @@ Public Class quickstockadd
         ComboBox4.AutoCompleteCustomSource = co2
         ComboBox4.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
 
-        ComboBox1.Text = ""
-        ComboBox2.Text = ""
-        ComboBox3.Text = ""
-        ComboBox4.Text = ""
         For Each a As String In co2
             ComboBox4.Items.Add(a)
         Next
 
-        ComboBox5.Text = ""
-        NumericUpDown4.Value = 0
-        NumericUpDown5.Value = 0
-        NumericUpDown6.Value = 0
         ComboBox1.Focus()
     End Sub
     Sub clearcombo(ByVal c As AutoCompleteStringCollection, ByVal col As AutoCompleteStringCollection, ByVal co As AutoCompleteStringCollection, ByVal coll As AutoCompleteStringCollection, ByVal df As String)
@@ -482,6 +473,14 @@ Public Class quickstockadd
     ''' queries finish.
     ''' </summary>
     Private Sub quickstockadd_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ComboBox1.Text = ""
+        ComboBox2.Text = ""
+        ComboBox3.Text = ""
+        ComboBox4.Text = ""
+        ComboBox5.Text = ""
+        NumericUpDown4.Value = 0
+        NumericUpDown5.Value = 0
+        NumericUpDown6.Value = 0
         automa.RunWorkerAsync()
         MetroRadioButton2.Checked = True
     End Sub
@@ -526,6 +525,7 @@ Public Class quickstockadd
             ' throw. The day becomes 1, and the two-digit year is expanded by the invariant
             ' calendar's TwoDigitYearMax.
             If dra.Item("expiringdate") = "n/a" Or dra.Item("expiringdate") = "N/A" Then
+                DateTimePicker1.Checked = False
 
             Else
                 DateTimePicker1.Checked = True
@@ -587,6 +587,7 @@ Public Class quickstockadd
             NumericUpDown6.Value = CDec(dra.Item("sellingprice"))
             crov = dra.Item("critical")
             If dra.Item("expiringdate") = "n/a" Or dra.Item("expiringdate") = "N/A" Then
+                DateTimePicker1.Checked = False
 
             Else
                 DateTimePicker1.Checked = True
