@@ -63,7 +63,7 @@ Public Class requested_test
         End Try
         Dim price As String
 
-        ' Any exception here ends the price pass for the remaining rows without a message.
+        ' Any exception here ends the price pass for the remaining rows and shows its message.
         Try
             Dim i As Integer
             For Each r As DataGridViewRow In MetroGrid1.Rows
@@ -98,7 +98,9 @@ Public Class requested_test
                 cmd1.Dispose()
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+        Finally
+            mysqlconn.Close()
         End Try
     End Sub
 
@@ -109,7 +111,10 @@ Public Class requested_test
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' RunWorkerAsync throws if a save is still running.
+        ' RunWorkerAsync throws if a save is still running, so a second click is ignored.
+        If BackgroundWorker1.IsBusy Then Return
+        MetroGrid1.EndEdit()
+        MetroGrid1.Enabled = False
         BackgroundWorker1.RunWorkerAsync()
     End Sub
     Public Delegate Sub FunctionCall(ByVal param As Object)
@@ -121,8 +126,8 @@ Public Class requested_test
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
+        Dim conn As New MySqlConnection(connection_module.connection)
         Try
-            Dim conn As New MySqlConnection(connection_module.connection)
             If conn.State = ConnectionState.Closed Then conn.Open()
             Dim cmd As New MySqlCommand
             cmd.Connection = conn
@@ -194,6 +199,7 @@ Public Class requested_test
             Me.Cursor = Cursors.Default
         Finally
             Me.Cursor = Cursors.Default
+            conn.Dispose()
         End Try
 
 
@@ -202,7 +208,12 @@ Public Class requested_test
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         ' Runs after every save, including ones where DoWork showed an error.
-        MsgBox("Done")
+        MetroGrid1.Enabled = True
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        Else
+            MsgBox("Done")
+        End If
 
     End Sub
 End Class
