@@ -106,20 +106,20 @@ Public Class search_customer
         If Me.Text = "Search Customer - Admin" Then
             ' Admin, Sales and Multi Counter append "_name_value" to the existing text, while
             ' Payment and Labs replace it.
-            pharmacy_main.ComboBox1.Text = pharmacy_main.ComboBox1.Text & "_" & MetroGrid1gate.SelectedCells.Item(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(2).Value
+            pharmacy_main.ComboBox1.Text = pharmacy_main.ComboBox1.Text & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(2).Value
         ElseIf Me.Text = "Search Customer - Sales" Then
-            counter_sales.ComboBox1.Text = counter_sales.ComboBox1.Text & "_" & MetroGrid1gate.SelectedCells.Item(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(2).Value
+            counter_sales.ComboBox1.Text = counter_sales.ComboBox1.Text & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(2).Value
         ElseIf Me.Text = "Search Payment" Then
 
-            new_payment.TextBox1.Text = MetroGrid1gate.SelectedCells.Item(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(2).Value
+            new_payment.TextBox1.Text = MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(2).Value
         ElseIf Me.Text = "Search LABS" Then
-            lab_new_form.ComboBox6.Text = MetroGrid1gate.SelectedCells.Item(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(2).Value
+            lab_new_form.ComboBox6.Text = MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(2).Value
         ElseIf Me.Text = "Multi Counter - Sales" Then
             ' Finds the first control named "ComboBox1" anywhere inside the form stored in the
             ' selected tab's Tag. The field is typed Object, so the text property is set
             ' late-bound.
             oObjcombobox1 = TryCast(multi_new_countersales.TabControl1.SelectedTab.Tag, Form).Controls.Find("ComboBox1", True).FirstOrDefault
-            oObjcombobox1.text = oObjcombobox1.text & "_" & MetroGrid1gate.SelectedCells.Item(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(2).Value
+            oObjcombobox1.text = oObjcombobox1.text & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(1).Value & "_" & MetroGrid1gate.SelectedCells.Item(0).OwningRow.Cells(2).Value
         End If
         Me.Close()
     End Sub
