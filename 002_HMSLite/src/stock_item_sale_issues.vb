@@ -22,6 +22,7 @@ Public Class stock_item_sale_issues
         mysqlconn = New MySqlConnection
         mysqlconn.ConnectionString = connection_module.connection
         mysqlconn.Open()
+        Try
         counter = 1 ' set track of Listview items
         ITalk_Listview5.Items.Clear()
         query = "select billno,datetimeprocessed,employeename,productname,qty,uom,expiringdate,price,(qty * price) as totalamount from sales where productname = @productname and status='Processed' order by id Asc "
@@ -60,7 +61,9 @@ Public Class stock_item_sale_issues
             ITalk_Listview5.EndUpdate()
         Next
 
-        mysqlconn.Close()
+        Finally
+            mysqlconn.Close()
+        End Try
         cmd.Dispose()
         dr.Dispose()
         For counter = 0 To ITalk_Listview5.Items.Count - 1
