@@ -21,8 +21,8 @@ Public Class stock_trail_product
 
     Private Sub stockmanualupdates_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles stockmanualupdates.DoWork
         Dim entity As String = ""
-        Dim cmd As MySqlCommand
-        Dim dr As MySqlDataReader
+        Dim cmd As MySqlCommand = Nothing
+        Dim dr As MySqlDataReader = Nothing
         Dim sql As String
 
         ' DoWork runs on a worker thread, so the clear is marshalled through Invoke.
@@ -30,15 +30,18 @@ Public Class stock_trail_product
                     {entity})
         mysqlconn = New MySqlConnection
         mysqlconn.ConnectionString = connection
+        Try
         mysqlconn.Open()
-        ' The first result holds the stock update and stock trail rows in date order. The last
-        ' result holds one "Total Sold Out" row for the product.
-        sql = "select productname,genericname,qty,costprice,sellingprice,status,updatedby as adjustedby,dateupdated as dateadded,oldqty from stockupdates where productname=@productname union select productname,genericname,qty,costprice,sellingprice,'Adjusting In' as status,addedby as adjustedby,dateadded,'' as oldqty from stocktrail where productname=@productname GROUP BY dateadded ORDER BY str_to_date(dateadded,'%Y-%m-%d %h:%i:%s %p') ASC;drop table if EXISTS temp2;CREATE TABLE temp2 AS select productname as PRODNAME,sum(Qty) as QTYSOLD from (SELECT productname, SUM(Qty) Qty FROM sales where productname = @productname GROUP BY productname) as a GROUP BY productname;select * from ((select a.productname,a.genericname,b.QTYSOLD,a.costprice,a.sellingprice,'Total Sold Out' as status,'Sales Person' as adjustedby,'N/A' as dateadded,'' as oldqty from inventory a,temp2 b where a.productname = b.PRODNAME GROUP BY a.productname)) as x order by productname"
+        ' The first result holds the stock update and stock trail rows in date order. The second
+        ' result holds one "Total Sold Out" row for the product; the sold total is a derived table,
+        ' so no shared or session table is left behind.
+        sql = "select productname,genericname,qty,costprice,sellingprice,status,updatedby as adjustedby,dateupdated as dateadded,oldqty from stockupdates where productname=@productname union select productname,genericname,qty,costprice,sellingprice,'Adjusting In' as status,addedby as adjustedby,dateadded,'' as oldqty from stocktrail where productname=@productname GROUP BY dateadded ORDER BY str_to_date(dateadded,'%Y-%m-%d %h:%i:%s %p') ASC;select * from ((select a.productname,a.genericname,b.QTYSOLD,a.costprice,a.sellingprice,'Total Sold Out' as status,'Sales Person' as adjustedby,'N/A' as dateadded,'' as oldqty from inventory a,(select productname as PRODNAME,sum(Qty) as QTYSOLD from (SELECT productname, SUM(Qty) Qty FROM sales where productname = @productname GROUP BY productname) as a GROUP BY productname) b where a.productname = b.PRODNAME GROUP BY a.productname)) as x order by productname"
         cmd = New MySqlCommand(sql, mysqlconn)
         ' The heading label supplies the product name, so it must be set before Shown starts the
         ' worker.
-        cmd.Parameters.AddWithValue("@productname", Label1.Text)
+        cmd.Parameters.AddWithValue("@productname", CStr(e.Argument))
         dr = cmd.ExecuteReader
+        Invoke(New MethodInvoker(Sub()
         ' Only the first pass adds rows, because later passes find the reader already at its end.
         For i As Integer = 1 To dr.FieldCount
             ITalk_Listview3.BeginUpdate()
@@ -133,20 +136,25 @@ Public Class stock_trail_product
                 totalqty = totalqty - i.SubItems(2).Text
             End If
         Next
+        End Sub))
+        Finally
+        If dr IsNot Nothing Then dr.Dispose()
+        If cmd IsNot Nothing Then cmd.Dispose()
         mysqlconn.Close()
-        cmd.Dispose()
-        dr.Dispose()
+        End Try
     End Sub
     Sub clearlistview3()
         ITalk_Listview3.Items.Clear()
     End Sub
 
     Private Sub stockmanualupdates_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles stockmanualupdates.RunWorkerCompleted
-
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        End If
     End Sub
 
     Private Sub stock_trail_product_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        stockmanualupdates.RunWorkerAsync()
+        stockmanualupdates.RunWorkerAsync(Label1.Text)
     End Sub
 
 End Class
