@@ -86,7 +86,7 @@ Public Class update_Stock_Info
             Catch myerror As MySqlException
                 MsgBox(myerror.ToString)
             Finally
-
+                mysqlconn.Close()
             End Try
         Finally
             If Not managestock Is Nothing Then
@@ -184,11 +184,11 @@ Public Class update_Stock_Info
     End Sub
 
     Private Sub ComboBox1_TextChanged(sender As Object, e As EventArgs) Handles ComboBox1.TextChanged
+        Dim dr As MySqlDataReader = Nothing
         Try
             Dim cmd As MySqlCommand
             Dim qrystring As String
             Dim critic As String = ""
-            Dim dr As MySqlDataReader
 
             mysqlconn = New MySqlConnection
             mysqlconn.ConnectionString = connection_module.connection
@@ -223,7 +223,7 @@ Public Class update_Stock_Info
                 ' Only "n/a" and "N/A" mean no expiry. Any other text must parse as MM/yy or the
                 ' load stops at the catch.
                 If dr.Item("expiringdate") = "n/a" Or dr.Item("expiringdate") = "N/A" Then
-
+                    DateTimePicker1.Checked = False
                 Else
                     DateTimePicker1.Checked = True
                     DateTimePicker1.Value = DateTime.ParseExact(dr.Item("expiringdate"), "MM/yy", System.Globalization.CultureInfo.InvariantCulture)
@@ -240,6 +240,8 @@ Public Class update_Stock_Info
             End If
 
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Close()
+            mysqlconn.Close()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -277,6 +279,10 @@ Public Class update_Stock_Info
         End If
         dr.Close()
         mysqlconn.Close()
+        If message <> "" And message <> checkstoragename And alreadyapprpvedcheck <> checkproductname Then
+            MsgBox("Product name already exists", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
+            Exit Sub
+        End If
         If RadioButton2.Checked = True Then
             ' pickqty must hold the current stock before Update is clicked; it is only read here.
             ' With 5 in stock, adjusting out 8 gives -3 and is refused, while out 5 gives 0 and is
