@@ -84,14 +84,18 @@ Public Class quickview
                     If System.IO.File.Exists(dtb.Rows(i).Item("imageloc").ToString()) Then
                         Dim imgg = Image.FromFile(dtb.Rows(i).Item("imageloc"))
                         imgg.Save(ms, imgg.RawFormat)
-                        img = Image.FromStream(ms)
+                        Using fromms As Image = Image.FromStream(ms)
+                            img = New Bitmap(fromms)
+                        End Using
                         imgg.Dispose()
                         ms.Close()
                     Else
                         ' Rows with no photo file show no_image.png from the application folder.
                         Dim imgg = Image.FromFile(IO.Path.Combine(Application.StartupPath, "no_image.png"))
                         imgg.Save(ms, imgg.RawFormat)
-                        img = Image.FromStream(ms)
+                        Using fromms As Image = Image.FromStream(ms)
+                            img = New Bitmap(fromms)
+                        End Using
                         imgg.Dispose()
                         ms.Close()
                     End If
