@@ -78,7 +78,9 @@ Public Class settings
                 Dim ms As New MemoryStream()
                 Dim img As Image = Image.FromFile(Path.Combine(comlogolocation, "companylogo.png"))
                 img.Save(ms, img.RawFormat)
-                PictureBox1.Image = Image.FromStream(ms)
+                Using fromms As Image = Image.FromStream(ms)
+                    PictureBox1.Image = New Bitmap(fromms)
+                End Using
                 img.Dispose()
                 ms.Close()
             End If
