@@ -144,8 +144,7 @@ Partial Public Class client_reg_info
 
             conn = New MySqlConnection
             conn.ConnectionString = connection
-            ' existt starts at 0, so if the count query fails its error is dropped and the insert
-            ' path runs.
+            ' If the count query fails, the error is shown and the save stops.
             Dim existt As Integer
             Try
                 Dim query3 As String = "select count(*) as existt from patient_reg where reg_no = @reg_no"
@@ -166,6 +165,9 @@ Partial Public Class client_reg_info
 
                 cmd.Dispose()
             Catch ex As Exception
+                conn.Close()
+                MsgBox(ex.ToString)
+                Exit Sub
             End Try
 
             Dim radiovalue As String = ""
