@@ -379,8 +379,7 @@ Partial Public Class consultation
             ' Only visitid and allergy form the match. Reaction and severity play no part in
             ' deciding whether a row exists.
             Dim checkstring As String = "select count(*) as existt from allergy where visitid = @visitid and allergy=@allergy"
-            ' Errors from the count query are swallowed. allergycount then stays 0 and flow
-            ' continues into the Else branch as if no row existed.
+            ' If the count query fails, the error is shown and nothing is written.
             Try
                 If connect.State = ConnectionState.Closed Then
                     connect.Open()
@@ -399,7 +398,9 @@ Partial Public Class consultation
                 dr.Close()
                 command.Dispose()
             Catch ex As Exception
-
+                connect.Close()
+                MsgBox(ex.ToString)
+                Return
             End Try
             Dim visitstatus As String = ""
             Dim insert_allergy2 As String
@@ -409,10 +410,6 @@ Partial Public Class consultation
             If allergycount > 0 Then
                 If code = 1 Then
                     insert_allergy2 = "delete from allergy where visitid= @visitid and allergy=@allergy"
-                    ' Removes whichever ListView11 row has focus, not a row matched by allergy
-                    ' name. With code 1 a row must be focused, or FocusedItem is Nothing and
-                    ' Remove throws.
-                    ListView11.FocusedItem.Remove()
                     Using command3 As New MySqlCommand
                         With command3
                             .CommandText = insert_allergy2
@@ -429,7 +426,12 @@ Partial Public Class consultation
                             command3.ExecuteNonQuery()
                             command3.Dispose()
                             connect.Close()
+                            ' Removes whichever ListView11 row has focus, not a row matched by
+                            ' allergy name, and only once the delete has succeeded. With code 1 a
+                            ' row must be focused, or FocusedItem is Nothing and Remove throws.
+                            ListView11.FocusedItem.Remove()
                         Catch myerror As MySqlException
+                            connect.Close()
                             MsgBox(myerror.ToString)
                         End Try
                     End Using
@@ -471,6 +473,7 @@ Partial Public Class consultation
                         command3.Dispose()
                         connect.Close()
                     Catch myerror As MySqlException
+                        connect.Close()
                         MsgBox(myerror.ToString)
                     End Try
                 End Using
