@@ -36,8 +36,7 @@ Partial Public Class consultation
     Public Sub savelabtest(ByVal labtestname As String, typee As String, ByVal code As Integer, ByVal liiisview As ListView, ByVal valuee As String, control As ComboBox)
 
         Try
-            ' If the count query fails, count stays 0 and the method carries on as if the test
-            ' were not yet requested.
+            ' If the count query fails, the error is shown and the method stops.
             Dim count As Integer
             Dim myconn As MySqlConnection = New MySqlConnection
             myconn = New MySqlConnection
@@ -66,7 +65,9 @@ Partial Public Class consultation
                 dr.Close()
                 cmd.Dispose()
             Catch ex As Exception
+                myconn.Close()
                 MsgBox(ex.ToString)
+                Return
             End Try
 
             Dim sqlQuery1 = ""
@@ -96,7 +97,7 @@ Partial Public Class consultation
                             myconn.Close()
 
                         Catch myerror As MySqlException
-
+                            myconn.Close()
                             MsgBox(myerror.ToString)
 
                         End Try
@@ -141,6 +142,7 @@ Partial Public Class consultation
                         Dim itmcollection = liiisview.Items
                         Dim _itm As System.Windows.Forms.ListView.ListViewItemCollection = RemoveListViewDuplicates(itmcollection, 0)
                     Catch myerror As MySqlException
+                        myconn.Close()
                         MsgBox(myerror.ToString)
                     End Try
 
