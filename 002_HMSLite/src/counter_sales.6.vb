@@ -13,19 +13,21 @@ Partial Public Class counter_sales
     Private Sub sendtocounterbill_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles sendtocounterbill.DoWork
         Dim wth As String = ""
         Dim strQuery As String
-        mysqlconn = New MySqlConnection
+        Dim mysqlconn As New MySqlConnection
         mysqlconn.ConnectionString = connection
         mysqlconn.Open()
-        Dim myreader As MySqlDataReader
+        Dim myreader As MySqlDataReader = Nothing
         Dim i As Integer = 1
-        Me.ITalk_Listview1.Items.Clear()
+        Try
+        Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview1.Items.Clear()))
         strQuery = "select productname,qty,uom,expiringdate,price,totalamount,fromwhere,amountpaid,costprice from " & "sales_autosaved" & " where billno = @billno order by productname"
         Dim command As New MySqlCommand(strQuery, mysqlconn)
-        command.Parameters.AddWithValue("@billno", Label7.Text)
+        command.Parameters.AddWithValue("@billno", CStr(Me.Invoke(New Func(Of String)(Function() Label7.Text))))
         myreader = command.ExecuteReader
         For a As Integer = 1 To myreader.FieldCount
-            Me.ITalk_Listview1.BeginUpdate()
+            Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview1.BeginUpdate()))
             While myreader.Read
+                Me.Invoke(New MethodInvoker(Sub()
                 Dim listItem As ListViewItem = Me.ITalk_Listview1.Items.Add(i)
                 listItem.SubItems.Add(myreader("productname"))
                 listItem.SubItems.Add(myreader("qty"))
@@ -41,17 +43,23 @@ Partial Public Class counter_sales
                 TextBox2.Text = myreader("amountpaid")
 
                 i = i + 1
+                                            End Sub))
 
             End While
-            Me.ITalk_Listview1.EndUpdate()
+            Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview1.EndUpdate()))
         Next
-        mysqlconn.Close()
         command.Dispose()
-        myreader.Dispose()
+        Finally
+            If myreader IsNot Nothing Then myreader.Dispose()
+            mysqlconn.Close()
+        End Try
     End Sub
 
     Private Sub sendtocounterbill_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles sendtocounterbill.RunWorkerCompleted
-
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.ToString)
+            Exit Sub
+        End If
 
         ' Runs only after the load finishes, so the commit sees the reloaded lines.
         commitchanges_counterbill()
