@@ -12,6 +12,10 @@ Partial Public Class lab_screen
     Dim mysqlconn2 As MySqlConnection
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Sub() BackgroundWorker1_DoWork(sender, e)))
+            Return
+        End If
         Try
             Dim counter As Integer = 1
 
@@ -124,7 +128,10 @@ Partial Public Class lab_screen
 
     End Sub
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
-
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Sub() BackgroundWorker2_DoWork(sender, e)))
+            Return
+        End If
 
         Dim mytable As New DataTable
         Dim dataset As New DataSet
@@ -268,8 +275,9 @@ Partial Public Class lab_screen
                     If System.IO.File.Exists(sqlTable.Rows(Counter).Item("imageloc")) Then
                         Dim theImage As Image = Image.FromFile(sqlTable.Rows(Counter).Item("imageloc"))
                         theImage.Save(ms, theImage.RawFormat)
-
-                        reg_img = Image.FromStream(ms)
+                        Using fromms As Image = Image.FromStream(ms)
+                            reg_img = New Bitmap(fromms)
+                        End Using
                         theImage.Dispose()
                         ms.Close()
                     End If
