@@ -324,10 +324,14 @@ Partial Public Class main_form
         ' stands out from the coloured tabs.
         If tc.SelectedIndex = e.Index Then
             fnt = New Font(fnt, FontStyle.Regular)
+            btext.Dispose()
             btext = New SolidBrush(Color.FromArgb(50, 50, 50))
             g.FillRectangle(Brushes.White, r)
         End If
         g.DrawString(title, fnt, btext, r, sf)
+        sf.Dispose()
+        btext.Dispose()
+        If fnt IsNot tc.Font Then fnt.Dispose()
     End Sub
 
     Private Sub CloseVisitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles CloseVisitToolStripMenuItem1.Click
