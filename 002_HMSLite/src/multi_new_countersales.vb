@@ -193,11 +193,15 @@ Public Class multi_new_countersales
         ' The selected tab is painted white over its colour.
         If myTabControl.SelectedIndex = e.Index Then
             myFont = New Font(myFont, FontStyle.Regular)
+            myBrush.Dispose()
             myBrush = New SolidBrush(Color.Black)
             myDeviceContext.FillRectangle(Brushes.White, myHeaderRect)
         Else
         End If
         myDeviceContext.DrawString(tabName, myFont, myBrush, myHeaderRect, myStringFormat)
+        myStringFormat.Dispose()
+        myBrush.Dispose()
+        If myFont IsNot myTabControl.Font Then myFont.Dispose()
 
     End Sub
 End Class
