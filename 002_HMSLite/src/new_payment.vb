@@ -644,7 +644,9 @@ Public Class new_payment
 
         e.Graphics.DrawString("Receipt Powered By GarreZo Softwares", small, Drawing.Brushes.Black, xpospart221a, writer + 150)
 
-
+        regularFont.Dispose() : printFonta.Dispose() : printFont.Dispose() : small.Dispose()
+        underline.Dispose() : printFontbold.Dispose() : printFontbold2.Dispose()
+        dashedPen.Dispose() : dashedPen2.Dispose()
         pdroller.Dispose()
     End Sub
     Public Sub PrintPreviewroller()
@@ -668,12 +670,13 @@ Public Class new_payment
         CurrRow = 0
         preview.Document = pdroller
         preview.ShowDialog()
+        preview.Dispose()
         pdroller.Dispose()
     End Sub
 
     ''' <summary>
     ''' PrintDocument.Print raises PrintPage synchronously, so the handler has finished before the
-    ''' document is disposed. Print errors are discarded, and the payment is already saved by then.
+    ''' document is disposed. Print errors are shown; the payment is already saved by then.
     ''' </summary>
     Public Sub Printroller()
         Try
@@ -689,7 +692,7 @@ Public Class new_payment
             pdroller.Print()
             pdroller.Dispose()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub a4receiptnew_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles a4receiptnew.PrintPage
@@ -770,7 +773,7 @@ Public Class new_payment
         e.Graphics.DrawString(My.Settings.companyaddress, printFont0az, Drawing.Brushes.Black, xpos3, firstyyy + 50)
 
         Dim centerx4 As Double = e.PageBounds.Width / 2
-        Dim richtextbox4 As SizeF = e.Graphics.MeasureString(("Tel:" & My.Settings.shoptelno & "Email:" & My.Settings.shopemail), printFont0azsm)
+        Dim richtextbox4 As SizeF = e.Graphics.MeasureString(("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail), printFont0azsm)
         Dim xpos4 As Single = Convert.ToSingle(centerx4 - (richtextbox4.Width / 2))
 
         e.Graphics.DrawString(("Tel:" & My.Settings.shoptelno & "     Email:" & My.Settings.shopemail), printFont0azsm, Drawing.Brushes.Black, xpos4, firstyyy + 70)
@@ -838,11 +841,12 @@ Public Class new_payment
         ' Each pass draws the detail rows starting at CurrRow, which the callers reset to 0 before
         ' every Print so each job starts at the first row.
         For row = CurrRow To rowCount
-            ' This check keeps two row heights clear above the footer band that begins 175 units
-            ' from the page bottom. If they don't fit, CurrRow records where to resume,
-            ' HasMorePages asks for another page, and the jump skips straight to the totals.
-            If writer + hight1 + hight1 > e.PageBounds.Height - 175 Then
-                CurrRow = row - 1
+            ' This check keeps two row heights and the 120-high totals block clear above the
+            ' footer band that begins 175 units from the page bottom. If they don't fit, CurrRow
+            ' records where to resume, HasMorePages asks for another page, and the jump skips
+            ' straight to the totals.
+            If writer + hight1 + hight1 + 120 > e.PageBounds.Height - 175 Then
+                CurrRow = row
                 e.HasMorePages = True
                 writer = writer + (hight1 + c)
                 GoTo End1
@@ -884,7 +888,7 @@ End1:
         writer = writer + 120
 
         Dim centerx As Double = e.PageBounds.Width / 2
-        Dim richtextbox As SizeF = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", printFont3bold)
+        Dim richtextbox As SizeF = e.Graphics.MeasureString("Thank You for your business. We are always at your Service", printFont3)
         Dim xpos As Single = Convert.ToSingle(centerx - (richtextbox.Width / 2))
         ' The closing line is anchored to the page bottom, 165 units up, inside the box drawn
         ' next. It does not follow the rows.
@@ -892,7 +896,9 @@ End1:
 
         Dim rect23 As New Rectangle(10, e.PageBounds.Height - 170, 805, 30)
         e.Graphics.DrawRectangle(Pens.Black, rect23)
-
+        PrintFont.Dispose() : printFont0a.Dispose() : printFont0az.Dispose() : printFont0azsm.Dispose() : printFont1.Dispose()
+        printFont8.Dispose() : printFont3.Dispose() : printFontbold.Dispose() : printFontbigbold.Dispose() : printFont3bold.Dispose()
+        dashedPen.Dispose() : dashedPen2.Dispose() : strForm.Dispose()
     End Sub
     Public Sub Printrollera5()
         Try
@@ -920,7 +926,7 @@ End1:
             a4receiptnew.Dispose()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -950,6 +956,7 @@ End1:
         preview.Document = a4receiptnew
 
         preview.ShowDialog()
+        preview.Dispose()
         a4receiptnew.Dispose()
 
 
