@@ -350,6 +350,12 @@ Public Class ClinicTests
                                         c.ComboBox15.Text = "After Meals"
                                         c.TextBox5.Text = "Finish the course"
                                         c.ITalk_Button_11.PerformClick()
+                                        ' Removed from the list's menu, the drug leaves the list and the table; then it is added again.
+                                        c.ListView8.Items(0).Focused = True
+                                        c.RemoveToolStripMenuItem1.PerformClick()
+                                        Assert.Equal(0, c.ListView8.Items.Count)
+                                        Assert.Equal(0L, Scalar("select count(*) from treatment"))
+                                        c.ITalk_Button_11.PerformClick()
                                         c.ITalk_Button_28.PerformClick()
                                         cleared = c.ComboBox10.Text & "|" & c.TextBox5.Text & "|" & c.NumericUpDown8.Value & "|" & c.ComboBox11.Text
                                     End Sub))

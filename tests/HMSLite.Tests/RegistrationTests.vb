@@ -170,7 +170,7 @@ Public Class RegistrationTests
     <Fact>
     Public Sub R5_ConfirmingASecondVisitEndsTheOpenOne()
         Seed()
-        Exec("insert into visit_details (reg_no, visitid, startvisit, statuss, locationvisit) values ('R1','V1','01/07/2026','In Progress','Start OPD Visit')")
+        Exec("insert into visit_details (reg_no, visitid, startvisit, endvisit, statuss, locationvisit) values ('R1','V0','12/01/2025','12/02/2025','visit ended','Start OPD Visit'),('R1','V1','01/07/2026','','In Progress','Start OPD Visit')")
         Dim m = SignIn()
         Dim text = OpenR1(m, Sub(f)
                                  f.Toolstripitem3.PerformClick()
@@ -179,6 +179,7 @@ Public Class RegistrationTests
         Assert.Contains("already has a visit detail that has not ended", text)
         Assert.EndsWith("Done", text)
         Assert.Equal("visit ended", Scalar("select statuss from visit_details where visitid='V1'"))
+        Assert.Equal("12/02/2025", Scalar("select endvisit from visit_details where visitid='V0'")) ' an earlier, ended visit keeps its end date
         Assert.Equal("Pharmacy Visit", Scalar("select statuss from visit_details where reg_no='R1' and endvisit=''"))
         Assert.Equal(1L, Scalar("select count(*) from visit_details where reg_no='R1' and endvisit=''"))
     End Sub

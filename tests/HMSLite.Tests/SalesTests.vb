@@ -280,6 +280,9 @@ Public Class SalesTests
         Assert.Equal("returned", Scalar("select status from sales where productname='Amoxil 500'"))
         Assert.Equal("Processed", Scalar("select status from sales where productname='Panadol'"))
         Assert.Equal(20D, CDec(Scalar("select debit from journalposting where accountname='000010-SALES RETURNS AND ALLOWANCES'")))
+        ' The four entries name the bill's customer alike, under references CS and the day, month and year.
+        Assert.Equal("Sales Return by Walk In on Bill No.4100 >> " & Today & ".", Scalar("select group_concat(distinct description) from journalposting"))
+        Assert.Equal(4, Count("select count(*) from journalposting where referenceid like @p0", "CS" & Date.Now.ToString("ddMMyy") & "%"))
     End Sub
 
     <Fact>
@@ -403,26 +406,41 @@ Public Class SalesTests
                            Sub(f)
                                Dim cs = DirectCast(f, counter_sales)
                                Assert.Equal("admin", cs.Label9.Text)
-                               For Each line In {Tuple.Create("Amoxil 500", 2), Tuple.Create("Panadol", 2)}
-                                   cs.ComboBox2.Text = line.Item1
-                                   WithDialog(Sub() cs.Button8.PerformClick(), "popcounterchange",
-                                        Sub(p)
-                                            DirectCast(p, popcounterchange).NumericUpDown4.Value = line.Item2
-                                            Assert.Equal("", Messages(Sub() DirectCast(p, popcounterchange).ITalk_Button_21.PerformClick()))
-                                        End Sub)
-                               Next
+                               Dim addLines = Sub()
+                                                  For Each line In {Tuple.Create("Amoxil 500", 2), Tuple.Create("Panadol", 2)}
+                                                      cs.ComboBox2.Text = line.Item1
+                                                      WithDialog(Sub() cs.Button8.PerformClick(), "popcounterchange",
+                                                           Sub(p)
+                                                               DirectCast(p, popcounterchange).NumericUpDown4.Value = line.Item2
+                                                               Assert.Equal("", Messages(Sub() DirectCast(p, popcounterchange).ITalk_Button_21.PerformClick()))
+                                                           End Sub)
+                                                  Next
+                                              End Sub
+                               addLines()
                                Assert.Equal(2, cs.ITalk_Listview1.Items.Count)
                                Assert.Equal(15D, CDec(cs.Label2.Text))
                                bill = cs.Label7.Text
                                Assert.Equal(5, bill.Length)
                                Assert.Equal("", Messages(Sub() cs.ITalk_Button_22.PerformClick())) ' Process Pay - F2
                                Assert.Equal(0, cs.ITalk_Listview1.Items.Count)
+
+                               ' A line deleted from a bill with a discount and an amount paid: the total keeps the discount off.
+                               addLines()
+                               cs.TextBox5.Text = "1" ' discount
+                               cs.TextBox2.Text = "20" ' paid
+                               cs.ITalk_Listview1.FocusedItem = cs.ITalk_Listview1.Items(0)
+                               Raise(cs, "ITalk_Listview1_KeyDown", New KeyEventArgs(Keys.Delete))
+                               Assert.Equal(4D, CDec(cs.Label2.Text)) ' Panadol 2 x 2.50, less 1.00
                            End Sub)
                   End Sub)
         Assert.Equal(2, Count("select count(*) from sales where billno=@p0 and employeename='admin' and status='Processed'", bill))
         Assert.Equal(18, Qty("Amoxil 500"))
         Assert.Equal(8, Qty("Panadol"))
         Assert.Equal(4, Count("select count(*) from journalposting where description like @p0", "%Bill No." & bill & ".%"))
+        ' Cost of goods and inventory carry the items' cost (2 x 3.00 + 2 x 1.00); the four entries share one reference, CS and the day, month and year.
+        Assert.Equal(8D, CDec(Scalar("select debit from journalposting where accountname='000004-COST OF GOODS' and description like @p0", "%Bill No." & bill & ".%")))
+        Assert.Equal(8D, CDec(Scalar("select credit from journalposting where accountname='000002-INVENTORY ACCOUNT' and description like @p0", "%Bill No." & bill & ".%")))
+        Assert.Matches("^CS" & Date.Now.ToString("ddMMyy") & "\d{6}$", CStr(Scalar("select group_concat(distinct referenceid) from journalposting where description like @p0", "%Bill No." & bill & ".%")))
     End Sub
 
     <Fact>
@@ -472,6 +490,10 @@ Public Class SalesTests
              End Sub)
         Assert.Equal(3, CInt(Scalar("select qty from sales where billno=@p0 and employeename='admin'", bill)))
         Assert.Equal(7, Qty("Panadol"))
+        ' Cost of goods and inventory carry the items' cost (3 x 1.00); one reference, CS and the day, month and year.
+        Assert.Equal(3D, CDec(Scalar("select debit from journalposting where accountname='000004-COST OF GOODS' and description like @p0", "%Bill No." & bill & ".%")))
+        Assert.Equal(3D, CDec(Scalar("select credit from journalposting where accountname='000002-INVENTORY ACCOUNT' and description like @p0", "%Bill No." & bill & ".%")))
+        Assert.Matches("^CS" & Date.Now.ToString("ddMMyy") & "\d{6}$", CStr(Scalar("select group_concat(distinct referenceid) from journalposting where description like @p0", "%Bill No." & bill & ".%")))
     End Sub
 
     <Fact>

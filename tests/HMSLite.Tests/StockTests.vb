@@ -216,7 +216,8 @@ Public Class StockTests
                                    a.MetroTextBox4.Text = "INV-77"
                                    a.MetroTextBox1.Text = "MedSupply"
                                    a.MetroTextBox2.Text = "B-1"
-                                   ' A new item, then the known one picked by its code with a new selling price.
+                                   ' A new item with an expiry, then the known one (no expiry) picked by its code with a new selling price.
+                                   a.DateTimePicker1.Checked = True
                                    Line(a, "N1", "Cipro 500", "ciprofloxacin", 10, 2D, 3.5D)
                                    a.ComboBox1.Text = "A1"
                                    Enter(a.ComboBox1)
@@ -266,6 +267,7 @@ Public Class StockTests
         Assert.Equal(42D, Num("select stockvalue from stocktrail where itemcode='N1'"))
         Assert.Equal(18D, Num("select stockvalueofprofit from stocktrail where itemcode='N1'"))
         Assert.Equal(30D, Num("select stockvalue from stocktrail where itemcode='A1'"))
+        Assert.Equal("n/a", Scalar("select expiringdate from stocktrail where itemcode='A1'"))
         Assert.Equal(39D, Num("select sum(debit) from journalposting where accountname='000002-INVENTORY ACCOUNT' and referenceid like 'PO%'"))
         Assert.Equal("MedSupply", Scalar("select supplier from stockreceived"))
     End Sub
@@ -441,7 +443,8 @@ Public Class StockTests
     Public Sub P10_AdjustingOutBelowZeroIsRefused()
         Seed()
         Item("A1", "Amoxil 500", "amoxicillin", 4, 2D, 5D)
-        Dim text = ""
+        Item("B2", "Panadol", "paracetamol", 10, 1D, 2.5D)
+        Dim text = "", renamed = ""
         AtInventory(Sub(pm)
                         StockList(pm)
                         text = Adjust(pm, "A1", Sub(u)
@@ -449,8 +452,15 @@ Public Class StockTests
                                                     u.NumericUpDown4.Value = 5
                                                     u.ITalk_Button_11.PerformClick()
                                                 End Sub)
+                        ' A rename to the name another item code holds.
+                        renamed = Adjust(pm, "A1", Sub(u)
+                                                       u.ComboBox2.Text = "Panadol"
+                                                       u.ITalk_Button_11.PerformClick()
+                                                   End Sub)
                     End Sub)
         Assert.Equal("Adjusting Out will make the total a negative", text)
+        Assert.Equal("Product name already exists", renamed)
+        Assert.Equal("Amoxil 500", Scalar("select productname from inventory where itemcode='A1'"))
         Assert.Equal(4, Num("select qty from inventory where itemcode='A1'"))
         Assert.Equal(0, Num("select count(*) from stockupdates"))
     End Sub
