@@ -186,12 +186,11 @@ Module connection_module
 
     Public Function barcodeRandomString(ByRef lenStr As Integer, Optional ByVal upper As Boolean = False) As String
 
-        Dim r As Random = barcodeRandom
         Dim s As String = "0123456789"
         Dim ss() As Char = s.ToCharArray
         Dim res As New System.Text.StringBuilder()
         Do
-            res.Append(ss(r.Next(0, ss.Length)))
+            res.Append(ss(barcodeRandom.Next(0, ss.Length)))
         Loop Until res.Length = lenStr
 
         Debug.WriteLine(res.Length)
