@@ -435,4 +435,10 @@ Module connection_module
         multi_list.Columns.Add("8")
     End Sub
 
+    Public Function ToAmount(ByVal s As String) As Decimal
+        ' Text that is not a number, such as a lone decimal separator, counts as 0.
+        Dim d As Decimal
+        Decimal.TryParse(s, d)
+        Return d
+    End Function
 End Module

@@ -331,13 +331,6 @@ Partial Public Class counter_sales
         End Try
     End Sub
 
-    Private Function ToAmount(ByVal s As String) As Decimal
-        ' Text that is not a number, such as a lone decimal separator, counts as 0.
-        Dim d As Decimal
-        Decimal.TryParse(s, d)
-        Return d
-    End Function
-
     Private Sub ITalk_Listview1_KeyDown(sender As Object, e As KeyEventArgs) Handles ITalk_Listview1.KeyDown
         If e.KeyCode = Keys.Delete Then
             Dim count As Integer = 1

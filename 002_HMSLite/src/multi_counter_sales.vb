@@ -323,13 +323,6 @@ Partial Public Class multi_counter_sales
         End Try
     End Sub
 
-    Private Function ToAmount(ByVal s As String) As Decimal
-        ' Text that is not a number, such as a lone decimal separator, counts as 0.
-        Dim d As Decimal
-        Decimal.TryParse(s, d)
-        Return d
-    End Function
-
     Private Sub ITalk_Listview1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ITalk_Listview1.KeyDown
         If (e.KeyCode = Keys.Delete) Then
             ' This recount sets numbering and the gross total, then commitchanges_counterbill
