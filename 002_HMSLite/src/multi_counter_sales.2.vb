@@ -229,41 +229,40 @@ Partial Public Class multi_counter_sales
                 ' the four entries share one voucher.
                 Dim post_to_journal_voucherno As String = "CS" & Date.Now.ToString("ddMMyyHHmmss")
                 ' The cash and sales entries carry the bill total from Label2, the cost of goods and
-                ' inventory entries the items' cost (cost price times qty). post_to_journal takes the
-                ' credit before the debit, so post_to_journal_debit fills the credit column: cash and
-                ' cost of goods are debited, sales and inventory credited.
+                ' inventory entries the items' cost (cost price times qty): cash and cost of goods are
+                ' debited, sales and inventory credited.
                 Dim post_to_journal_cost As Double = 0
                 For Each costitem As ListViewItem In ITalk_Listview1.Items
                     post_to_journal_cost += CDbl(costitem.SubItems(6).Text) * CDbl(costitem.SubItems(2).Text)
                 Next
                 Dim post_to_journal_accountcode As String = "000001-CASH ACCOUNT"
-                Dim post_to_journal_debit As String = 0
-                Dim post_to_journal_credit As String = Label2.Text
-                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_debit, post_to_journal_credit, description, mcounterusername)
+                Dim post_to_journal_credit As String = 0
+                Dim post_to_journal_debit As String = Label2.Text
+                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_credit, post_to_journal_debit, description, mcounterusername)
 
                 post_to_journal_dated = Date.Now.ToString("MM/dd/yyyy")
                 post_to_journal_reference = "General Journal"
                 post_to_journal_accountcode = "000003-SALES ACCOUNT"
-                post_to_journal_debit = Label2.Text
-                post_to_journal_credit = 0
+                post_to_journal_credit = Label2.Text
+                post_to_journal_debit = 0
                 description = "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & "."
-                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_debit, post_to_journal_credit, description, mcounterusername)
+                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_credit, post_to_journal_debit, description, mcounterusername)
 
                 post_to_journal_dated = Date.Now.ToString("MM/dd/yyyy")
                 post_to_journal_reference = "General Journal"
                 post_to_journal_accountcode = "000004-COST OF GOODS"
-                post_to_journal_debit = 0
-                post_to_journal_credit = Format(post_to_journal_cost, "0.00")
+                post_to_journal_credit = 0
+                post_to_journal_debit = Format(post_to_journal_cost, "0.00")
                 description = "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & "."
-                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_debit, post_to_journal_credit, description, mcounterusername)
+                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_credit, post_to_journal_debit, description, mcounterusername)
 
                 post_to_journal_dated = Date.Now.ToString("MM/dd/yyyy")
                 post_to_journal_reference = "General Journal"
                 post_to_journal_accountcode = "000002-INVENTORY ACCOUNT"
-                post_to_journal_debit = Format(post_to_journal_cost, "0.00")
-                post_to_journal_credit = 0
+                post_to_journal_credit = Format(post_to_journal_cost, "0.00")
+                post_to_journal_debit = 0
                 description = "Payment received by " & ComboBox1.Text & " on Bill No." & Label7.Text & "."
-                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_debit, post_to_journal_credit, description, mcounterusername)
+                post_to_journal(post_to_journal_dated, post_to_journal_reference, post_to_journal_voucherno, post_to_journal_accountcode, post_to_journal_credit, post_to_journal_debit, description, mcounterusername)
 
                 ' The form is reset here only when no receipt is printed. A whatprint value other
                 ' than "mini" or "A4" prints nothing and leaves the bill on screen.
