@@ -591,7 +591,7 @@ Partial Class client_reg_info
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(110, 20)
         Me.DateTimePicker2.TabIndex = 6
-        'SplitButton1: its caption is the visit type startvisit stores (client_reg_info.3.vb:237-243)
+        'SplitButton1: its caption is the visit type startvisit stores (client_reg_info.StartVisit.vb)
         Me.SplitButton1.DropDownItems.Add(Me.Toolstripitem1)
         Me.SplitButton1.DropDownItems.Add(Me.Toolstripitem2)
         Me.SplitButton1.DropDownItems.Add(Me.Toolstripitem3)
@@ -622,7 +622,7 @@ Partial Class client_reg_info
         Me.ITalk_Button_11.Size = New System.Drawing.Size(120, 32)
         Me.ITalk_Button_11.TabIndex = 8
         Me.ITalk_Button_11.Text = "Save"
-        'SplitButton2: shown once the patient is saved (client_reg_info.2.vb:60, 247, 321)
+        'SplitButton2: shown once the patient is saved (client_reg_info.SaveRegistration.vb)
         Me.SplitButton2.DropDownItems.Add(Me.Toolstripitem6)
         Me.SplitButton2.DropDownItems.Add(Me.Toolstripitem7)
         Me.SplitButton2.DropDownItems.Add(Me.Toolstripitem8)
@@ -642,7 +642,7 @@ Partial Class client_reg_info
         Me.Toolstripitem8.Name = "Toolstripitem8"
         Me.Toolstripitem8.Text = "Print Supplementary Sheet"
         'client_reg_info: the caption "New Patient" is the new-patient mode; viewregpatient
-        '(main_form.4.vb:141) replaces it to open a saved patient.
+        '(main_form.PatientQueues.vb) replaces it to open a saved patient.
         'No font scaling: the lines are drawn at fixed places under the captions.
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1100, 700)
