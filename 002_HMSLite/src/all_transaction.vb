@@ -187,8 +187,6 @@ Public Class all_transaction
     ''' longer names that contain it.
     ''' </summary>
     Public Sub searchme2()
-        Dim test As String
-        Dim run As String
         Dim totalamount As Decimal = 0
         Dim sql As String = ""
         Dim cmd, ccmd As MySqlCommand
