@@ -319,9 +319,7 @@ Partial Public Class pharmacy_main
                 Me.Invoke(New MethodInvoker(Sub() Me.ITalk_Listview9.EndUpdate()))
             Next
 
-            returnsconn.Close()
             command.Dispose()
-            adapter.Dispose()
         Finally
             If adapter IsNot Nothing Then adapter.Dispose()
             returnsconn.Close()
