@@ -163,7 +163,7 @@ Partial Public Class main_form
     ''' </summary>
     Sub capturevitals()
         capture_vitals.Close()
-        capture_vitals.Text = MetroGrid2.SelectedCells.Item(2).Value & "   " & MetroGrid2.SelectedCells.Item(4).Value & "   " & MetroGrid2.SelectedCells.Item(5).Value & " year(s) (" & MetroGrid2.SelectedCells.Item(6).Value & ")  Registration Date: " & MetroGrid2.SelectedCells.Item(7).Value
+        capture_vitals.Text = MetroGrid2.SelectedCells.Item(2).Value & "   " & MetroGrid2.SelectedCells.Item(4).Value & "   " & MetroGrid2.SelectedCells.Item(6).Value & " year(s) (" & MetroGrid2.SelectedCells.Item(7).Value & ")  Registration Date: " & MetroGrid2.SelectedCells.Item(8).Value
 
         capture_vitals.PictureBox1.Image = MetroGrid2.SelectedCells.Item(1).Value
         ' visitid is the key the vitals dialog receives for the visit. Index 3 holds visitid only

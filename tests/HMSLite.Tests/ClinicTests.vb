@@ -66,6 +66,7 @@ Public Class ClinicTests
                               Sub(f)
                                   Dim v = CType(f, capture_vitals)
                                   Assert.Equal("V1", v.TextBox2.Text)
+                                  Assert.Equal("R1   Mensah Kofi   34 year(s) (02/03/1990)  Registration Date: 01/07/2026", v.Text)
                                   v.NumericUpDown1.Value = 72
                                   v.NumericUpDown4.Value = 37
                                   v.NumericUpDown2.Value = 120
