@@ -62,6 +62,7 @@ Public Class printss
             da.SelectCommand.Parameters.AddWithValue("@datee", test_results.DateTimePicker1.Text)
 
             da.Fill(ds, "Autofill")
+            con.Close()
             ReportViewer1.ProcessingMode = ProcessingMode.Local
             Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "HMS_Lite.Report1.rdlc"
 
@@ -232,6 +233,7 @@ Public Class printss
             da.SelectCommand.Parameters.AddWithValue("@recordid", client_reg_info.MetroTextBox3.Text)
 
             da.Fill(ds, "Autofill")
+            con.Close()
             ReportViewer1.ProcessingMode = ProcessingMode.Local
             Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "HMS_Lite.Report2.rdlc"
 
@@ -302,6 +304,7 @@ Public Class printss
             da.SelectCommand.Parameters.AddWithValue("@recordid", client_reg_info.MetroTextBox3.Text)
 
             da.Fill(ds, "Autofill")
+            con.Close()
             ReportViewer1.ProcessingMode = ProcessingMode.Local
             Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "HMS_Lite.cardbarcode.rdlc"
 

@@ -224,7 +224,12 @@ Public Class RegistrationTests
                       Assert.True(f.SplitButton2.Visible)
                       For Each item In {f.Toolstripitem6, f.Toolstripitem7}
                           item.PerformClick()
+                          ' A card leaves no connection open on the server.
+                          MySql.Data.MySqlClient.MySqlConnection.ClearAllPools()
+                          Dim connected = Scalar("select count(*) from information_schema.processlist")
                           Assert.Equal("", WithDialog(Sub() f.SplitButton2.PerformClick(), "printss", Sub(p) reports.Add(CType(p, printss).ReportViewer1.LocalReport)))
+                          MySql.Data.MySqlClient.MySqlConnection.ClearAllPools()
+                          Assert.Equal(connected, Scalar("select count(*) from information_schema.processlist"))
                       Next
                   End Sub)
         Assert.Equal({"HMS_Lite.Report2.rdlc", "HMS_Lite.cardbarcode.rdlc"}, reports.Select(Function(r) r.ReportEmbeddedResource).ToArray())
