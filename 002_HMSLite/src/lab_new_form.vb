@@ -82,10 +82,6 @@ Public Class lab_new_form
         While True
             Dim randlengthstring = GenerateRandomString(4, False)
             Dim ranstri As String = randlengthstring
-            ' Assigning TextBox1.Text raises TextChanged. In the "Update Record" and "New Record"
-            ' modes that starts BackgroundWorker2, which loads any lab_client row with this record
-            ' ID into the form.
-            TextBox1.Text = "LABS-" & ranstri
             ''check field present
             Try
                 Dim count_lab As Integer = 0
@@ -101,7 +97,7 @@ Public Class lab_new_form
                 cmd = New MySqlCommand()
                 With cmd
                     .CommandText = qry_lab
-                    .Parameters.AddWithValue("@recordid", TextBox1.Text)
+                    .Parameters.AddWithValue("@recordid", "LABS-" & ranstri)
                     .Connection = mysqlconn
                 End With
                 Dim dr As MySqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
@@ -118,7 +114,10 @@ Public Class lab_new_form
             End Try
 
 
-
+            ' Assigning TextBox1.Text raises TextChanged. In the "Update Record" and "New Record"
+            ' modes that starts BackgroundWorker2, which loads any lab_client row with this record
+            ' ID into the form, so only the accepted candidate is written.
+            TextBox1.Text = "LABS-" & ranstri
             Exit While
         End While
     End Sub
@@ -651,7 +650,7 @@ Public Class lab_new_form
 
     ''' <summary>
     ''' The IsBusy check drops a change that arrives while a load is running; it is not queued.
-    ''' During ID generation only the first candidate written to TextBox1 may start a load.
+    ''' During ID generation only the accepted candidate is written to TextBox1.
     ''' </summary>
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         If String.IsNullOrWhiteSpace(TextBox1.Text) Then
@@ -673,7 +672,7 @@ Public Class lab_new_form
         Dim entereddob As DateTime = DateTimePicker2.Value
         ' Formatting Now to "dd-MMM-yy" and parsing it back drops the time of day, so today is
         ' midnight.
-        Dim today As DateTime = DateTime.ParseExact(DateTime.Now.ToString("dd-MMM-yy"), "dd-MMM-yy", CultureInfo.InvariantCulture)
+        Dim today As DateTime = DateTime.ParseExact(DateTime.Now.ToString("dd-MMM-yy", CultureInfo.InvariantCulture), "dd-MMM-yy", CultureInfo.InvariantCulture)
         Dim age As TimeSpan
         Dim result As Double
         Dim totaldays As Double
@@ -781,10 +780,13 @@ Public Class lab_new_form
                 Label16.Text = dr("age")
                 ' Only a payee type of "Insurance" switches to Insured. Index 0 is "Insured" in
                 ' the designer items, and the change shows the insurance number box through
-                ' SelectedIndexChanged.
+                ' SelectedIndexChanged. Any other payee type switches to "Not Insured", which
+                ' hides it again.
                 If dr("payeetype") = "Insurance" Then
                     ComboBox3.SelectedIndex = 0
                     TextBox3.Text = dr("payeeinfo2")
+                Else
+                    ComboBox3.SelectedIndex = 1
                 End If
             End If
             dr.NextResult()

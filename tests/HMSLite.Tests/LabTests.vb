@@ -140,6 +140,7 @@ Public Class LabTests
     Public Sub L3_NewRecordPrefilledFromTheClientsLastRecord()
         SeedRecords({"LABS-3000", "Mensah Kofi_REG-3", "Kofi", "Mensah", "Haematology", "Completed", 10})
         SeedRegisteredPatient("REG-3")
+        Exec("insert into patient_reg (reg_no, surname, othernames, gender, age, dob, tel, email, payeetype, payeeinfo2) values ('REG-4','Owusu','Ama','Female',30,'01/02/1996','','','Cash','')")
         Dim id As String = ""
         Dim text As String = ""
         Dim shown = Lab(Sub(ls)
@@ -152,14 +153,30 @@ Public Class LabTests
                         Assert.Matches("^LABS-\d{4}$", id)
                         Assert.Equal(id & "-DIAG", nf.ComboBox6.Text)
 
-                        ' Picking the registered patient in the search fills their details; their open visit is the record id.
-                        WithDialog(Sub() nf.Button6.PerformClick(), "search_customer",
+                        ' The age follows the birth date under any culture.
+                        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+                        Try
+                            nf.DateTimePicker2.Value = New Date(1990, 3, 4)
+                        Finally
+                            Threading.Thread.CurrentThread.CurrentCulture = culture
+                        End Try
+                        Assert.Equal(CStr(Math.Truncate((Date.Today - New Date(1990, 3, 4)).TotalDays / 365)), nf.Label16.Text)
+
+                        ' Picking a registered patient in the search fills their details; their open visit is the record id.
+                        Dim pick = Sub(regNo As String) WithDialog(Sub() nf.Button6.PerformClick(), "search_customer",
                             Sub(s)
                                 Dim sc = CType(s, search_customer)
                                 sc.MetroGrid1gate.ClearSelection()
-                                sc.MetroGrid1gate.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "REG-3").Selected = True
+                                sc.MetroGrid1gate.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = regNo).Selected = True
                                 Fire(sc.MetroGrid1gate, "OnDoubleClick", EventArgs.Empty)
                             End Sub)
+                        ' An uninsured patient picked after an insured one is not left insured.
+                        pick("REG-3")
+                        pick("REG-4")
+                        Assert.Equal("Not Insured", nf.ComboBox3.Text)
+                        Assert.False(nf.TextBox3.Visible)
+                        pick("REG-3")
                         Assert.Equal("Mensah Kofi_REG-3", nf.ComboBox6.Text)
                         Assert.Equal("Kofi|Mensah|Male|34|0241111111|kofi@reg.test|Insured|NHIS-3",
                                      String.Join("|", nf.ComboBox4.Text, nf.ComboBox5.Text, nf.ComboBox1.Text, nf.Label16.Text, nf.TextBox4.Text, nf.TextBox5.Text, nf.ComboBox3.Text, nf.TextBox3.Text))
