@@ -59,9 +59,9 @@ Partial Public Class pharmacy_main
             oExcel.Visible = False
             ' With alerts off, SaveAs replaces an existing file of the chosen name without asking.
             oExcel.Application.DisplayAlerts = False
-            ' Excel limits sheet names to 31 characters. The stamp and hyphen take 11, so
-            ' ComboBox9 text longer than 20 characters cannot be used here.
-            oSheet.Name = ComboBox9.Text + "-" + DateTime.Now.ToString("ddMMyyhhmm")
+            ' Excel limits sheet names to 31 characters and forbids : \ / ? * [ ]. The stamp and
+            ' hyphen take 11, so ComboBox9 text loses those characters and is cut to 20.
+            oSheet.Name = Microsoft.VisualBasic.Left(System.Text.RegularExpressions.Regex.Replace(ComboBox9.Text, "[:\\/?*\[\]]", ""), 20) + "-" + DateTime.Now.ToString("ddMMyyhhmm")
 
             SplashScreenManager.CloseForm(False)
 
