@@ -264,6 +264,8 @@ Partial Public Class accounts_main
         Dim path As String = ""
 
         ' On cancel nothing is saved, but the workbook is still closed and Excel quit below.
+        ' With alerts off, closing the unsaved workbook asks nothing.
+        xlapp.Application.DisplayAlerts = False
         If ((saveFileDialog1.ShowDialog()) = System.Windows.Forms.DialogResult.OK) Then
 
             path = saveFileDialog1.FileName
