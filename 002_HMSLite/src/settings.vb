@@ -149,7 +149,7 @@ Public Class settings
     ''' <summary>
     ''' Builds one multi-statement batch from the checked groups; sqlquery starts as Nothing and
     ''' each part adds a leading ";", so Sales plus Logs gives ";truncate table sales;truncate table
-    ''' sales_autosaved;truncate table userlogs;".
+    ''' sales_autosaved;truncate table userlogs;". The first ";" is trimmed before it runs.
     ''' </summary>
     Sub performdelete()
 
@@ -215,7 +215,7 @@ Public Class settings
             sqlquery += ";" + logstable
         End If
         Dim command As New MySqlCommand
-        command.CommandText = sqlquery
+        command.CommandText = sqlquery.TrimStart(";"c)
         command.Connection = sqlcon
         ' TRUNCATE commits implicitly in MySQL, so statements before a failing one stay done.
         command.ExecuteNonQuery()
