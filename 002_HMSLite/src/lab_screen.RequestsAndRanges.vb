@@ -123,6 +123,7 @@ Partial Public Class lab_screen
             Label116.Text = released
 
         Catch ex As Exception
+            MsgBox(ex.ToString)
 
         End Try
 
