@@ -134,9 +134,14 @@ Public Class all_stock_changes
     ''' <summary>
     ''' For each grid row this reads the stored row by itemcode and productname and compares it with
     ''' the grid. Only changed rows get an inventory update, journal postings and a stockupdates log
-    ''' entry.
+    ''' entry. It reads the grid and moves the bar, so it runs on the form's thread, as lab_screen's
+    ''' loaders do.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Sub() BackgroundWorker1_DoWork(sender, e)))
+            Return
+        End If
         Try
             Dim olddate As Date = Now
             Dim mysqldate As String = olddate.ToString("yyyy-MM-dd     hh:mm tt")
