@@ -140,6 +140,7 @@ Partial Class edit_testrange
         Me.NumericUpDown1.DecimalPlaces = 2
         Me.NumericUpDown1.Font = New System.Drawing.Font("Segoe UI", 12.0!)
         Me.NumericUpDown1.Location = New System.Drawing.Point(77, 121)
+        Me.NumericUpDown1.Maximum = New Decimal(New Integer() {9999999, 0, 0, 0})
         Me.NumericUpDown1.Name = "NumericUpDown1"
         Me.NumericUpDown1.Size = New System.Drawing.Size(317, 29)
         Me.NumericUpDown1.TabIndex = 20

@@ -492,7 +492,7 @@ Public Class LabTests
     <Fact>
     Public Sub L10_TestRangeEditedAndDeleted()
         Exec("delete from testranges where type='Lab Test Type'")
-        SeedTests({"Lab Test A", "1 - 2", "Lab Test Type", 10}, {"Lab Test B", "3 - 4", "Lab Test Type", 20})
+        SeedTests({"Lab Test A", "1 - 2", "Lab Test Type", 150}, {"Lab Test B", "3 - 4", "Lab Test Type", 20})
         Lab(Sub(ls)
                 ls.RadiologyToolStripMenuItem.PerformClick()
                 ls.ComboBox3.SelectedItem = "Lab Test Type"
@@ -504,7 +504,7 @@ Public Class LabTests
                         Dim ed = CType(f, edit_testrange)
                         Assert.Equal("Lab Test A", ed.TextBox79.Text)
                         ed.TextBox80.Text = "1.5 - 2.5"
-                        ed.NumericUpDown1.Value = 12
+                        ed.NumericUpDown1.Value = 120
                         ed.Button1.PerformClick()
                     End Sub)
                 Assert.Equal("1.5 - 2.5", ls.ListView18.Items(0).SubItems(1).Text)
@@ -513,7 +513,7 @@ Public Class LabTests
                 ls.ToolStripMenuItem1.PerformClick()
                 Assert.Equal(1, ls.ListView18.Items.Count)
             End Sub)
-        Assert.Equal("Lab Test A|1.5 - 2.5|12.00", Scalar("select group_concat(concat_ws('|',testname,ranges,amount)) from testranges where type='Lab Test Type'"))
+        Assert.Equal("Lab Test A|1.5 - 2.5|120.00", Scalar("select group_concat(concat_ws('|',testname,ranges,amount)) from testranges where type='Lab Test Type'"))
     End Sub
 
     <Fact>
