@@ -441,4 +441,10 @@ Module connection_module
         Decimal.TryParse(s, d)
         Return d
     End Function
+
+    Public Function SheetNamePart(ByVal s As String) As String
+        ' Excel limits sheet names to 31 characters and forbids : \ / ? * [ ]. Those characters are
+        ' dropped and the rest cut to 20, leaving room for the exports' 11-character "-ddMMyyhhmm".
+        Return Microsoft.VisualBasic.Left(System.Text.RegularExpressions.Regex.Replace(s, "[:\\/?*\[\]]", ""), 20)
+    End Function
 End Module

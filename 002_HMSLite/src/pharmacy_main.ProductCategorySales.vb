@@ -278,10 +278,9 @@ Partial Public Class pharmacy_main
 
         ' With alerts off, SaveAs replaces an existing file without asking.
         xlApp.Application.DisplayAlerts = False
-        ' Excel limits sheet names to 31 characters and forbids : \ / ? * [ ], so the combo text
-        ' loses those characters and is cut to the 20 that fit before the 11-character stamp. The
-        ' hh in the stamp is 12-hour with no AM/PM.
-        xlWorkSheet.Name = Microsoft.VisualBasic.Left(System.Text.RegularExpressions.Regex.Replace(ComboBox12.Text, "[:\\/?*\[\]]", ""), 20) & "-" & Date.Now.ToString("ddMMyyhhmm")
+        ' SheetNamePart makes the combo text fit Excel's sheet-name rules. The hh in the stamp is
+        ' 12-hour with no AM/PM.
+        xlWorkSheet.Name = SheetNamePart(ComboBox12.Text) & "-" & Date.Now.ToString("ddMMyyhhmm")
         ' Closed before the modal dialog so the wait form doesn't sit over it.
         DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
         If choofdlog.ShowDialog() = DialogResult.OK Then
@@ -373,9 +372,8 @@ Partial Public Class pharmacy_main
             xlApp.Visible = False
 
             xlApp.Application.DisplayAlerts = False
-            ' The sheet is named after the product filter, so "All" gives "All-" plus the stamp. As in
-            ' excell, the name is cleaned and cut so that Excel accepts it.
-            xlWorkSheet.Name = Microsoft.VisualBasic.Left(System.Text.RegularExpressions.Regex.Replace(ComboBox8.Text, "[:\\/?*\[\]]", ""), 20) & "-" & Date.Now.ToString("ddMMyyhhmm")
+            ' The sheet is named after the product filter, so "All" gives "All-" plus the stamp.
+            xlWorkSheet.Name = SheetNamePart(ComboBox8.Text) & "-" & Date.Now.ToString("ddMMyyhhmm")
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             If choofdlog.ShowDialog() = DialogResult.OK Then
                 file_fullname = choofdlog.FileName

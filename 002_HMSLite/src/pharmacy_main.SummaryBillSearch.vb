@@ -59,9 +59,8 @@ Partial Public Class pharmacy_main
             oExcel.Visible = False
             ' With alerts off, SaveAs replaces an existing file of the chosen name without asking.
             oExcel.Application.DisplayAlerts = False
-            ' Excel limits sheet names to 31 characters and forbids : \ / ? * [ ]. The stamp and
-            ' hyphen take 11, so ComboBox9 text loses those characters and is cut to 20.
-            oSheet.Name = Microsoft.VisualBasic.Left(System.Text.RegularExpressions.Regex.Replace(ComboBox9.Text, "[:\\/?*\[\]]", ""), 20) + "-" + DateTime.Now.ToString("ddMMyyhhmm")
+            ' SheetNamePart makes the ComboBox9 text fit Excel's sheet-name rules.
+            oSheet.Name = SheetNamePart(ComboBox9.Text) + "-" + DateTime.Now.ToString("ddMMyyhhmm")
 
             SplashScreenManager.CloseForm(False)
 
